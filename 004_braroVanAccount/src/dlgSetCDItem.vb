@@ -1,0 +1,6 @@
+''' <summary>
+''' Layout, grid editors and the start timer come from the designer partial.
+''' </summary>
+Friend Class dlgSetCDItem
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class ucTLs
+
+End Class

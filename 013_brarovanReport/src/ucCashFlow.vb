@@ -1,0 +1,3 @@
+Partial Class ucCashFlow
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Merges with the designer's partial class, which supplies the UserControl base and controls.
+''' </summary>
+Friend Class ucExpenseSumRate
+
+End Class

@@ -1,0 +1,3 @@
+Partial Class ucItemAllView
+
+End Class
