@@ -247,7 +247,7 @@ Module basFunc
     End Enum
 
     ''' <summary>
-    ''' Besides returning the executable name, this sets mStartUp.m_AppName as a side effect.
+    ''' Besides returning the executable name, this sets mdStartup.m_AppName as a side effect.
     ''' Unknown names fall back to MoneyBook.exe.
     ''' </summary>
     Friend Function GetRunFilename(ByVal strPath As String) As String
@@ -261,18 +261,21 @@ Module basFunc
         Select Case strDefName
             Case "myzone", "qook_mbook"
                 'At 2005.08.28
-                mStartUp.m_AppName = "쿡가계부"
+                mdStartup.m_AppName = "쿡가계부"
                 GetRunFilename = "쿡가계부.exe"
             Case "qook"
                 'At 2005.09.01 쿡으로만 접속시 쿡가계부설치화면 나오게
-                mStartUp.m_AppName = "쿡가계부"
+                mdStartup.m_AppName = "쿡가계부"
                 GetRunFilename = "쿡가계부.exe"
             Case "fabook"
                 'At 2005.09.28
-                mStartUp.m_AppName = "fabook"
+                mdStartup.m_AppName = "fabook"
                 GetRunFilename = "faBook.exe"
+            Case "brarovan"
+                mdStartup.m_AppName = "brarovan"
+                GetRunFilename = "BraroVan.exe"
             Case Else
-                mStartUp.m_AppName = "머니북"
+                mdStartup.m_AppName = "머니북"
                 GetRunFilename = "MoneyBook.exe"
         End Select
 
@@ -381,7 +384,7 @@ Module basFunc
         ' C:\path\
         NewPath = My.Application.Info.DirectoryPath
         ' C:\path\upgrade.txt
-        PathFile = NewPath & "\upgrade.txt"
+        PathFile = NewPath & "/upgrade.txt"
 
         ' Creates the file C:\path\upgrade.txt
         If My.Computer.FileSystem.FileExists(PathFile) Then

@@ -68,7 +68,7 @@ Friend Class frmTest
             Exit Sub
         End If
 
-        m_RunAppName = My.Application.Info.DirectoryPath & "\" & GetRunFilename(szServerBasicDownPath)
+        m_RunAppName = My.Application.Info.DirectoryPath & "/" & GetRunFilename(szServerBasicDownPath)
         m_RunAppName &= " " & m_AppName & " " & m_UserID & " " & m_UserPWD
 
         If SetFormInit = False Then
@@ -145,7 +145,7 @@ Friend Class frmTest
             Exit Function
         Else
             Me.BackgroundImageLayout = ImageLayout.Stretch
-            Me.BackgroundImage = Image.FromFile(szTargetTempPath & "\" & "company.gif")
+            Me.BackgroundImage = Image.FromFile(szTargetTempPath & "/" & "company.gif")
         End If
 
         strArc_file = CONNLIST
@@ -213,7 +213,7 @@ Friend Class frmTest
             GetWindowPathInfo()
 
             szTargetPath = My.Application.Info.DirectoryPath
-            szTargetTempPath = My.Application.Info.DirectoryPath & "\dn"
+            szTargetTempPath = My.Application.Info.DirectoryPath & "/dn"
 
 
             bVistaOS = GetVistaOS()
@@ -329,7 +329,7 @@ Friend Class frmTest
 
                 lblStatus.Text = "실행을 위한 작업중입니다. 잠시만 기다려주세요."
                 lblStatus.Refresh()
-                m_RunAppName = szTargetPath & "\" & szRunProgramFile & " " & m_AppName & " " & Trim("" & m_UserID) & " " & Trim("" & m_UserPWD)
+                m_RunAppName = szTargetPath & "/" & szRunProgramFile & " " & m_AppName & " " & Trim("" & m_UserID) & " " & Trim("" & m_UserPWD)
                 StartDownLoad = True
                 Exit Function
             Else

@@ -141,8 +141,8 @@ Friend Module mdReg
             ' finished.
             nReturn = Shell("Regsvr32 /s " & strFileName, vbHide)
             '0.2초 대기
-            lngTimer = Timer
-            Do While Timer <= lngTimer + 0.2 '0.2초 대기
+            lngTimer = VB.Timer
+            Do While VB.Timer <= lngTimer + 0.2 '0.2초 대기
                 Application.DoEvents()
             Loop
 
@@ -155,8 +155,8 @@ Friend Module mdReg
                     '디엘엘 파일 부재 및 등록 실패
                     nReturn = Shell("Regsvr32 /s " & strFileName, vbHide)
                     '0.2초 대기
-                    lngTimer = Timer
-                    Do While Timer <= lngTimer + 0.2 '0.2초 대기
+                    lngTimer = VB.Timer
+                    Do While VB.Timer <= lngTimer + 0.2 '0.2초 대기
                         Application.DoEvents()
                     Loop
                     strClsid = DllClassID(strTemp)
@@ -184,8 +184,8 @@ Friend Module mdReg
         Dim lngTimer As Single
         nReturn = Shell("Regsvr32 /s " & strFileName, vbHide)
         '0.2초 대기
-        lngTimer = Timer
-        Do While Timer <= lngTimer + 0.2 '0.2초 대기
+        lngTimer = VB.Timer
+        Do While VB.Timer <= lngTimer + 0.2 '0.2초 대기
             Application.DoEvents()
         Loop
     End Sub

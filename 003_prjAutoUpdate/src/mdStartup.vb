@@ -1,4 +1,12 @@
 Friend Module mdStartup
+    Public m_AppName As String
+    Public m_UserID As String
+    Public m_UserPWD As String
+
+    Public Sub Main()
+        frmTest.ShowDialog()
+    End Sub
+
     Private Declare Function GetVersion Lib "kernel32" () As Integer
     Private Declare Function GetUserName Lib "advapi32.dll" Alias "GetUserNameA" (ByVal lpBuffer As String, ByRef nSize As Integer) As Integer
     Private Declare Function GetTempPath Lib "kernel32" Alias "GetTempPathA" (ByVal nBufferLength As Integer, ByVal lpBuffer As String) As Integer
