@@ -6,7 +6,7 @@ dotnet build BraroVan.sln -nologo -v q 2>&1 | grep -E "error|Warn.*[1-9] |Error\
 export MONO_IOMAP=all
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 cd bin
-xvfb-run -a mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none "$@"
+xvfb-run -a mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none -noshadow "$@"
 rc=$?
 python3 - <<'PY'
 import xml.etree.ElementTree as E

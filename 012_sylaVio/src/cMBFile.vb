@@ -752,7 +752,7 @@ Public Class cMBFile
     End Sub
     Private Function RunInit() As Boolean
         Me.MBookAppPath = My.Computer.FileSystem.CurrentDirectory
-        Me.MBookImagePath = Me.MBookAppPath & "\" & getServiceImagePath(ServiceName)
+        Me.MBookImagePath = Me.MBookAppPath & "/" & getServiceImagePath(ServiceName)
         Me.MBookMyToolsPath = GetFolderPath(SpecialFolder.MyDocuments) & ""
         Me.MBookMyServicePath = Me.MBookMyToolsPath & "\" & getServicePathName(ServiceName)
         Me.MBookMyDataPath = Me.MBookMyServicePath & "\" & "data"

@@ -11,10 +11,10 @@ Friend Class dlgConfirm
         
         Me.Icon = New System.Drawing.Icon(dlgImagePath & "\service.ico")
 
-        Me.pnBG.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & "pop_newly_restart.png")
+        Me.pnBG.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & "pop_newly_restart.png")
 
-        Me.btInit.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & Me.btInit.Tag & "_up.png")
-        Me.btCancel.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & Me.btCancel.Tag & "_up.png")
+        Me.btInit.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & Me.btInit.Tag & "_up.png")
+        Me.btCancel.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & Me.btCancel.Tag & "_up.png")
     End Sub
 
     ''' <summary>
@@ -22,11 +22,11 @@ Friend Class dlgConfirm
     ''' pair may be wired here.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btInit.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btInit.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub btStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btInit.Click

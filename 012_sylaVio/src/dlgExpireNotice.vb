@@ -9,18 +9,18 @@ Friend Class dlgExpireNotice
         ' The icon comes from dlgAppPath, the images from dlgImagePath; both must be set.
         Me.Icon = New System.Drawing.Icon(dlgAppPath & "\images\service.ico")
 
-        pnBG.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & "img_pop_info_expiration.png")
+        pnBG.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & "img_pop_info_expiration.png")
         ' Read only at first load; later changes to iRemain do not update the label.
         lblRemain.Text = iRemain.ToString
-        btClose.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & Me.btClose.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & Me.btClose.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & sender.tag & "_up.png")
     End Sub
 
     ''' <summary>

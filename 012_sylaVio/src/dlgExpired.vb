@@ -11,17 +11,17 @@ Friend Class dlgExpired
         
         Me.Icon = New System.Drawing.Icon(dlgImagePath & "\service.ico")
 
-        pnBG.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & "pop_use_limit.png")
-        btClose.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & Me.btClose.Tag & "_up.png")
+        pnBG.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & "pop_use_limit.png")
+        btClose.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & Me.btClose.Tag & "_up.png")
 
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgImagePath & "\" & "pop" & "\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgImagePath & "/" & "pop" & "/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click

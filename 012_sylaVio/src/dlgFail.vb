@@ -27,10 +27,10 @@ Public Class dlgFail
     ''' </summary>
     Private Sub SetFormImage()    '메인 윈도우 이미지 설정
         Me.Icon = New Icon(dlgAppPath & "\service.ico")
-        pnBG.BackgroundImage = Image.FromFile(dlgAppPath & "\pop\pop_login_error.png")
-        btRetry.BackgroundImage = Image.FromFile(dlgAppPath & "\pop\" & btRetry.Tag & "_up.png")
-        btCancel.BackgroundImage = Image.FromFile(dlgAppPath & "\pop\" & btCancel.Tag & "_up.png")
-        picGoHome.BackgroundImage = Image.FromFile(dlgAppPath & "\pop\" & picGoHome.Tag & "_up.png")
+        pnBG.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/pop_login_error.png")
+        btRetry.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & btRetry.Tag & "_up.png")
+        btCancel.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & btCancel.Tag & "_up.png")
+        picGoHome.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & picGoHome.Tag & "_up.png")
         lblMSG.Text = dlgErrMsg
 
     End Sub
@@ -38,11 +38,11 @@ Public Class dlgFail
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRetry.MouseDown, btCancel.MouseDown, picGoHome.MouseDown
         ' The image name is Tag plus "_dn" or "_up", e.g. "bt_retry_login_dn.png". sender is
         ' late-bound, so hooked controls need a Tag and BackgroundImage.
-        sender.BackgroundImage = Image.FromFile(dlgAppPath & "\pop\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRetry.MouseUp, btCancel.MouseUp, picGoHome.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgAppPath & "\pop\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub picGoHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGoHome.Click

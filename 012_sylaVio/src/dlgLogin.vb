@@ -85,20 +85,20 @@ Friend Class dlgLogin
         Me.Icon = New System.Drawing.Icon(dlgAppPath & "\" & m_ImagePath & "\service.ico")
 
         'Bg
-        pnBG.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & Me.Tag & ".png")
+        pnBG.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & Me.Tag & ".png")
         'Login Button
-        picPower.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & picPower.Tag & "_up.png")
-        picLogin.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & picLogin.Tag & "_up.png")
-        btGoHome.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & btGoHome.Tag & "_up.png")
+        picPower.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & picPower.Tag & "_up.png")
+        picLogin.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & picLogin.Tag & "_up.png")
+        btGoHome.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & btGoHome.Tag & "_up.png")
         'Regist Button
-        btMemberJoin.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & btMemberJoin.Tag & "_up.png")
+        btMemberJoin.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & btMemberJoin.Tag & "_up.png")
 
     End Sub
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picPower.MouseDown, picLogin.MouseDown, btGoHome.MouseDown, btMemberJoin.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & sender.tag & "_dn.png")
     End Sub
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles picPower.MouseUp, picLogin.MouseUp, btGoHome.MouseUp, btMemberJoin.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgAppPath & "\" & m_ImagePath & "\pop\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppPath & "/" & m_ImagePath & "/pop/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub btLogin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLogin.Click

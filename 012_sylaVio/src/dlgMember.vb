@@ -234,23 +234,23 @@ Public Class dlgMember
     Private Sub SetFormImage()
         Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "\service.ico")
 
-        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
 
-        picProg.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & picProg.Tag)
+        picProg.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & picProg.Tag)
 
 
-        btSave.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & btSave.Tag & "_up.png")
-        btCancel.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & btCancel.Tag & "_up.png")
+        btSave.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & btSave.Tag & "_up.png")
+        btCancel.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & btCancel.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btSave.MouseDown
 
         ' The button tag plus "_dn" or "_up" selects the pressed or released image.
-        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btSave.MouseUp
-        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & sender.tag & "_up.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & sender.tag & "_up.png")
     End Sub
 
 #End Region

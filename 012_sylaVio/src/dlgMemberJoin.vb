@@ -237,12 +237,12 @@ Public Class dlgMemberJoin
         ' are base names; "_up" and "_dn" are appended per state.
         Me.Icon = New Icon(Me.dlgAppPath & "\service.ico")
         Me.Text = "닥터북"
-        Me.pnBack.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & Me.pnBack.Tag)
-        Me.btJoin.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & Me.btJoin.Tag & "_up.png")
-        Me.btCancel.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & Me.btCancel.Tag & "_up.png")
-        Me.picPower.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & Me.picPower.Tag & "_up.png")
-        Me.btMCheck.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & Me.btMCheck.Tag & "_up.png")
-        Me.btUCheck.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & Me.btUCheck.Tag & "_up.png")
+        Me.pnBack.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & Me.pnBack.Tag)
+        Me.btJoin.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & Me.btJoin.Tag & "_up.png")
+        Me.btCancel.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & Me.btCancel.Tag & "_up.png")
+        Me.picPower.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & Me.picPower.Tag & "_up.png")
+        Me.btMCheck.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & Me.btMCheck.Tag & "_up.png")
+        Me.btUCheck.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & Me.btUCheck.Tag & "_up.png")
         Me.LoadTextFile(Me.txtAgreement)
         Me.LoadTextFile(Me.txtPIAgreement)
     End Sub
@@ -272,13 +272,13 @@ Public Class dlgMemberJoin
                     btMCheck.MouseDown, btUCheck.MouseDown
         ' sender is Object, so BackgroundImage and tag are resolved by late binding at run time.
         ' Each press reads the image from disk again.
-        sender.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
             Handles btCancel.MouseUp, btJoin.MouseUp, picPower.MouseUp, _
                     btMCheck.MouseUp, btUCheck.MouseUp
-        sender.BackgroundImage = Image.FromFile(Me.dlgAppPath & "\pop" & "\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub txtID_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) _

@@ -203,19 +203,19 @@ Public Class dlgSubID
     Private Sub SetFormImage()
         Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "\service.ico")
         ' A missing image file makes Image.FromFile throw while the form loads.
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
-        picProg.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & picProg.Tag)
-        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & btSave.Tag & "_up.png")
-        btCancel.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & btCancel.Tag & "_up.png")
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
+        picProg.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & picProg.Tag)
+        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & btSave.Tag & "_up.png")
+        btCancel.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & btCancel.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btCancel.MouseDown
         ' The Tag is the file stem, and _dn or _up is appended to it.
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btCancel.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\pop\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & sender.tag & "_up.png")
     End Sub
 
     Private Function NewDataColumn(ByVal strFldName As String, ByVal strCaption As String, ByVal strType As String) As Data.DataColumn

@@ -122,20 +122,20 @@ Public Class dlgUserPassCheck
         ' subfolders.
         Me.Icon = New Icon(dlgAppImagePath & "\service.ico")
         Me.Text = "닥터북"
-        pnBG.BackgroundImage = Image.FromFile(dlgAppImagePath & "\pop\" & pnBG.Tag)
+        pnBG.BackgroundImage = Image.FromFile(dlgAppImagePath & "/pop/" & pnBG.Tag)
         ' Each button's Tag is its base file name. The _up and _dn suffixes give the released and
         ' pressed images.
-        btOK.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & btOK.Tag & "_up.png")
-        btCancel.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & btCancel.Tag & "_up.png")
+        btOK.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & btOK.Tag & "_up.png")
+        btCancel.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & btCancel.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btOK.MouseDown
         ' sender is late bound, so it must have BackgroundImage and Tag.
-        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btOK.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
 End Class
