@@ -113,7 +113,7 @@ Public Class ucTListsSales
         Dim strField As String = e.Column.FieldName ' 현재 칼럼 설정
         Select Case strField
             Case "ticustom"
-                sylaVio.mdGrid.DrawFooterCellText(CType(e, DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs), TryCast(sender, GridView))
+                mdGrid.DrawFooterCellText(CType(e, DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs), TryCast(sender, GridView))
                 e.Handled = True
 
         End Select
@@ -289,7 +289,7 @@ Public Class ucTListsSales
 
             gcol = .Columns("mitotalmoney")
             mdGrid.ColumnSize(gcol, "총진료비", 100, 0, False)
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Blue)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Blue)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
             gcol = .Columns("miincometax")
@@ -309,7 +309,7 @@ Public Class ucTListsSales
 
             gcol = .Columns("miclaimmoney")
             mdGrid.ColumnSize(gcol, "청구액", 100, 0, False)
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Red)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Red)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
             gcol = .Columns("miholdmoney")
@@ -319,7 +319,7 @@ Public Class ucTListsSales
 
             gcol = .Columns("mirealpaymoney")
             mdGrid.ColumnSize(gcol, "실지급액", 100, 0, False)
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Red)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Red)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
             gcol = .Columns("mireturnselfmoney")
@@ -406,13 +406,13 @@ Public Class ucTListsSales
             gcol = .Columns("tilmoney")
             mdGrid.ColumnSize(gcol, "매출금액", 100, 100, False)
             gcol.ColumnEdit = RItxtLMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Blue)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Blue)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
             gcol = .Columns("tirmoney")
             mdGrid.ColumnSize(gcol, "수수료", 100, 100, False)
             gcol.ColumnEdit = RItxtRMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Red)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Red)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
 
@@ -475,21 +475,21 @@ Public Class ucTListsSales
             gcol = .Columns("tilmoney")
             mdGrid.ColumnSize(gcol, "공급가액", 70, 80, False)
             gcol.ColumnEdit = RItxtRMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Black)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Black)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
 
             gcol = .Columns("titaxmoney")
             mdGrid.ColumnSize(gcol, "세액", 70, 80, False)
             gcol.ColumnEdit = RItxtLMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Black)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Black)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
 
             gcol = .Columns("titotalmoney")
             mdGrid.ColumnSize(gcol, "합계금액", 70, 80, False)
             gcol.ColumnEdit = RItxtLMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Blue)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Blue)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
         End With
@@ -546,21 +546,21 @@ Public Class ucTListsSales
             gcol = .Columns("tilmoney")
             mdGrid.ColumnSize(gcol, "공급가액", 70, 80, False)
             gcol.ColumnEdit = RItxtRMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Black)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Black)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
 
             gcol = .Columns("titaxmoney")
             mdGrid.ColumnSize(gcol, "세액", 70, 80, False)
             gcol.ColumnEdit = RItxtLMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Black)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Black)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
 
             gcol = .Columns("titotalmoney")
             mdGrid.ColumnSize(gcol, "합계금액", 70, 80, False)
             gcol.ColumnEdit = RItxtLMoney
-            mdGrid.ColumnStyleCurrency(gcol, Drawing.Color.Blue)
+            mdGrid.ColumnStyleCurrency(gcol, System.Drawing.Color.Blue)
             mdGrid.CreateSummaryItem(gcol, gcol.FieldName, DevExpress.Data.SummaryItemType.Sum, "{0:n0}")
 
         End With

@@ -14,13 +14,6 @@ Imports ADODB
 Partial Public Class dlgCommImput
     Inherits System.Windows.Forms.Form
 
-    Public Property dlgMFile As cMBFile
-    Public Property dlgDataRow As DataRow
-    Public Property dlgAccountIDX As String
-
-    Public Property dlgAccountType As Integer
-    Public Property dlgFormType As Integer
-
     ''' <summary>
     ''' Prefixing "" turns DBNull text fields into empty strings. Money fields are passed through as
     ''' they are.
@@ -221,13 +214,13 @@ Partial Public Class dlgCommImput
             ' The key is the book ID, an underscore and the counter left-padded with zeros to 15
             ' digits, e.g. book "B1" and counter 42 give "B1_000000000000042". Right keeps only
             ' the last 15 digits.
-            dlgDataRow("tiidx") = dlgMFile.MBookID & "_" & Right("000000000000000" & dlgMFile.UserKeyTrade.ToString(), 15)
+            dlgDataRow("tiidx") = dlgMFile.MBookID & "_" & Strings.Right("000000000000000" & dlgMFile.UserKeyTrade.ToString(), 15)
 
             dlgDataRow("aiidx") = dlgAccountIDX
             dlgDataRow("tiorder") = dlgMFile.UserKeyTrade
             dlgDataRow("uid") = dlgMFile.MBookID
             ' This stores the raised counter, so the next new record does not reuse this key.
-            dlgMFile.UpdateUserKeyData(cMBFile.enumKEYUPDATETYPE.uTRADE)
+            dlgMFile.UpdateUserKeyData(cMBFile.enumKEYUPDATETYPE.enum_KEY_TRADE)
         Else
 
             ' An existing record is only rewritten when dlgFormType is 0. Otherwise this returns 0

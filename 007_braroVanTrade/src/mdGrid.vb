@@ -228,7 +228,7 @@ Module mdGrid
                                  ByVal strColName As String, _
                                  ByVal min As Integer, _
                                  ByVal max As Integer, _
-                                 ByVal IsEdit As Boolean) As Boolean
+                                 Optional ByVal IsEdit As Boolean = False) As Boolean
         ' An empty name or a width of 0 or less leaves that setting unchanged. AllowEdit is always
         ' set.
         If strColName <> "" Then col.Caption = strColName

@@ -179,7 +179,7 @@ Public Class dlgAutoInput
         rsTmp.Close()
         rsTmp = Nothing
         If isAdd = True Then
-            dlgMFile.UpdateUserKeyData(cMBFile.enumKEYUPDATETYPE.EMP)
+            dlgMFile.UpdateUserKeyData(cMBFile.enumKEYUPDATETYPE.enum_KEY_AUTOKEY)
         End If
         ' Book links are deleted and rebuilt on every save. When chkALL is checked, no links are
         ' written, and AccountCount "모두" marks the rule as covering all books.

@@ -184,7 +184,7 @@ Public Class dlgItemInput
 
         If m_ADDMode Then
             ' The counter is written back only in add mode, after the new row has been updated.
-            dlgMFile.UpdateUserKeyData(sylavio.cMBFile.enumKEYUPDATETYPE.UPDATE_ITEM_LOWER)
+            dlgMFile.UpdateUserKeyData(sylavio.cMBFile.enumKEYUPDATETYPE.enum_KEY_ITEM)
         End If
 
         ' The tag is saved after the item row, so strNewIDX already names a stored row.

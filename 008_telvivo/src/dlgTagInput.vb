@@ -118,7 +118,7 @@ Public Class dlgTagInput
                 CRs.Fields("tmmemo").Value = Trim("" & txtMemo.Text)  '메   모
 
                 CRs.Update()
-                If bAdd Then .UpdateUserKeyData(enumKEYUPDATETYPE.kutTAGITEM)
+                If bAdd Then .UpdateUserKeyData(enumKEYUPDATETYPE.enum_KEY_ITEMTAG)
                 CRs.Close()
                 CRs = Nothing
 

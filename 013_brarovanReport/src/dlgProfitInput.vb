@@ -270,23 +270,23 @@ Friend Class dlgProfitInput
 #Region " Button Image & Style Setting "
     Private Sub SetFormImage()
         '창의 기본 아이콘 설정...
-        Me.Icon = New Drawing.Icon(dlgMFile.MBookAppPath & "\images\service.ico")
+        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookAppPath & "\images\service.ico")
 
         '창의 이미지 설정
-        Me.Panel1.BackgroundImage = Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\title\" & Me.Panel1.Tag)
+        Me.Panel1.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\title\" & Me.Panel1.Tag)
 
         '버튼의 이미지 설정....
-        btSave.Appearance.Image = Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btSave.Tag & "_up.png")
-        btClose.Appearance.Image = Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btClose.Tag & "_up.png")
-        btFormat.Appearance.Image = Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btFormat.Tag & "_up.png")
+        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btSave.Tag & "_up.png")
+        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btClose.Tag & "_up.png")
+        btFormat.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btFormat.Tag & "_up.png")
     End Sub
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown, btFormat.MouseDown
         ' Tag holds the base image name. The "_dn" and "_up" suffixes choose the pressed or
         ' released image.
-        sender.Appearance.Image = Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp, btFormat.MouseUp
-        sender.Appearance.Image = Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
     End Sub
 #End Region
 

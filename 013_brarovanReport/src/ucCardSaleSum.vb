@@ -97,7 +97,7 @@ Public Class ucCardSaleSum
         gvCard.Bands.Clear()
         Me.gvCard.Columns.Clear()
         gcCard.DataSource = Nothing
-        Call sylaVio.mdGrid.GridDataBound(ucMFile.MBookCon, dtbCard, strSql)
+        Call mdGrid.GridDataBound(ucMFile.MBookCon, dtbCard, strSql)
 
         ' The total rows are appended after the query's sorted rows. Since sorting is disabled in
         ' the grid, they always display last.
@@ -130,8 +130,8 @@ Public Class ucCardSaleSum
         gvCard.Columns.Item("ilidx").Visible = False
         gvCard.Columns.Item("ticardname").OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.True
         gvBand.Columns.Add(gvCard.Columns.Item("rptorder"))
-        gvCard.Columns.Item("ticardname").Visible = sylaVio.mdGrid.ColumnSize(gvCard.Columns.Item("ticardname"), "카드사", 100, 100, False)
-        gvCard.Columns.Item("itemname").Visible = sylaVio.mdGrid.ColumnSize(gvCard.Columns.Item("itemname"), "구분", 50, 50, False)
+        gvCard.Columns.Item("ticardname").Visible = mdGrid.ColumnSize(gvCard.Columns.Item("ticardname"), "카드사", 100, 100, False)
+        gvCard.Columns.Item("itemname").Visible = mdGrid.ColumnSize(gvCard.Columns.Item("itemname"), "구분", 50, 50, False)
         gvCard.Columns.Item("itemname").OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.False
         gvBand.Columns.Add(gvCard.Columns.Item("ticardname"))
         gvBand.Columns.Add(gvCard.Columns.Item("liidx"))
@@ -156,7 +156,7 @@ Public Class ucCardSaleSum
         gvBand = gvCard.Bands.AddBand("계")
         gvBand.Fixed = DevExpress.XtraGrid.Columns.FixedStyle.Right
 
-        gvCard.Columns.Item("tsum").Visible = sylaVio.mdGrid.ColumnSize(gvCard.Columns.Item("tsum"), "합계", 100, 100, False)
+        gvCard.Columns.Item("tsum").Visible = mdGrid.ColumnSize(gvCard.Columns.Item("tsum"), "합계", 100, 100, False)
         gvCard.Columns.Item("tsum").OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.False
         gvCard.Columns.Item("tsum").DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         gvCard.Columns.Item("tsum").DisplayFormat.FormatString = "n0"
@@ -187,7 +187,7 @@ Public Class ucCardSaleSum
         gvCash.Bands.Clear()
         Me.gvCash.Columns.Clear()
         gcCash.DataSource = Nothing
-        Call sylaVio.mdGrid.GridDataBound(ucMFile.MBookCon, dtbCard, strSql)
+        Call mdGrid.GridDataBound(ucMFile.MBookCon, dtbCard, strSql)
 
         Me.gcCash.DataSource = dtbCard
         gvCash.PopulateColumns()
@@ -206,8 +206,8 @@ Public Class ucCardSaleSum
         'row header set
         gvBand = gvCash.Bands.AddBand("구분")
         gvBand.Fixed = DevExpress.XtraGrid.Columns.FixedStyle.Left
-        gvCash.Columns.Item("orgname").Visible = sylaVio.mdGrid.ColumnSize(gvCash.Columns.Item("orgname"), "현금영수증", 100, 100, False)
-        gvCash.Columns.Item("itemname").Visible = sylaVio.mdGrid.ColumnSize(gvCash.Columns.Item("itemname"), "구분", 50, 50, False)
+        gvCash.Columns.Item("orgname").Visible = mdGrid.ColumnSize(gvCash.Columns.Item("orgname"), "현금영수증", 100, 100, False)
+        gvCash.Columns.Item("itemname").Visible = mdGrid.ColumnSize(gvCash.Columns.Item("itemname"), "구분", 50, 50, False)
         gvBand.Columns.Add(gvCash.Columns.Item("orgname"))
         gvBand.Columns.Add(gvCash.Columns.Item("itemname"))
         gvBand.MinWidth = 150 * 1
@@ -228,7 +228,7 @@ Public Class ucCardSaleSum
         gvBand = gvCash.Bands.AddBand("계")
         gvBand.Fixed = DevExpress.XtraGrid.Columns.FixedStyle.Right
 
-        gvCash.Columns.Item("tsum").Visible = sylaVio.mdGrid.ColumnSize(gvCash.Columns.Item("tsum"), "합계", 100, 100, False)
+        gvCash.Columns.Item("tsum").Visible = mdGrid.ColumnSize(gvCash.Columns.Item("tsum"), "합계", 100, 100, False)
         gvCash.Columns.Item("tsum").DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         gvCash.Columns.Item("tsum").DisplayFormat.FormatString = "n0"
         gvBand.Columns.Add(gvCash.Columns.Item("tsum"))
@@ -305,6 +305,13 @@ Public Class ucCardSaleSum
 
         Return True
     End Function
+    ' The preview part of a row takes the back colour of the row style whose value it holds.
+    Private Sub gvCard_CustomDrawRowPreview(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectCustomDrawEventArgs)
+        Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = sender
+        For Each fc As DevExpress.XtraGrid.StyleFormatCondition In gv.FormatConditions
+            If "" & gv.GetRowCellValue(e.RowHandle, fc.Column) = "" & fc.Value1 Then e.Appearance.BackColor = fc.Appearance.BackColor
+        Next
+    End Sub
 
     Private Sub InitCmbYear()
         Dim i As Integer
