@@ -344,23 +344,23 @@ Public Class dlgAccountEdit
 
     Private Sub SetFormImage()
         ' Images are read from MBookImagePath. Image.FromFile throws if a file is missing.
-        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "\service.ico")
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
-        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "/service.ico")
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
+        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
         ' The button's Tag holds the file stem. "_dn" is used while pressed and "_up" once
         ' released.
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
-    Private Sub NextFocus(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub NextFocus(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lueOrganLists.KeyPress, lueAccountPart.KeyPress, lueOwnerLists.KeyPress, txtName.KeyPress, txtNumber.KeyPress, txtPwd.KeyPress, txtSiteID.KeyPress, txtSitePwd.KeyPress, glueSignLists.KeyPress, txtSignPwd.KeyPress, txtExceptLists.KeyPress
         ' Enter (13) is sent on as Tab, so the cursor moves to the next control.
         If e.KeyChar = Chr(13) Then
             System.Windows.Forms.SendKeys.Send("{TAB}")

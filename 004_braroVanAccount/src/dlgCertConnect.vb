@@ -489,9 +489,9 @@ GOTO_Skip:
     ''' or _in. Image.FromFile throws if a file is absent.
     ''' </summary>
     Private Sub FormImage()
-        Me.Icon = New System.Drawing.Icon(dlgFile.MBookAppPath + "\images\service.ico")
-        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "\images\pop\" & btSave.Tag & "_up.png")
-        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "\images\pop\" & btClose.Tag & "_up.png")
+        Me.Icon = New System.Drawing.Icon(dlgFile.MBookAppPath + "/images/service.ico")
+        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & btSave.Tag & "_up.png")
+        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & btClose.Tag & "_up.png")
     End Sub
 
     ''' <summary>
@@ -499,19 +499,19 @@ GOTO_Skip:
     ''' MouseLeave restore the _up image.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseIn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseEnter, btClose.MouseEnter
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "\images\pop\" & sender.tag & "_in.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_in.png")
     End Sub
 
     Private Sub bt_MouseOut(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseLeave, btClose.MouseLeave
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
     End Sub
 
 End Class

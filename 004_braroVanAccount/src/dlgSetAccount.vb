@@ -12,23 +12,23 @@ Public Class dlgSetAccount
     End Sub
 
     Private Sub SetFormImage()
-        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookAppPath & "\images\service.ico")
+        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookAppPath & "/images/service.ico")
 
-        Panel1.BackgroundImage = Image.FromFile(dlgMFile.MBookAppPath & "\images\title\" & Panel1.Tag)
+        Panel1.BackgroundImage = Image.FromFile(dlgMFile.MBookAppPath & "/images/title/" & Panel1.Tag)
 
-        btSave.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btSave.Tag & "_up.png")
+        btSave.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & btSave.Tag & "_up.png")
         ' Hidden because each tick is saved at once.
         btSave.Visible = False
 
-        btClose.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btClose.Tag & "_up.png")
+        btClose.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & btClose.Tag & "_up.png")
     End Sub
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown, btSave.MouseDown
-        sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_dn.png")
 
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp, btSave.MouseUp
-        sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub btClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btClose.Click

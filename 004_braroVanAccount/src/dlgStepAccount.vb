@@ -148,22 +148,22 @@ Friend Class dlgStepAccount
     ''' </summary>
     Private Sub FormImage()
         '폼 이미지 
-        Me.Icon = New Drawing.Icon(dlgAppImagePath & "\service.ico")
+        Me.Icon = New Drawing.Icon(dlgAppImagePath & "/service.ico")
 
         ' Prev is hidden, so this dialog offers only Next and Cancel.
         Me.btPrev.Visible = False
-        Me.btPrev.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "\btn\" & btPrev.Tag & "_up.png")
-        Me.btNext.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "\btn\" & btNext.Tag & "_up.png")
-        Me.btCancel.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "\btn\" & btCancel.Tag & "_up.png")
+        Me.btPrev.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & btPrev.Tag & "_up.png")
+        Me.btNext.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & btNext.Tag & "_up.png")
+        Me.btCancel.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & btCancel.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btNext.MouseDown, btPrev.MouseDown
         ' sender is an Object, so this relies on late binding. The pressed image is the Tag plus
         ' "_dn.png", and mouse up restores "_up.png".
-        sender.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btNext.MouseUp, btPrev.MouseUp
-        sender.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
 End Class

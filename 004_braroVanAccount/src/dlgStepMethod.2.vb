@@ -4,36 +4,6 @@ Partial Friend Class dlgStepMethod
     Inherits System.Windows.Forms.Form
 
     Friend Property dlgMFile As sylaVio.cMBFile
-    ''' <summary>
-    ''' dlgStep tells the caller where to go next: 1 for back, -1 for cancel, and 3 to 6 for the
-    ''' chosen method.
-    ''' </summary>
-    Friend Property dlgStep As Integer
-    Friend Property dlgAccountPart As Integer
-    Friend Property dlgOwnerName As String
-    Friend Property dlgOwnerType As Integer
-    Friend Property dlgOwnerIDX As String
-    Friend Property dlgRefreshType As Integer
-    'organ info
-    Friend Property dlgOrganIDX As String
-    Friend Property dlgOrganName As String
-    Friend Property dlgOrganCode As String
-    'cert info
-    Friend Property dlgCertName As String
-    Friend Property dlgCertType As String
-    Friend Property dlgCertPublish As String
-    Friend Property dlgCertValid As String
-    Friend Property dlgCertPath As String
-    Friend Property dlgCertPWD As String
-    'account info
-    Friend Property dlgAccountName As String
-    Friend Property dlgAccountNumber As String
-    Friend Property dlgAccountPWD As String
-    'site info
-    Friend Property dlgSiteID As String
-    Friend Property dlgSitePWD As String
-    Friend Property dlgAccountType As Integer
-    Friend Property dlgScriptName As String
 
 #Region " Form Event "
     Private Sub dlgStepMethod_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -177,9 +147,9 @@ Partial Friend Class dlgStepMethod
             Case 0
                 ' Registering by hand is the last step, so Next shows the finish image. Every
                 ' other method uses the image named by btNext.Tag.
-                btNext.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath + "\btn\bt_finish_pop_up.png")
+                btNext.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath + "/btn/bt_finish_pop_up.png")
             Case Else
-                btNext.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath + "\btn\" & btNext.Tag & "_up.png")
+                btNext.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath + "/btn/" & btNext.Tag & "_up.png")
         End Select
 
     End Sub

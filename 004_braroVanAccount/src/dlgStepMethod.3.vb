@@ -220,12 +220,12 @@ Partial Friend Class dlgStepMethod
     Private Sub FormImage()
         With Me
 
-            .Icon = New System.Drawing.Icon(.dlgMFile.MBookImagePath & "\service.ico")
+            .Icon = New System.Drawing.Icon(.dlgMFile.MBookImagePath & "/service.ico")
             ' Button images are loaded from the btn folder by each PictureBox's Tag plus "_up" or
             ' "_dn". Image.FromFile throws if the file is missing.
-            .btPrev.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & .btPrev.Tag & "_up.png")
-            .btNext.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & .btNext.Tag & "_up.png")
-            .btCancel.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & .btCancel.Tag & "_up.png")
+            .btPrev.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & .btPrev.Tag & "_up.png")
+            .btNext.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & .btNext.Tag & "_up.png")
+            .btCancel.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & .btCancel.Tag & "_up.png")
         End With
 
     End Sub
@@ -235,13 +235,13 @@ Partial Friend Class dlgStepMethod
     ''' </summary>
     Private Sub bt_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btPrev.MouseDown
         With Me
-            sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+            sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
         End With
     End Sub
 
     Private Sub bt_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btPrev.MouseUp
         With Me
-            sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+            sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
         End With
     End Sub
 
@@ -250,9 +250,9 @@ Partial Friend Class dlgStepMethod
             ' Manual registration shows the finish image on Next instead of the button's own
             ' image.
             If .rgMethod.EditValue = 0 Then
-                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\bt_finish_pop_dn.png")
+                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/bt_finish_pop_dn.png")
             Else
-                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
             End If
         End With
     End Sub
@@ -260,9 +260,9 @@ Partial Friend Class dlgStepMethod
     Private Sub btNext_MouseUp(sender As Object, e As MouseEventArgs) Handles btNext.MouseUp
         With Me
             If .rgMethod.EditValue = 0 Then
-                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\bt_finish_pop_up.png")
+                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/bt_finish_pop_up.png")
             Else
-                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+                sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
 
             End If
         End With

@@ -39,7 +39,8 @@ Partial Friend Class dlgStepMethod
 
     ''' <summary>
     ''' Integer properties start at -1 or 1, never 0, so a caller testing for 0 will not detect an
-    ''' unset value.
+    ''' unset value. dlgStep tells the caller where to go next: 1 for back, -1 for cancel, and 3 to
+    ''' 6 for the chosen method.
     ''' </summary>
     Friend Property dlgStep As Integer = -1
     Friend Property dlgAccountPart As Integer = 1

@@ -148,12 +148,12 @@ Friend Class dlgStepOwner
     Private Sub FormImage()
 
         ' dlgFile must be set before the form loads. Image.FromFile throws if a file is missing.
-        Me.Icon = New System.Drawing.Icon(dlgFile.MBookImagePath & "\service.ico")
+        Me.Icon = New System.Drawing.Icon(dlgFile.MBookImagePath & "/service.ico")
         ' The Tag gives the file name, e.g. "bt_previous_pop" becomes
         ' "\btn\bt_previous_pop_up.png" under MBookImagePath.
-        btPrev.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "\btn\" & btPrev.Tag & "_up.png")
-        btNext.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "\btn\" & btNext.Tag & "_up.png")
-        btCancel.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "\btn\" & btCancel.Tag & "_up.png")
+        btPrev.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & btPrev.Tag & "_up.png")
+        btNext.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & btNext.Tag & "_up.png")
+        btCancel.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & btCancel.Tag & "_up.png")
     End Sub
 
     ''' <summary>
@@ -164,7 +164,7 @@ Friend Class dlgStepOwner
     ''' <remarks></remarks>
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btNext.MouseDown, btPrev.MouseDown
         ' sender is an Object, so BackgroundImage and tag are resolved by late binding.
-        sender.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     ''' <summary>
@@ -174,7 +174,7 @@ Friend Class dlgStepOwner
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btNext.MouseUp, btPrev.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
 End Class

@@ -989,7 +989,7 @@ nextStep:
             Next
 
             Call rs.Close()
-            Call ucMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.전체키)
+            Call ucMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_ALL)
         End If
 
         If strResult.Length > 0 Then strResult = strResult.Substring(0, strResult.Length - 1)
@@ -1017,7 +1017,7 @@ nextStep:
 
         ' Update Account Key
         ucMFile.UserKeyAccount = ucMFile.UserKeyAccount + 1
-        Call ucMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.전체키)
+        Call ucMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_ALL)
         rs.AddNew()
 
         rs.Fields("aiidx").Value = ucMFile.MBookID & "_" & ucMFile.UserKeyAccount.ToString
@@ -1402,12 +1402,12 @@ nextStep:
 
         ' Tag is the image file stem. For example, btAdd with Tag "bt_insert" loads <image
         ' path>\btn\bt_insert_up.png. Pressed images use _dn.
-        btAdd.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btAdd.Tag & "_up.png")
-        btEdit.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btEdit.Tag & "_up.png")
-        btDel.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btDel.Tag & "_up.png")
-        btRefreshAll.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btRefreshAll.Tag & "_up.png")
-        btRTypeOK.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btRTypeOK.Tag & "_up.png")
-        btTermOK.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btTermOK.Tag & "_up.png")
+        btAdd.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btAdd.Tag & "_up.png")
+        btEdit.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btEdit.Tag & "_up.png")
+        btDel.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btDel.Tag & "_up.png")
+        btRefreshAll.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btRefreshAll.Tag & "_up.png")
+        btRTypeOK.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btRTypeOK.Tag & "_up.png")
+        btTermOK.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btTermOK.Tag & "_up.png")
 
         Call mdGrid.InitAccountDisplayKey(ucMFile.MBookCon, lueDispKey)
     End Sub
@@ -1419,7 +1419,7 @@ nextStep:
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRefreshAll.MouseDown, btEdit.MouseDown, btDel.MouseDown, btAdd.MouseDown
-        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     ''' <summary>
@@ -1429,7 +1429,7 @@ nextStep:
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRefreshAll.MouseUp, btEdit.MouseUp, btDel.MouseUp, btAdd.MouseUp
-        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     ''' <summary>

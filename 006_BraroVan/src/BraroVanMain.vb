@@ -294,9 +294,9 @@ Public Class BraroVanMain
     Private Sub setFormImage(ByVal strImagePath As String)
         Dim sImgPath As String
         Dim i As Integer
-        sImgPath = strImagePath & "\gnb\"
-        Me.Icon = New Icon(strImagePath & "\service.ico")
-        picLogo.Image = Image.FromFile(strImagePath & "\gnb\" & "img_logo.png")
+        sImgPath = strImagePath & "/gnb/"
+        Me.Icon = New Icon(strImagePath & "/service.ico")
+        picLogo.Image = Image.FromFile(strImagePath & "/gnb/" & "img_logo.png")
 
         '------
         'menu
@@ -490,11 +490,11 @@ Public Class BraroVanMain
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btFindTrade.MouseDown, btFileSave.MouseDown, btPrint.MouseDown, btGuide.MouseDown
         ' The sender is used late-bound, so this works only for controls with BackgroundImage and
         ' Tag properties, such as these PictureBoxes.
-        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "\gnb\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/gnb/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btFindTrade.MouseUp, btFileSave.MouseUp, btPrint.MouseUp, btGuide.MouseUp
-        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "\gnb\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/gnb/" & sender.tag & "_up.png")
     End Sub
     Private Sub btGuide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGuide.Click
         ' Opens the help address of the current page, as set in lblTitle.Tag by the sub menu

@@ -1,5 +1,4 @@
 Imports braroVanAccount
-Imports telvivo.mdItem
 
 Imports zenvoDor
 Public Class account

@@ -90,23 +90,23 @@ Public Class dlgInputData
 
     Private Sub SetFormImage()
 
-        Me.Icon = New System.Drawing.Icon(gFile.MBookImagePath & "\" & "service.ico")
+        Me.Icon = New System.Drawing.Icon(gFile.MBookImagePath & "/" & "service.ico")
         Me.Text = "닥터북"
 
-        btSave.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        btSave.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
                                                                                                  btSave.MouseDown, btClose.MouseDown
         ' sender is late-bound. The tag selects the file, e.g. "bt_save_pop" loads
         ' bt_save_pop_dn.png.
-        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
                                                                                              btSave.MouseUp, btClose.MouseUp
-        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Function DisplayData() As Boolean

@@ -9,21 +9,21 @@ Friend Class dlgIntro1
     End Sub
 
     Private Sub FormImage()
-        Me.Icon = New Icon(gFile.MBookImagePath & "\service.ico")
+        Me.Icon = New Icon(gFile.MBookImagePath & "/service.ico")
         Me.Text = "닥터북"
-        btNext.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "\pop\" & btNext.Tag & "_up.png")
-        pic1.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "\pop\pop-notice-before-starting.png")
-        pic2.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "\pop\pop-notice-first-things-todo.png")
+        btNext.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/" & btNext.Tag & "_up.png")
+        pic1.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/pop-notice-before-starting.png")
+        pic2.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/pop-notice-first-things-todo.png")
     End Sub
     ''' <summary>
     ''' Any button whose Tag names an image pair can share this; the "_up" or "_dn" suffix picks the
     ''' image, and sender is used late-bound.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btNext.MouseDown
-        sender.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "\pop\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/" & sender.tag & "_dn.png")
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btNext.MouseUp
-        sender.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "\pop\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/" & sender.tag & "_up.png")
     End Sub
     Private Sub btNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.Click
         ' The first click starts the slide and hides the button until the slide ends. A later

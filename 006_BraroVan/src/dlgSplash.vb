@@ -28,11 +28,11 @@ Public Class dlgSplash
 
     Private Sub dlgSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Me.Icon = New Icon(gFile.MBookAppPath & "\dbimages\service.ico")
+        Me.Icon = New Icon(gFile.MBookAppPath & "/dbimages/service.ico")
         ' The background file name is the form Tag plus ".png". The progress label's Tag is used
         ' as the whole file name, extension included.
-        Me.BackgroundImage = Image.FromFile(gFile.MBookAppPath & "\dbimages\pop\" & Me.Tag & ".png")
-        lblProg.Appearance.Image = Image.FromFile(gFile.MBookAppPath & "\dbimages\pop\" & lblProg.Tag)
+        Me.BackgroundImage = Image.FromFile(gFile.MBookAppPath & "/dbimages/pop/" & Me.Tag & ".png")
+        lblProg.Appearance.Image = Image.FromFile(gFile.MBookAppPath & "/dbimages/pop/" & lblProg.Tag)
     End Sub
     ''' <summary>
     ''' A left-drag anywhere on the form moves it. Capture is released, then a caption click is

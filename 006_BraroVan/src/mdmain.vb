@@ -31,7 +31,7 @@ Module mdmain
         If args.Length = 0 Then
             ' CurDir is the current working directory, which need not be the folder of this
             ' executable.
-            strStartExec = CurDir() & "\Start.exe"
+            strStartExec = CurDir() & "/Start.exe"
 
             Thread.Sleep(1000)
             Process.Start(strStartExec)

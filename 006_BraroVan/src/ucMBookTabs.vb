@@ -64,6 +64,18 @@ Public Class ucMBookTabs
         faTabList.Clear()
     End Sub
 
+    Private Function MakeUp() As Boolean
+        Dim x As Integer = 0
+        For Each k As String In faTabList.Keys.ToList()
+            Dim t As faTab = faTabList(k)
+            t.rect = New Rectangle(x, 0, t.imageUp.Width, t.imageUp.Height)
+            faTabList(k) = t
+            x += t.rect.Width + ImageInterval
+        Next
+        Me.Invalidate()
+        Return True
+    End Function
+
     Sub SetItem(ByVal strKey As String)
 
         SelectedTabName = strKey

@@ -203,7 +203,7 @@ Public Class cCertSign
         End If
         If rst.RecordCount = 0 Then
             Me.mFile.UserKeySign += 1
-            Me.mFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.CERTSIGN)
+            Me.mFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_SIGN)
             rst.AddNew()
             rst.Fields("sgnidx").Value = Me.mFile.MBookID & "_" & Me.mFile.UserKeySign.ToString
         Else

@@ -160,7 +160,7 @@ Public Class cOrgan
         End If
         If Me.OrganIDX = "" Then
             Me.mFile.UserKeyOrgan += 1
-            Me.mFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.ORGAN)
+            Me.mFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_ORGAN)
             rst.AddNew()
             rst.Fields("oiidx").Value = Me.mFile.MBookID & "_" & Me.mFile.UserKeyOrgan
 

@@ -45,23 +45,23 @@ Public Class dlgOwnerInput
     Private Sub SetFormImage()
         ' dlgAppImagePath must be set before the form loads, since these image files are read on
         ' Load.
-        Me.Icon = New Icon(dlgAppImagePath & "\service.ico")
+        Me.Icon = New Icon(dlgAppImagePath & "/service.ico")
 
         ''background
-        pnTitle.BackgroundImage = Image.FromFile(dlgAppImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = Image.FromFile(dlgAppImagePath & "/title/" & pnTitle.Tag)
 
         '' button
-        btSave.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & btClose.Tag & "_up.png")
+        btSave.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & btClose.Tag & "_up.png")
 
     End Sub
 
     Private Sub bt_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgAppImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
     Private Sub btClose_Click(sender As Object, e As System.EventArgs) Handles btClose.Click
         dlgIsCancel = True

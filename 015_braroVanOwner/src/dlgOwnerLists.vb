@@ -92,27 +92,27 @@ Public Class dlgOwnerLists
     End Sub
 
     Private Sub SetFormImage()
-        Me.Icon = New System.Drawing.Icon(Me.dlgFile.MBookImagePath & "\service.ico")
+        Me.Icon = New System.Drawing.Icon(Me.dlgFile.MBookImagePath & "/service.ico")
 
         ' The title Tag already holds the whole file name. Button tags get "_up.png" or "_dn.png"
         ' added.
-        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/title/" & pnTitle.Tag)
 
-        btPrev.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & btPrev.Tag & "_up.png")
-        btNext.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & btNext.Tag & "_up.png")
-        btCancel.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & btCancel.Tag & "_up.png")
-        btClose.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        btPrev.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & btPrev.Tag & "_up.png")
+        btNext.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & btNext.Tag & "_up.png")
+        btCancel.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & btCancel.Tag & "_up.png")
+        btClose.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
 
-        btGuide.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & btGuide.Tag & "_up.png")
+        btGuide.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & btGuide.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btPrev.MouseDown, btNext.MouseDown, btCancel.MouseDown, btClose.MouseDown, btGuide.MouseDown
         ' Late-bound: each handled control's Tag must match a "_dn.png"/"_up.png" pair under btn.
-        sender.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btPrev.MouseUp, btNext.MouseUp, btCancel.MouseUp, btClose.MouseUp, btGuide.MouseUp
-        sender.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub btGuide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGuide.Click

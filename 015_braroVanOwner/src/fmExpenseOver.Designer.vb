@@ -32,4 +32,12 @@ Partial Class fmExpenseOver
     Friend WithEvents btnClose As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents rgSmallBizChange As DevExpress.XtraEditors.RadioGroup
     Friend WithEvents rgSmallBizEmployeeYN As DevExpress.XtraEditors.RadioGroup
+
+    ' Only the close button is used by the code.
+    Private Sub InitializeComponent()
+        Me.btnClose = New DevExpress.XtraEditors.SimpleButton
+        Me.btnClose.Text = "닫기"
+        Me.btnClose.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.Controls.Add(Me.btnClose)
+    End Sub
 End Class

@@ -199,7 +199,7 @@ Public Partial Class ucOwner
             ' The owner key counter is raised first and then saved by UpdateUserKeyData.
             .UserKeyOwner += 1
         End With
-        ucMFile.UpdateUserKeyData(enumKEYUPDATETYPE.ktOWNER)
+        ucMFile.UpdateUserKeyData(enumKEYUPDATETYPE.enum_KEY_OWNER)
 
         ' move to last added row
         gvLists.UpdateCurrentRow()
@@ -259,18 +259,18 @@ Public Partial Class ucOwner
         ' The button Tag names the image file. For example, tag "bt_insert" loads
         ' "\btn\bt_insert_up.png" under MBookImagePath, and the mouse handlers swap it to "_dn"
         ' and back.
-        btAdd.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btAdd.Tag & "_up.png")
-        btAdd2.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btAdd2.Tag & "_up.png")
-        btEdit.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btEdit.Tag & "_up.png")
-        btDel.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btDel.Tag & "_up.png")
+        btAdd.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btAdd.Tag & "_up.png")
+        btAdd2.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btAdd2.Tag & "_up.png")
+        btEdit.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btEdit.Tag & "_up.png")
+        btDel.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btDel.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btAdd2.MouseDown, btEdit.MouseDown, btDel.MouseDown
-        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btAdd2.MouseUp, btEdit.MouseUp, btDel.MouseUp
-        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Function DisplayData() As Boolean
