@@ -1,13 +1,19 @@
 #!/usr/bin/env bash
-# Builds the solution and runs the tests under Mono and Xvfb; prints "N passed, N failed".
+# Builds the solution and runs the tests under Mono and Xvfb, with the web server stand-in on port
+# $PORT (a fresh members file); prints "N passed, N failed".
 set -u
 cd "$(dirname "$0")/.."
-dotnet build BraroVan.sln -nologo -v q 2>&1 | grep -E "error|Warn.*[1-9] |Error\(s\)" | grep -v "^ *0 Error" ; [ ${PIPESTATUS[0]} -eq 0 ] || exit 1
-export MONO_IOMAP=all
+dotnet build BraroVan.sln -nologo -v q 2>&1 | grep -E " error |Error\(s\)" | grep -v "^ *0 Error" ; [ ${PIPESTATUS[0]} -eq 0 ] || exit 1
+port=${PORT:-8098}
+export MONO_IOMAP=all LANG=ko_KR.UTF-8 PATH="$PWD/stubs/bin:$PATH" http_proxy=http://127.0.0.1:$port no_proxy=
+export WEBSERVER_MEMBERS=$(mktemp) HOSTPROGS_LOG=$(mktemp)
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
 cd bin
+mono WebServer.exe "$port" >/tmp/webserver-test.log 2>&1 & srv=$!
+sleep 1
 xvfb-run -a mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none -noshadow "$@"
 rc=$?
+kill $srv
 python3 - <<'PY'
 import xml.etree.ElementTree as E
 a=E.parse('../TestResults.xml').getroot().find('assembly')
