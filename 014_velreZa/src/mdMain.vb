@@ -1,8 +1,8 @@
 Module mdMain
     ''' <summary>
-    ''' End stops the process at once. Args is ignored.
+    ''' Environment.Exit stops the process at once. Args is ignored.
     ''' </summary>
     Public Sub Main(ByVal Args() As String)
-        End
+        Environment.Exit(0)
     End Sub
 End Module

@@ -70,8 +70,8 @@ Partial Public Class Navigater : Implements IDisposable
                 If RetErrorCode > 0 Then OnErrorHandle(RetErrorCode, "", "")
             Case Is = "return" : objRetValue = tagReturn(pNode)
             Case Is = "reversedatarow" : objRetValue = tagReverseDataRow(pNode)
-            Case Is = "reversetradelists" : objRetValue = ReverseLists(ScrapLst.ApproveLists)
-            Case Is = "reverseapprovelists" : objRetValue = ReverseLists(ScrapLst.TradeLists)
+            Case Is = "reversetradelists" : objRetValue = ReverseLists(ScrapLst.TradeLists)
+            Case Is = "reverseapprovelists" : objRetValue = ReverseLists(ScrapLst.ApproveLists)
             Case Is = "seterror" : objRetValue = tagSetError(pNode)
             Case Is = "setstring" : objRetValue = tagSetString(pNode)
             Case Is = "setxgateaddr"
@@ -222,9 +222,9 @@ Partial Public Class Navigater : Implements IDisposable
         ' SignDecrypt instead, and m_ConInfo keeps whatever charset an earlier navigation set.
         If isEncrypt = False Then
             Select Case strEncType
-                Case Is = "utf-8" : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.EncTypeUTF8
-                Case Is = "euc-kr" : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.EncTypeEUCKR
-                Case Else : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.EncTypeNothing
+                Case Is = "utf-8" : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.UTF_8
+                Case Is = "euc-kr" : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.EucKR
+                Case Else : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.NoEnc
             End Select
         End If
         With m_Connect

@@ -5,7 +5,6 @@ Imports TalbeRix
 
 Partial Public Class Navigater : Implements System.IDisposable
 
-    Public Property ScrapLst As velraTra.ScrapSheet
 
     ''' <summary>
     ''' Evaluates one script call written as "name(arg,arg,...)". The name is the text before the
@@ -507,7 +506,7 @@ ExtractScript_End:
         ScrapLst.OnErrorNumber = 0
         ScrapLst.OnStatusMessage = ""
         ScrapLst.RefreshDate = Format(Now(), "yyyy-MM-dd HH:mm:ss")
-        ScrapLst.RefreshStatus = enmStatus.Completed
+        ScrapLst.RefreshStatus = enmStatus.enm_End
         RaiseEvent OnJobCompleted(ScrapLst.AccountIDX)
 
     End Sub
@@ -521,7 +520,7 @@ ExtractScript_End:
         ScrapLst.OnErrorNumber = iErrNum
         ScrapLst.OnStatusMessage = IIf(strMsg = "", SetErrorMessage(iErrNum), strMsg).ToString()
         ScrapLst.IsSuccess = False
-        ScrapLst.RefreshStatus = enmStatus.Failure
+        ScrapLst.RefreshStatus = enmStatus.enm_Error
         ' Clearing first keeps an earlier Err state from mixing with the error raised next.
         Err.Clear()
         ' Err.Raise throws, so a nonzero code reaches the caller as an exception carrying the

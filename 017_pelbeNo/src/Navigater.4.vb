@@ -5,7 +5,7 @@ Imports TalbeRix.Win32API
 Imports TalbeRix.mdCommon
 Imports velraTra
 Imports tordaBex
-Imports nseSignALogin
+Imports norvevoSignALogin
 
 Partial Public Class Navigater 
     Implements IDisposable 
@@ -388,7 +388,7 @@ Partial Public Class Navigater
             nSignALogin = Nothing
         End If
 
-        nSignALogin = New nseSignALogin.cnSingALogin
+        nSignALogin = New norvevoSignALogin.cnSingALogin
         ' The whole winstructure element, tag included, is passed, not just its children.
         nSignALogin.CertWinString = xNode.OuterXml   '전체 OuterXml nodeName 까지
         nSignALogin.CertName = ScrapLst.CertName

@@ -1,6 +1,6 @@
 Imports TalbeRix
 Imports velraTra
-Imports nseSignALogin
+Imports norvevoSignALogin
 Imports tordaBex
 
 Imports System.Xml

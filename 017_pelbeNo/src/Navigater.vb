@@ -170,13 +170,13 @@ Partial Public Class Navigater
                 mValue = ReadNodeTypedValue(xNode, "navigate_type")
                 Select Case LCase(mValue)
                     Case "http"
-                        m_NavigateType = pelbeZo.enmConnectType.WEB_HTTP
+                        m_NavigateType = pelbeZo.enmConnectType.HTTP
                     Case "wininet"
-                        m_NavigateType = pelbeZo.enmConnectType.WEB_WININET
+                        m_NavigateType = pelbeZo.enmConnectType.WININET
                     Case "xml"
-                        m_NavigateType = pelbeZo.enmConnectType.XMLHTTP
+                        m_NavigateType = pelbeZo.enmConnectType.XML
                     Case Else
-                        m_NavigateType = pelbeZo.enmConnectType.XMLHTTP
+                        m_NavigateType = pelbeZo.enmConnectType.XML
                 End Select
 
                 '----------------------------------------------------
@@ -194,11 +194,11 @@ Partial Public Class Navigater
                 '----------------------------------------------------
                 ' LOAD XML DOC IS DYNAMIC PAGE
                 '----------------------------------------------------
-                m_NavigateType = pelbeZo.enmConnectType.XMLHTTP
+                m_NavigateType = pelbeZo.enmConnectType.XML
                 ScrapLst.IsDynamic = False
             End If
         Catch ex As Exception
-            m_NavigateType = pelbeZo.enmConnectType.XMLHTTP
+            m_NavigateType = pelbeZo.enmConnectType.XML
             ScrapLst.IsDynamic = False
         End Try
         ' Always returns True; problems here only fall back to defaults.

@@ -74,7 +74,7 @@ Module mdPar
     ''' </summary>
     Public Function ReadParserValue(ByRef pPar As cTxtParser, ByRef pCvt As cConvertString, _
                                 ByRef strText As String, ByVal strFName As String, _
-                                ByRef vParam) As Object
+                                ByRef vParam As Object) As Object
         pPar.Source = strText
         Select Case LCase(strFName)
             Case "base64decode"
