@@ -246,8 +246,8 @@ Module mdAccount
         strSQL = "SELECT owidx,owname,owsid,IIF(owtype=1,'개인','사업자') AS [ownertype] FROM ownerinfo ORDER BY oiname "
 
         If (mdDB.OpenReadOnlyRecord(con, rs, strSQL) = True) Then
-            ' The OleDbDataAdapter overload fills the DataTable from the ADODB recordset.
-            iFillCount = da.Fill(dt, rs)
+            ' The DataTable is filled from the ADODB recordset.
+            iFillCount = ADODB.Fill(dt, rs)
             lue.DataSource = dt
 
             ' PopulateColumns builds the lookup columns from dt, so it has to run after DataSource
@@ -279,7 +279,7 @@ Module mdAccount
         ' Owners are filtered by uid and sorted by owtype first, then by name.
         strSQL = "SELECT owidx,owname,owsid,IIF(owtype=1,'개인','사업자') AS [ownertype],owtype FROM ownerinfo WHERE uid='" & Replace(strDecryptID, "'", "''") & "' ORDER BY owtype,owname"
         If (mdDB.OpenReadOnlyRecord(con, rs, strSQL) = True) Then
-            iFillCount = da.Fill(dt, rs)
+            iFillCount = ADODB.Fill(dt, rs)
             ' owsid is decrypted in the table before binding, so the lookup shows plain values.
             ' strDecryptID serves as both the uid filter and the key.
             FieldDecrypt(dt, strDecryptID, "owsid")

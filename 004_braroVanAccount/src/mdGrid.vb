@@ -200,7 +200,7 @@ Module mdGrid
         Dim iCnt As Integer = -1
 
         If OpenReadOnlyRecord(con, rs, strQuery) Then
-            iCnt = da.Fill(dTable, rs)
+            iCnt = ADODB.Fill(dTable, rs)
             rs.Close()
         End If
 

@@ -335,7 +335,7 @@ Module mdGrid
         ' Returns 0 when the recordset cannot be opened. Fill adds to rows already in dTable, so
         ' pass an empty table for a fresh load.
         If OpenReadOnlyRecord(con, rs, strQuery) Then
-            i = adp.Fill(dTable, rs)
+            i = ADODB.Fill(dTable, rs)
             rs.Close()
         End If
         rs = Nothing

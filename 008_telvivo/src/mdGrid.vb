@@ -200,10 +200,9 @@ Module mdGrid
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter
         Dim rst As New Recordset
         Dim iCount As Integer = 0
-        ' Fill reads the ADO Recordset through the OleDbDataAdapter overload that takes an
-        ' object. Rows are appended to dTable, and 0 is returned when the query does not open.
+        ' Fill reads the ADO Recordset. Rows are appended to dTable, and 0 is returned when the query does not open.
         If mdDB.OpenReadOnlyRecord(con, rst, strQuery) = True Then
-            iCount = adapter.Fill(dTable, rst)
+            iCount = ADODB.Fill(dTable, rst)
             rst.Close()
         End If
         rst = Nothing
@@ -213,7 +212,7 @@ Module mdGrid
     Friend Function GridDataBound(ByRef rst As Recordset, ByRef dTable As DataTable) As Integer
         Dim adapter As New System.Data.OleDb.OleDbDataAdapter
         Dim iCount As Integer = 0
-        iCount = adapter.Fill(dTable, rst)
+        iCount = ADODB.Fill(dTable, rst)
         ' The caller's recordset is closed here and cannot be read again.
         rst.Close()
         Return iCount
@@ -319,7 +318,7 @@ Module mdGrid
         ' Captions are set by position, so qr_accountdisplaygroup must return at least two
         ' columns, including dispkey and typename.
         If mdDB.OpenCommandRecord(con, rst, "qr_accountdisplaygroup") Then
-            fillCount = dA.Fill(dT, rst)
+            fillCount = ADODB.Fill(dT, rst)
             lue.DataSource = dT
             lue.PopulateColumns()
             lue.Columns(0).Caption = "계정구분"

@@ -49,7 +49,7 @@ Module mdGrid
         Dim iRet As Integer = 0
 
         If OpenReadOnlyRecord(con, rsPers, strQuery) Then
-            iRet = adapter.Fill(dTable, rsPers)
+            iRet = ADODB.Fill(dTable, rsPers)
             rsPers.Close()
         End If
         rsPers = Nothing
@@ -97,7 +97,7 @@ Module mdGrid
 
         strQ = "SELECT owneridx,ownername,ownersid,IIF(ownertype=1,'개인','사업자') AS [ownertype] FROM ownerinfo ORDER BY ownertype,ownername "
         If OpenReadOnlyRecord(con, rsPers, strQ) Then
-            iRet = adapter.Fill(tblOwner, rsPers)
+            iRet = ADODB.Fill(tblOwner, rsPers)
 
             lue.DataSource = tblOwner
             lue.PopulateColumns()

@@ -120,7 +120,7 @@ Module mdGrid
     Dim lRet As Long = -1
 
     If OpenCommandProc(con, rs, "qr_accountdisplaygroup") = True Then
-      lRet = adap.Fill(tbl, rs)
+      lRet = ADODB.Fill(tbl, rs)
       lue.DataSource = tbl
       lue.PopulateColumns()
       ' Captions are set by position, so the procedure must return dispkey and typename as its
@@ -482,7 +482,7 @@ errorroutine:
     If OpenReadOnlyRecord(con, rs, strQuery) = True Then
       ' Fill appends to rows already in dTable. The result is the number of rows added, or -1 when
       ' the recordset did not open.
-      rtn = adapt.Fill(dTable, rs)
+      rtn = ADODB.Fill(dTable, rs)
       rs.Close()
     End If
     rs = Nothing
@@ -502,7 +502,7 @@ errorroutine:
       ' The result is False only when an exception is thrown. A procedure that does not open still
       ' returns True and leaves tbl unchanged.
       If OpenParamProc(con, rs, procName, prms) Then
-        rtn = adapt.Fill(tbl, rs)
+        rtn = ADODB.Fill(tbl, rs)
         rs.Close()
       End If
     Catch ex As Exception
@@ -528,7 +528,7 @@ errorroutine:
     Try
       ' As in GridBoundParamProc, the result is False only on an exception.
       If OpenParamQuery(con, rs, strQ, prms) Then
-        rtn = adapt.Fill(tbl, rs)
+        rtn = ADODB.Fill(tbl, rs)
         rs.Close()
       End If
     Catch ex As Exception

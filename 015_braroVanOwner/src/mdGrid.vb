@@ -59,7 +59,7 @@ Module mdGrid
         nRet = 0
 
         If (OpenReadOnlyRecord(con, rsBook, strQuery)) = True Then
-            nRet = adpBook.Fill(dTable, rsBook)
+            nRet = ADODB.Fill(dTable, rsBook)
             rsBook.Close()
         End If
 

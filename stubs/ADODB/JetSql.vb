@@ -135,7 +135,7 @@ Friend Module JetSql
 
     Private ReadOnly Tok As New Regex("\s+|'(?:[^']|'')*'|""(?:[^""]|"""")*""|\[[^\]]*\]|#[^#]*#|\d+(?:\.\d+)?|[\w@$]+|<>|<=|>=|\|\||.", RegexOptions.Singleline)
 
-    ''' <summary>Jet SQL as the code sends it, made into SQLite SQL.</summary>
+    ''' <summary>Jet SQL as the code sends it, made into SQLite SQL (SUM gives Double as in Jet).</summary>
     Friend Function Translate(c As Connection, jet As String) As String
         Dim t As List(Of String) = Tok.Matches(jet).Cast(Of Match)().Select(Function(m) m.Value).ToList()
         Dim nx = Function(k As Integer) As Integer
@@ -170,6 +170,16 @@ Friend Module JetSql
             ElseIf Renames.ContainsKey(s) AndAlso at(nx(k)) = "(" Then
                 t(k) = Renames(s)
             End If
+        Next
+        For k = t.Count - 1 To 0 Step -1
+            If Not (t(k).Equals("SUM", StringComparison.OrdinalIgnoreCase) AndAlso at(nx(k)) = "(") Then Continue For
+            Dim e = nx(k), d = 0
+            Do
+                If t(e) = "(" Then d += 1
+                If t(e) = ")" Then d -= 1
+                e += 1
+            Loop Until d = 0 OrElse e >= t.Count
+            t.Insert(e, ")") : t.Insert(e, "*1.0") : t.Insert(k, "(")
         Next
         ReuseAliases(c, t)
         Dim sql = String.Concat(t).Trim().TrimEnd(";"c)

@@ -233,3 +233,7 @@ Public Module RecordsetFill
         Return n
     End Function
 End Module
+
+Public Class RecordsetClass
+    Inherits Recordset
+End Class
