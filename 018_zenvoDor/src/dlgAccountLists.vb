@@ -889,7 +889,7 @@ Partial Public Class dlgAccountLists
 
             .RefreshType1 = vals(0)                 ' 장부대분류
             .BalancePosition = 1                    ' 잔액 출력 위치 : 최상단
-            .RefreshStatus = ScrapSheet.enmStatus.Waiting           ' 상태
+            .RefreshStatus = ScrapSheet.enmStatus.enm_Ready           ' 상태
             .Account6 = 0                           ' [SS_sheets] - 잔액/보관금액
             .Account5 = vals(3)                     ' [SS_sheets] - 계좌/카드번호           
             .AccountIDX = 0                         ' [SS_sheets] - 계좌색인
@@ -936,7 +936,7 @@ Partial Public Class dlgAccountLists
         End With
 
         dummySheets = New ScrapSheets
-        dummySheets.Add(AccountInfo, AccountInfo.AccountIDX)
+        dummySheets.Add(AccountInfo, CInt(AccountInfo.AccountIDX))
 
         Return dummySheets
 

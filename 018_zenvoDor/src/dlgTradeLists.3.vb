@@ -26,7 +26,7 @@ Partial Public Class dlgTradeLists
                 ' Position in the dictionary enumeration. Lookups rebuild the key as RINFOKEY plus
                 ' an index.
                 pRow("infoidx") = ii
-                pRow("isrefresh") = IIf(Not pItem.riWorkList.RefreshStatus = enmRefreshStatus.ecProceeds, 1, -1)
+                pRow("isrefresh") = IIf(Not pItem.riWorkList.RefreshStatus = ScrapSheet.enmStatus.enm_Working, 1, -1)
                 pRow("accounttype") = pItem.riAccountTypeName
                 pRow("accountpart") = pItem.riAccountPartName
                 pRow("organname") = pItem.riWorkList.Account5
@@ -61,14 +61,14 @@ Partial Public Class dlgTradeLists
 
         Dim rInfo As REFRESHINFO = dlgRWorkLists.Item(sKey)
         pWorkList = rInfo.riWorkList
-        If pWorkList.RefreshStatus = enmRefreshStatus.ecError Or pWorkList.RefreshStatus = enmRefreshStatus.ecProceeds Then
+        If pWorkList.RefreshStatus = ScrapSheet.enmStatus.enm_Error Or pWorkList.RefreshStatus = ScrapSheet.enmStatus.enm_Working Then
             ' Inside this branch, only a negative RefreshStatus value shows the error and aborts.
             ' A non-negative status falls through and the fetched rows are still displayed.
             If 0 > pWorkList.RefreshStatus Then
                 Display_Error(pWorkList)
                 Return False
             End If
-        ElseIf pWorkList.RefreshStatus = enmRefreshStatus.ecSuccess And Not pWorkList.IsSuccess Then
+        ElseIf pWorkList.RefreshStatus = ScrapSheet.enmStatus.enm_End And Not pWorkList.IsSuccess Then
             Display_Error(pWorkList)
             Return False
         End If
@@ -357,15 +357,15 @@ Partial Public Class dlgTradeLists
                 ' and ListViewUpdate marks successes 0 and failures 1, so a refresh re-runs idle
                 ' and failed accounts only.
                 If pRow("isrefresh") = 1 Then
-                    If pList.RefreshStatus = enmRefreshStatus.ecSuccess Then
+                    If pList.RefreshStatus = ScrapSheet.enmStatus.enm_End Then
                         ' Temp trades are cleared only for sheets whose last refresh succeeded.
                         ' Every queued sheet then loses its scraped data and goes back to idle, so
                         ' it starts from nothing.
                         ClearTradeTemp(pList.AccountIDX)
                     End If
                     pList.ScrapDataStore.Clear()
-                    pList.RefreshStatus = enmRefreshStatus.ecIdle
-                    pResult.Add(pList, pList.AccountIDX)
+                    pList.RefreshStatus = ScrapSheet.enmStatus.enm_Ready
+                    pResult.Add(pList, CInt(pList.AccountIDX))
                 End If
             Next
         End With

@@ -194,7 +194,7 @@ Partial Public Class dlgTradeLists
                     Case BALANCEPOS.NONE : Continue For
                     ' An empty trade key matches no row, so UpdateBalanceMoney always adds a new
                     ' entry dated today.
-                    Case BALANCEPOS.TOP : strTradeIDX = "" : bIsTopTrade = False
+                    Case BALANCEPOS.TODAY : strTradeIDX = "" : bIsTopTrade = False
                     ' Otherwise the account's existing balance entry is reused. If none is found,
                     ' the new entry is dated back five years.
                     Case Else : strTradeIDX = GetFirstBalanceTradeIDX(dlgMFile.MBookCon, wkList.AccountIDX, True) : bIsTopTrade = True
@@ -254,10 +254,10 @@ Partial Public Class dlgTradeLists
 
             ' The key counter is raised and saved before AddNew, so the new tiidx and tiorder come
             ' from an unused value.
-            dlgMFile.UserKeyTrade += 1 : dlgMFile.UpdateUserKeyData(cMBFile.enumKEYUPDATETYPE.TRADE)
+            dlgMFile.UserKeyTrade += 1 : dlgMFile.UpdateUserKeyData(cMBFile.enumKEYUPDATETYPE.enum_KEY_TRADE)
             rsTrade.AddNew()
             ' The key is zero-padded to 15 digits; key 42 gives "000000000000042".
-            rsTrade.Fields("tiidx").Value = dlgMFile.MBookID & "_" & Right("000000000000000" & dlgMFile.UserKeyTrade.ToString, 15)
+            rsTrade.Fields("tiidx").Value = dlgMFile.MBookID & "_" & Strings.Right("000000000000000" & dlgMFile.UserKeyTrade.ToString, 15)
             rsTrade.Fields("aiidx").Value = dlgMFile.MBookID & "_" & wkList.AccountIDX.ToString
             rsTrade.Fields("tiorder").Value = dlgMFile.UserKeyTrade
 

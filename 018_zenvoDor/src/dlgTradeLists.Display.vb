@@ -3,18 +3,14 @@ Imports sylaVio.cMBFile
 Partial Public Class dlgTradeLists
 	Inherits System.Windows.Forms.Form
 
-	Public Property dlgMFile() As sylaVio.cMBFile
-	
 	Private Function MakeSelectClause(ByVal strServiceName As String, ByVal iAccountType As Integer, ByVal iAccountPart As Integer) As String
 		
 		Dim strClause As String = ""
 		
 		Select Case iAccountType
 			
-			' Bank accounts get an empty clause. So do card parts outside 1 to 12.
-			Case enumACCOUNTTYPE.ENUM_BANK
-				
-			Case enumACCOUNTTYPE.ENUM_CREDITCARD
+			' Medicare parts outside 1 to 12 get an empty clause.
+			Case enmAccountType.ecMedicare
 				
 				Select Case iAccountPart
 					' 출금 (나가는돈)
@@ -61,13 +57,13 @@ Partial Public Class dlgTradeLists
 
 				End Select
 
-			Case enumACCOUNTTYPE.ENUM_MONEY
+			Case enmAccountType.ecCard
 				strClause = "tiidx,tiisnew AS ischeck,tidate,titime,tiorder,tiremark,tibiznumber,ticardnumber,timemo,tirmoney,titaxmoney,titotalmoney"
 
-			Case enumACCOUNTTYPE.ENUM_CASH
+			Case enmAccountType.ecCash
 				strClause = "tiidx,tiisnew AS ischeck,tidate,titime,tiorder,timemo,tiremark,tilmoney,tirmoney"
 
-			Case enumACCOUNTTYPE.ENUM_SECURITIES
+			Case enmAccountType.ecSecurities
 				strClause = "tiidx,tiisnew AS ischeck,tidate,titime,tiorder,timemo,tiremark,tilmoney,tirmoney"
 
 			Case Else
@@ -155,7 +151,7 @@ Partial Public Class dlgTradeLists
 		Loop
 		
 		' The advanced counter must be saved, or later keys would reuse these numbers.
-		dlgMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.ENUM_TRADE)
+		dlgMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_TRADE)
 		rs.Close()
 		
 		Return True
@@ -421,7 +417,7 @@ Partial Public Class dlgTradeLists
 		Next
 		
 		' 거래ID 키 값 갱신
-		dlgMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.ENUM_TRADE)
+		dlgMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_TRADE)
 		
 		rsz.Close()
 		rsz = Nothing

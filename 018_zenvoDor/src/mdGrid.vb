@@ -109,7 +109,7 @@ Module mdGrid
         Dim i As Integer = 0
 
         If OpenReadOnlyRecord(con, rec, strQuery) = True Then
-            i = oAdapt.Fill(dTable, rec)
+            i = ADODB.Fill(dTable, rec)
             rec.Close()
         End If
         rec = Nothing
