@@ -11,7 +11,8 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 cd bin
 mono WebServer.exe "$port" >/tmp/webserver-test.log 2>&1 & srv=$!
 sleep 1
-xvfb-run -a mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none -noshadow "$@"
+rm -f ../TestResults.xml
+timeout ${TEST_TIMEOUT:-1500} xvfb-run -a mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none -noshadow "$@"
 rc=$?
 kill $srv
 python3 - <<'PY'

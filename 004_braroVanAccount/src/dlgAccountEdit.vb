@@ -111,11 +111,11 @@ Public Class dlgAccountEdit
 
         If Not InvalidData() Then Exit Sub
         If SaveData() = False Then Exit Sub
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -32,10 +32,10 @@ Public Class dlgSetAccount
     End Sub
 
     Private Sub btClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' txtFocus sits off-screen and takes focus away from the grid; Hide keeps the form alive
+        ' txtFocus sits off-screen and takes focus away from the grid; Close leaves the modal form undisposed
         ' so the caller can read dlgIsDataChanged.
         txtFocus.Focus()
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub gvLists_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvLists.Click

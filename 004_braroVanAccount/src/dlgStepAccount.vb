@@ -71,14 +71,14 @@ Friend Class dlgStepAccount
 
         Call GetFormData()
 
-        ' Hide rather than Close, so the caller can still read the chosen type and name
-        ' afterwards.
-        Me.Hide()
+        ' A closed modal dialog is not disposed, so the caller can still read the chosen type and
+        ' name afterwards.
+        Me.Close()
     End Sub
     Private Sub btCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btCancel.Click
         Me.dlgStep = -1
 
-        Me.Hide()
+        Me.Close()
     End Sub
 
 #End Region

@@ -116,9 +116,9 @@ Partial Friend Class dlgStepMethod
 
     Private Sub btPrev_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btPrev.Click
         dlgStep = 1
-        ' Hide keeps the form and its properties alive, so the caller can read them or show the
+        ' Closing a modal dialog keeps the form and its properties alive, so the caller can read them or show the
         ' dialog again.
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.Click
@@ -129,11 +129,11 @@ Partial Friend Class dlgStepMethod
         ' step 5. Previous sets step 1 and Cancel sets -1.
         dlgStep = rgMethod.EditValue + 3
         getFormData()
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
         dlgStep = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub rgMethod_EditValueChanging(sender As System.Object, e As DevExpress.XtraEditors.Controls.ChangingEventArgs) Handles rgMethod.EditValueChanging

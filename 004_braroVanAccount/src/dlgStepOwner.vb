@@ -95,8 +95,8 @@ Friend Class dlgStepOwner
     Private Sub btPrev_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btPrev.Click
         '폼 종료상태를 이전으로 설정합니다.
         dlgStep = 0
-        '현재폼을 숨깁니다.
-        Me.Hide()
+        '현재폼을 닫습니다.
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -124,8 +124,8 @@ Friend Class dlgStepOwner
 
         '폼 종료상태를 다음으로 설정합니다.
         dlgStep = 2
-        '현재폼을 숨깁니다.
-        Me.Hide()
+        '현재폼을 닫습니다.
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -137,8 +137,8 @@ Friend Class dlgStepOwner
     Private Sub btCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btCancel.Click
         '폼 종료상태를 취소로 설정합니다.
         dlgStep = -1
-        '현재폼을 숨깁니다.
-        Me.Hide()
+        '현재폼을 닫습니다.
+        Me.Close()
     End Sub
 
     ''' <summary>

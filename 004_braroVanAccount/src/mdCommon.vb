@@ -40,7 +40,7 @@ Module mdCommon
 
         ' Both functions set the same SeedKey and pass strID through GetSeedKeyID, so data must be
         ' decrypted with the same strID used to encrypt it.
-        objSEED.SeedKey = "<SEED_KEY>"
+        objSEED.SeedKey = "SEED_KEY_PLACEHOLDER"
         strEnData = objSEED.SetEncryptData(objSEED.GetSeedKeyID(strID), strData)
         objSEED = Nothing
 
@@ -51,7 +51,7 @@ Module mdCommon
         Dim objSEED As New CmpSeed
         Dim strDeData As String = ""
 
-        objSEED.SeedKey = "<SEED_KEY>"
+        objSEED.SeedKey = "SEED_KEY_PLACEHOLDER"
         strDeData = objSEED.GetDeCryptData(objSEED.GetSeedKeyID(strID), strData)
         objSEED = Nothing
 

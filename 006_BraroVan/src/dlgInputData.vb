@@ -78,14 +78,14 @@ Public Class dlgInputData
         End If
 
         dlgStep = 1
-        ' Hide, not Close, ends ShowDialog but keeps the form so the caller can still read dlgStep
+        ' Close ends ShowDialog but leaves the modal form undisposed, so the caller can still read dlgStep
         ' and dlgList.
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
         dlgStep = 0
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub SetFormImage()

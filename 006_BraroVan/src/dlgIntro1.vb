@@ -27,13 +27,13 @@ Friend Class dlgIntro1
     End Sub
     Private Sub btNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.Click
         ' The first click starts the slide and hides the button until the slide ends. A later
-        ' click only hides the form; it does not close it.
+        ' click closes the form.
         If m_Step = 0 Then
             m_Step = 1
             btNext.Visible = False
             tmrSlide.Enabled = True
         Else
-            Me.Hide()
+            Me.Close()
         End If
     End Sub
 

@@ -15,7 +15,6 @@ Module mdMDI
                 pFrm.MdiParent = pMDI
                 pFrm.Show()
                 pFrm.WindowState = FormWindowState.Maximized
-                pFrm.Dock = DockStyle.Fill
                 Return True
             Else
                 Return False

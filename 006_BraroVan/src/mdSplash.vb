@@ -29,6 +29,8 @@ Module mdSplash
         newThread = New System.Threading.Thread(New System.Threading.ThreadStart(AddressOf ShowSpForm))
         newThread.SetApartmentState(Threading.ApartmentState.STA)
         newThread.Start()
+        ' CloseSplash can only reach the form through Invoke once the splash thread has made its handle.
+        Do Until frmSp.IsHandleCreated : System.Threading.Thread.Sleep(10) : Loop
         Return True
     End Function
 
@@ -40,6 +42,8 @@ Module mdSplash
             Return CType(frmSp.Invoke(d), Boolean)
         Else
             frmSp.Close()
+            ' Under Mono the splash loop does not end by itself while the main thread runs a dialog.
+            Application.ExitThread()
             frmSp = Nothing
             Return False
         End If

@@ -162,9 +162,8 @@ Public Class dlgBatchEdit
 
         dlgIsDataSaved = DataSave()
 
-        ' Hide keeps the form alive, so the caller can still read dlgIsDataSaved and the edited
-        ' rows.
-        Me.Hide()
+        ' Closing a modal dialog does not dispose it, so the caller can still read dlgIsDataSaved.
+        Me.Close()
 
     End Sub
     Private Sub btClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btClose.Click
@@ -173,7 +172,7 @@ Public Class dlgBatchEdit
         '-------------------------------
 
         dlgIsDataSaved = False
-        Me.Hide()
+        Me.Close()
 
     End Sub
     Private Function InValidData() As Boolean
@@ -332,19 +331,19 @@ Public Class dlgBatchEdit
         Me.Text = "닥터북"
 
         '타이틀 및 버튼 이미지
-        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
-        btSave.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
+        btSave.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
     End Sub
     ''' <summary>
     ''' Tag holds the base image name. The _dn and _up suffixes choose the pressed and released
     ''' images.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
-        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
-        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
     Private Function InitItems() As Boolean
         '-----------------------------------------

@@ -114,8 +114,8 @@ Partial Public Class dlgCommImput
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' Hide keeps the form instance and its properties for the caller.
-        Me.Hide()
+        ' Closing a modal dialog keeps the instance and its properties for the caller.
+        Me.Close()
 
     End Sub
 
@@ -126,7 +126,7 @@ Partial Public Class dlgCommImput
         ' Only a result of 0 closes the dialog. A result of 1 or any other value leaves it open
         ' for correction.
         select case SaveData()
-            case 0 : Me.Hide()
+            case 0 : Me.Close()
             case 1
         End Select
     End Sub

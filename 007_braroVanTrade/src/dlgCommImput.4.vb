@@ -51,13 +51,13 @@ Partial Public Class dlgCommImput
     End Function
 
     Private Sub SetFormImage()
-        Me.Icon = New Icon(dlgMFile.MBookImagePath & "\service.ico")
+        Me.Icon = New Icon(dlgMFile.MBookImagePath & "/service.ico")
         Me.Text = "닥터북"
         ' Button image files are named from each button's Tag plus "_up.png" or "_dn.png". Every
         ' Tag must match files in the btn folder.
-        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
-        btAddFile.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btAddFile.Tag & "_up.png")
+        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
+        btAddFile.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btAddFile.Tag & "_up.png")
     End Sub
 
     ''' <summary>
@@ -65,10 +65,10 @@ Partial Public Class dlgCommImput
     ''' sender is late-bound, so any handled control needs a BackgroundImage and a Tag.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAddFile.MouseDown, btSave.MouseDown, btClose.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAddFile.MouseUp, btSave.MouseUp, btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 End Class

@@ -234,7 +234,7 @@ Module mdCommon
         Dim oSeed As New MyTaxBookTelmevik.CmpSeed
         Dim strEncryptData As String = ""
 
-        oSeed.SeedKey = "<SEED_KEY>"
+        oSeed.SeedKey = "SEED_KEY_PLACEHOLDER"
         strEncryptData = oSeed.SetEncryptData(oSeed.GetSeedKeyID(strID), strData)
         oSeed = Nothing
 
@@ -248,7 +248,7 @@ Module mdCommon
         Dim oSeed As New MyTaxBookTelmevik.CmpSeed
         Dim strDecryptData As String = ""
 
-        oSeed.SeedKey = "<SEED_KEY>"
+        oSeed.SeedKey = "SEED_KEY_PLACEHOLDER"
         strDecryptData = oSeed.GetDeCryptData(oSeed.GetSeedKeyID(strID), strData)
         oSeed = Nothing
 

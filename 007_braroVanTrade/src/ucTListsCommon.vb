@@ -1424,11 +1424,11 @@ Public Class ucTListsCommon
         btDel.Visible = btAdd.Visible
         btEdit.Visible = btAdd.Visible
 
-        btAdd.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btAdd.Tag & "_up.png")
-        btEdit.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btEdit.Tag & "_up.png")
-        btDel.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btDel.Tag & "_up.png")
-        btCopy.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btCopy.Tag & "_up.png")
-        btPaste.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & btPaste.Tag & "_up.png")
+        btAdd.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btAdd.Tag & "_up.png")
+        btEdit.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btEdit.Tag & "_up.png")
+        btDel.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btDel.Tag & "_up.png")
+        btCopy.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btCopy.Tag & "_up.png")
+        btPaste.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & btPaste.Tag & "_up.png")
     End Sub
 
     ''' <summary>
@@ -1436,11 +1436,11 @@ Public Class ucTListsCommon
     ''' file name.
     ''' </summary>
     Private Sub bt_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btEdit.MouseDown, btDel.MouseDown, btCopy.MouseDown, btPaste.MouseDown
-        sender.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btEdit.MouseUp, btDel.MouseUp, btCopy.MouseUp, btPaste.MouseUp
-        sender.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Function SetGridRowStyle() As Boolean

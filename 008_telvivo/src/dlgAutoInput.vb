@@ -84,8 +84,8 @@ Public Class dlgAutoInput
         End If
     End Sub
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' The form is hidden rather than closed, so the caller keeps the instance and its data.
-        Me.Hide()
+        ' Closing a modal dialog does not dispose it, so the caller keeps the instance and its data.
+        Me.Close()
     End Sub
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
         If InvalidData() = False Then Exit Sub
@@ -96,7 +96,7 @@ Public Class dlgAutoInput
                     ' With InputType 1, the dialog closes after one add. Otherwise the fields are
                     ' reset so another rule can be entered.
                     If dlgInputData.InputType = 1 Then
-                        Me.Hide()
+                        Me.Close()
                     Else
                         txtKeyWord.Text = ""
                         glueItem.EditValue = ""
@@ -107,7 +107,7 @@ Public Class dlgAutoInput
                         txtKeyWord.Focus()
                     End If
                 Else
-                    Me.Hide()
+                    Me.Close()
                 End If
             End With
         End If
@@ -492,17 +492,17 @@ Public Class dlgAutoInput
         Me.Text = "닥터북"
         ' Image file names come from each control's Tag. The buttons add "_up" or "_dn" to the
         ' Tag, and those files are swapped on mouse up and down.
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
-        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
+        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown, btSave.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
 
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp, btSave.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Function getItemClassType() As Integer

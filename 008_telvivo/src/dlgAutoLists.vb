@@ -51,8 +51,8 @@ Public Class dlgAutoLists
 
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' The form is only hidden, so the caller keeps the instance.
-        Me.Hide()
+        ' Closing a modal dialog does not dispose it, so the caller keeps the instance.
+        Me.Close()
     End Sub
 #End Region
 
@@ -180,26 +180,26 @@ Public Class dlgAutoLists
 
 #Region "etc function..."
     Private Sub SetFormImage()
-        Me.Icon = New Icon(dlgMFile.MBookImagePath & "\service.ICO")
-        Me.pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\title" & "\" & Me.pnTitle.Tag)
+        Me.Icon = New Icon(dlgMFile.MBookImagePath & "/service.ICO")
+        Me.pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/title" & "/" & Me.pnTitle.Tag)
 
         '버튼 처리
-        btAdd.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btAdd.Tag & "_up.png")
-        btEdit.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btEdit.Tag & "_up.png")
-        btDel.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btDel.Tag & "_up.png")
-        btImport.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btImport.Tag & "_up.png")
-        btExport.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btExport.Tag & "_up.png")
-        btClose.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btClose.Tag & "_up.png")
-        btGuide.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & btGuide.Tag & "_up.png")
+        btAdd.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btAdd.Tag & "_up.png")
+        btEdit.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btEdit.Tag & "_up.png")
+        btDel.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btDel.Tag & "_up.png")
+        btImport.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btImport.Tag & "_up.png")
+        btExport.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btExport.Tag & "_up.png")
+        btClose.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btClose.Tag & "_up.png")
+        btGuide.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & btGuide.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btImport.MouseDown, btEdit.MouseDown, btDel.MouseDown, btExport.MouseDown, btClose.MouseDown, btGuide.MouseDown
         ' Each button's Tag is the base file name, and _dn or _up is added to it.
-        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btImport.MouseUp, btEdit.MouseUp, btDel.MouseUp, btExport.MouseUp, btClose.MouseUp, btGuide.MouseUp
-        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\btn" & "\" & sender.tag & "_up.png")
+        sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & sender.tag & "_up.png")
     End Sub
     '______________________________________________________________________________
     'Document를 보여주기 위해 HTML 문서를 열어준다.

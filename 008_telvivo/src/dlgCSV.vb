@@ -86,8 +86,8 @@ Friend Class dlgCSV
     End Sub
 
     Private Sub btClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' The form is hidden, not closed, so the caller can still read dlgIsDataChanged.
-        Me.Hide()
+        ' Closing a modal dialog does not dispose it, so the caller can still read dlgIsDataChanged.
+        Me.Close()
     End Sub
 
     ''' <summary>
@@ -548,12 +548,12 @@ Friend Class dlgCSV
 
     Private Sub SetFormImage()
         Me.Icon = New System.Drawing.Icon(dlgMFile.MBookAppPath & "\images\service.ico")
-        Panel1.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\title\" & Panel1.Tag)
+        Panel1.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/title/" & Panel1.Tag)
 
         ' Button Tags hold the image base name; "_up" and "_dn" pick the released and pressed
         ' images.
-        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btSave.Tag & "_up.png")
-        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & btClose.Tag & "_up.png")
+        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & btSave.Tag & "_up.png")
+        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & btClose.Tag & "_up.png")
 
     End Sub
 
@@ -562,11 +562,11 @@ Friend Class dlgCSV
 #Region "Set Button Image"
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
         ' sender is late bound, so this handler works for any control with Appearance and Tag.
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
     End Sub
 #End Region
 

@@ -33,9 +33,8 @@ Public Class dlgItemInput
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' Hiding rather than closing keeps the form object and its properties usable by the
-        ' caller.
-        Me.Hide()
+        ' Closing a modal dialog keeps the form object and its properties usable by the caller.
+        Me.Close()
     End Sub
 
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
@@ -44,14 +43,14 @@ Public Class dlgItemInput
 
         If SaveData() Then
             ' In add mode the dialog stays open and resets for the next entry. In edit mode it
-            ' hides after one save.
+            ' closes after one save.
             If m_ADDMode Then
                 txtItemName.Text = ""
                 cmbTag.SelectedIndex = 0
 
                 txtItemName.Focus()
             Else
-                Me.Hide()
+                Me.Close()
             End If
         End If
     End Sub
@@ -295,23 +294,23 @@ Public Class dlgItemInput
     End Function
 
     Private Sub SetFormImage()
-        Me.Icon = New Icon(dlgMFile.MBookImagePath & "\service.ico")
+        Me.Icon = New Icon(dlgMFile.MBookImagePath & "/service.ico")
         Me.Text = "닥터북"
 
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
 
         ' Button images are named from each Tag, e.g. "bt_save_pop" loads btn\bt_save_pop_up.png,
         ' and _dn.png while pressed.
-        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub txtItemName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtItemName.GotFocus

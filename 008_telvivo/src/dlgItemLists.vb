@@ -47,8 +47,8 @@ Public Class dlgItemLists
         Call ShowInputForm(dlgMFile.MBookID & "_" & xtcProfit.SelectedTabPage.Tag.ToString, dRow("ilidx"))
     End Sub
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' Hide keeps this instance and its loaded grid for the caller to reuse.
-        Me.Hide()
+        ' Closing a modal dialog keeps this instance for the caller.
+        Me.Close()
     End Sub
     '수정/삭제 할수 있는지 확인
     '0:수정, -1:삭제
@@ -232,26 +232,26 @@ Public Class dlgItemLists
 
         Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "\service.ICO")
         '제목표시줄
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
         'tag에 연결된 이미지 파일명을 입력해주어야 함.
-        btAdd.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btAdd.Tag & "_up.png")
-        btEdit.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btEdit.Tag & "_up.png")
-        btDel.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btDel.Tag & "_up.png")
+        btAdd.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btAdd.Tag & "_up.png")
+        btEdit.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btEdit.Tag & "_up.png")
+        btDel.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btDel.Tag & "_up.png")
 
-        btUP.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btUP.Tag & "_up.png")
-        btDown.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btDown.Tag & "_up.png")
+        btUP.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btUP.Tag & "_up.png")
+        btDown.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btDown.Tag & "_up.png")
 
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
-        btGuide.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btGuide.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
+        btGuide.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btGuide.Tag & "_up.png")
     End Sub
 
 #Region "버튼이미지처리"
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown, btGuide.MouseDown, btEdit.MouseDown, btDel.MouseDown, btAdd.MouseDown, btDown.MouseDown, btUP.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp, btGuide.MouseUp, btEdit.MouseUp, btDel.MouseUp, btAdd.MouseUp, btDown.MouseUp, btUP.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 #End Region
 

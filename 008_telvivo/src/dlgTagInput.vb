@@ -52,8 +52,8 @@ Public Class dlgTagInput
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' Hides rather than closes, so the instance and its properties stay usable by the caller.
-        Me.Hide()
+        ' Closing a modal dialog keeps the instance and its properties usable by the caller.
+        Me.Close()
     End Sub
 
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
@@ -66,7 +66,7 @@ Public Class dlgTagInput
             txtMemo.Text = ""
             txtTagName.Focus()
         Else
-            Me.Hide()
+            Me.Close()
         End If
     End Sub
 
@@ -155,23 +155,23 @@ Public Class dlgTagInput
     Private Sub SetFormImage()
         Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "\service.ico")
         Me.Text = "닥터북"
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
 
         ' Image names come from each control's Tag. For example, "bt_save_pop" gives
         ' btn\bt_save_pop_up.png, and _dn.png is used while pressed.
-        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btSave.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
+        btSave.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btSave.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
 
     End Sub
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, _
                 btClose.MouseDown
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, _
             btClose.MouseUp
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
     End Sub
 
     Private Sub txtTagName_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtTagName.GotFocus

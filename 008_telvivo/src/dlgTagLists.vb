@@ -74,7 +74,7 @@ Public Class dlgTagLists
     '------------------------------------------------------------------------------------------
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
         '----------------------------------------------------------------------------------
-        Hide()
+        Close()
         '----------------------------------------------------------------------------------
     End Sub
     '------------------------------------------------------------------------------------------
@@ -198,17 +198,17 @@ Public Class dlgTagLists
     '------------------------------------------------------------------------------------------
     Private Sub SetFormImage()
         '----------------------------------------------------------------------------------
-        Icon = New Icon(dlgMFile.MBookImagePath & "\service.ICO")
+        Icon = New Icon(dlgMFile.MBookImagePath & "/service.ICO")
         ' pnTitle.Tag holds a full file name. The button Tags hold base names that get "_up.png"
         ' or "_dn.png" added.
-        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\title\" & pnTitle.Tag)
+        pnTitle.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/title/" & pnTitle.Tag)
         ' bt_MouseUp loads this same "_up" file again, so the released image matches the image set
         ' at load.
-        btAdd.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btAdd.Tag & "_up.png")
-        btEdit.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btEdit.Tag & "_up.png")
-        btDel.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btDel.Tag & "_up.png")
-        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btClose.Tag & "_up.png")
-        btGuide.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & btGuide.Tag & "_up.png")
+        btAdd.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btAdd.Tag & "_up.png")
+        btEdit.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btEdit.Tag & "_up.png")
+        btDel.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btDel.Tag & "_up.png")
+        btClose.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btClose.Tag & "_up.png")
+        btGuide.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & btGuide.Tag & "_up.png")
         '----------------------------------------------------------------------------------
     End Sub
     '------------------------------------------------------------------------------------------
@@ -217,13 +217,13 @@ Public Class dlgTagLists
     '------------------------------------------------------------------------------------------
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btClose.MouseDown, btDel.MouseDown, btEdit.MouseDown, btGuide.MouseDown
         '----------------------------------------------------------------------------------
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_dn.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
         '----------------------------------------------------------------------------------
     End Sub
     '------------------------------------------------------------------------------------------
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btClose.MouseUp, btDel.MouseUp, btEdit.MouseUp, btGuide.MouseUp
         '----------------------------------------------------------------------------------
-        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "\btn\" & sender.tag & "_up.png")
+        sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
         '----------------------------------------------------------------------------------
     End Sub
     '------------------------------------------------------------------------------------------

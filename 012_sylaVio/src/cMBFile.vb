@@ -579,6 +579,7 @@ Public Class cMBFile
                         .MoveFirst()
                     End If
                     .Fields("uloginpwd").Value = getEncryptData(Me.MBookID, Me.MBookLoginPWD)
+                    .Fields("userid").Value = Me.MBookLoginID
                     .Fields("uname").Value = "" & Me.MBookUserName
                     .Fields("ulevel").Value = Me.MBookUserLevel
                     .Fields("ulastdate").Value = GetServerTime()
@@ -718,7 +719,7 @@ Public Class cMBFile
         Dim bReturn As Boolean = False
         Dim objDLG As New dlgFail
         With objDLG
-            .dlgInputID = Me.MBookID
+            .dlgInputID = Me.MBookLoginID
             .dlgExtName = Me.ServiceExtName
             .dlgServiceName = Me.ServiceName
             .dlgErrNumber = iErr

@@ -30,13 +30,13 @@ Friend Class dlgConfirm
     End Sub
 
     Private Sub btStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btInit.Click
-        ' Set before Hide so the ShowDialog caller reads Yes.
+        ' Set before Close so the ShowDialog caller reads Yes.
         Me.DialogResult = Windows.Forms.DialogResult.Yes
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
         Me.DialogResult = Windows.Forms.DialogResult.Cancel
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -32,6 +32,6 @@ Friend Class dlgExpireNotice
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -25,7 +25,7 @@ Friend Class dlgExpired
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' Hide keeps the instance and its handle, so showing it again does not rerun Load.
-        Me.Hide()
+        ' Close leaves the modal form undisposed, so the caller can show it again.
+        Me.Close()
     End Sub    
 End Class

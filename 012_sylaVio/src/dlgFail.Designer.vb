@@ -82,7 +82,7 @@ Partial Class dlgFail
         Me.btReload.TabIndex = 12
         Me.btReload.TabStop = False
         Me.btReload.Tag = "btn_backup_open"
-        Me.btReload.Visible = False
+        Me.btReload.Visible = True
         '
         'dlgFileOpen
         '

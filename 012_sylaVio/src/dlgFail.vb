@@ -52,13 +52,13 @@ Public Class dlgFail
     Private Sub btRetry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btRetry.Click    '재시도 버튼 클릭시.
 
         dlgIsCancel = False
-        ' Hide ends the dialog but leaves the form, so the caller can still read dlgIsCancel.
-        Me.Hide()
+        ' Close ends the dialog but leaves the modal form undisposed, so the caller can still read dlgIsCancel.
+        Me.Close()
     End Sub
 
     Private Sub btCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btCancel.Click
         dlgIsCancel = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
 
@@ -76,7 +76,7 @@ Public Class dlgFail
             If FileRestore(strUserFile, strSelectFile) = True Then
                 MsgBox("파일을 복사했습니다. 다시 로그인하세요.", MsgBoxStyle.Information, "백업파일 복구")
                 dlgIsCancel = False
-                Me.Hide()
+                Me.Close()
             Else
                 MsgBox("[" & strSelectFile & "] 파일도 손상이 의심됩니다. 다른 파일을 선택해 주세요.", MsgBoxStyle.Critical, "파일손상")
                 Exit Sub

@@ -34,7 +34,7 @@ Friend Class dlgLogin
     End Sub
 
     Private Sub picPower_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picPower.Click
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub dlgLogin_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pnBG.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
@@ -113,7 +113,7 @@ Friend Class dlgLogin
         dlgIsSavePWD = chkPWDSave.Checked
         dlgIsSaveID = chkIDSave.Checked
         dlgIsMeberJoin = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub txtID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtID.KeyPress
@@ -151,6 +151,6 @@ Friend Class dlgLogin
     Private Sub btMemberJoin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btMemberJoin.Click
         dlgIsCanceled = False
         dlgIsMeberJoin = True
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

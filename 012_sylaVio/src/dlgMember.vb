@@ -64,7 +64,7 @@ Public Class dlgMember
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btSave.Click
@@ -80,14 +80,15 @@ Public Class dlgMember
             If dlgMFile.MBookLoginPWD <> txtPass.EditValue Then
                 dlgMFile.MBookLoginPWD = txtPass.EditValue
                 dlgMFile.MBookUserName = txtName.EditValue
+                dlgServiceName = dlgMFile.ServiceName : dlgMemID = dlgMFile.MBookLoginID : dlgMemPass = dlgMFile.MBookLoginPWD : dlgCon = dlgMFile.MBookCon
 
                 SaveUserDBUpdate()
             End If
 
-            ' The dialog is hidden rather than closed, so the caller can still read dlgIsCancel
+            ' A modal dialog is not disposed by Close, so the caller can still read dlgIsCancel
             ' and the other properties.
             dlgIsCancel = False
-            Me.Hide()
+            Me.Close()
         End If
     End Sub
 #End Region
@@ -164,7 +165,7 @@ Public Class dlgMember
 
     Private Function SaveUserDBUpdate() As Boolean
         'id & pass
-        SaveUserPWD(dlgServiceName, getEncryptData("ENCRYPTION_KEY", dlgMemPass))
+        SaveUserPWD(dlgServiceName, getEncryptData("ENCRYPTION_KEY_PLACEHOLDER", dlgMemPass))
 
         SaveUserDBUpdate = False
 

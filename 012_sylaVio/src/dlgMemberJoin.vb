@@ -63,13 +63,13 @@ Public Class dlgMemberJoin
 
     Private Sub btPower_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picPower.Click
         Me.dlgIsCancel = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                     Handles btCancel.Click
         Me.dlgIsCancel = True
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btUCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -175,7 +175,7 @@ Public Class dlgMemberJoin
                     MsgBoxStyle.Question Or _
                     MsgBoxStyle.YesNo, _
                     "닥터북") = MsgBoxResult.No Then
-            Me.Hide()
+            Me.Close()
             Exit Sub
         End If
         ' Main ID, practice name, agreements and txtMID.Tag are kept, so the next sub-user joins

@@ -80,7 +80,7 @@ Public Class dlgSubID
     End Sub
 
     Private Sub btCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btCancel.Click
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click
@@ -112,7 +112,7 @@ Public Class dlgSubID
             btSave.Enabled = False
             Exit Sub
         Else
-            Me.Hide()
+            Me.Close()
         End If
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Asks for the login password again. The caller sets dlgAppPass and dlgAppImagePath before showing
-''' it and reads dlgIsConfirmed after it hides.
+''' it and reads dlgIsConfirmed after it closes.
 ''' </summary>
 Public Class dlgUserPassCheck
     ''윈도우 크기,위치 설정
@@ -94,14 +94,14 @@ Public Class dlgUserPassCheck
         ' Only the typed input is trimmed, not dlgAppPass.
         If dlgAppPass = Trim(txtPWD.Text) Then
             dlgIsConfirmed = True
-            Me.Hide()
+            Me.Close()
         Else
             ''3회 틀렸을때 실패처리래요.
             intFailCount += 1
-            ' The third wrong entry hides the dialog unconfirmed and shows no message.
+            ' The third wrong entry closes the dialog unconfirmed and shows no message.
             If intFailCount = 3 Then
                 dlgIsConfirmed = False
-                Me.Hide()
+                Me.Close()
                 Exit Sub
             End If
 
@@ -114,7 +114,7 @@ Public Class dlgUserPassCheck
 
     Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
         dlgIsConfirmed = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub SetFormImage()

@@ -29,9 +29,9 @@ Public Class dlgCashSelect
     End Sub
 
     Private Sub btClose_Clikc(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' Hide keeps the form alive so the caller can still read dlgDataChanged.
+        ' Close leaves the modal form undisposed, so the caller can still read dlgDataChanged.
         dlgDataChanged = isDataChanged()
-        Me.Hide()
+        Me.Close()
     End Sub
 
     ''' <summary>

@@ -993,7 +993,7 @@ Public Class dlgGraph1
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
         ' Hide, not Close, so the instance and its data stay alive for the caller.
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Function SetGridRowStyle() As Boolean
         Try

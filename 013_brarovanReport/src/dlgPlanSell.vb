@@ -86,8 +86,8 @@ Public Class dlgPlanSell
             End If
         End If
 
-        ' The form is hidden, not closed, so the caller can still read dlgDataChanged.
-        Me.Hide()
+        ' A modal form is not disposed by Close, so the caller can still read dlgDataChanged.
+        Me.Close()
     End Sub
 
     Private Sub btSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.Click

@@ -49,9 +49,9 @@ Friend Class dlgProfitInput
         Call DisplayData(iYear)
     End Sub
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
-        ' The form is hidden, not closed, so the caller can still read dlgDataChanged. Unsaved
+        ' A modal form is not disposed by Close, so the caller can still read dlgDataChanged. Unsaved
         ' edits are not written.
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub btFormat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btFormat.Click
         '선택된 날짜의 자료를 초기화 한다.

@@ -10,7 +10,7 @@ Module mdCommon
         Dim chgSeed As New MyTaxBookTelmevik.CmpSeed
         Dim strResult As String = ""
 
-        chgSeed.SeedKey = "YOUR_SEED_KEY"
+        chgSeed.SeedKey = "SEED_KEY_PLACEHOLDER"
         strResult = chgSeed.GetDeCryptData(chgSeed.GetSeedKeyID(strID), strData)
 
         chgSeed = Nothing

@@ -134,7 +134,7 @@ Public Class ucCardSaleSum
         gvCard.Columns.Item("itemname").Visible = mdGrid.ColumnSize(gvCard.Columns.Item("itemname"), "구분", 50, 50, False)
         gvCard.Columns.Item("itemname").OptionsColumn.AllowMerge = DevExpress.Utils.DefaultBoolean.False
         gvBand.Columns.Add(gvCard.Columns.Item("ticardname"))
-        gvBand.Columns.Add(gvCard.Columns.Item("liidx"))
+        gvBand.Columns.Add(gvCard.Columns.Item("ilidx"))
         gvBand.Columns.Add(gvCard.Columns.Item("itemname"))
         gvBand.MinWidth = 150 * 1
         gvBand.Width = 150 * 1

@@ -29,13 +29,13 @@ Public Class dlgOwnerInput
         If InvalidData() = False Then Exit Sub
 
         If SaveData() Then
-            ' In add mode the form clears for the next owner; in edit mode it hides rather than
-            ' closes, so the caller can still read the properties.
+            ' In add mode the form clears for the next owner; in edit mode it closes (a modal
+            ' dialog is not disposed), so the caller can still read the properties.
             If dlgIDX = "" Then
                 Call InitData()
                 txtOwnerName.Focus()
             Else
-                Me.Hide()
+                Me.Close()
             End If
         End If
 
@@ -65,7 +65,7 @@ Public Class dlgOwnerInput
     End Sub
     Private Sub btClose_Click(sender As Object, e As System.EventArgs) Handles btClose.Click
         dlgIsCancel = True
-        Hide()
+        Close()
     End Sub
 
     Private Sub txtOwnerName_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtOwnerName.KeyPress

@@ -1,7 +1,7 @@
 ''' <summary>
 ''' dlgFile must be set before the form loads, because Load reads the app path and image paths from
-''' it. The buttons hide the form instead of closing it, so the caller can still read dlgIsCancel
-''' and dlgIStep afterwards.
+''' it. The buttons close the modal form, which is not disposed, so the caller can still read
+''' dlgIsCancel and dlgIStep afterwards.
 ''' </summary>
 Public Class dlgOwnerLists
 
@@ -131,7 +131,7 @@ Public Class dlgOwnerLists
         dlgIsCancel = False
         ' Step codes are -1 for previous, 1 for next and 0 for cancel.
         dlgIStep = -1
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.Click
@@ -143,16 +143,16 @@ Public Class dlgOwnerLists
             Return
         End If
         dlgIStep = 1
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
         dlgIsCancel = True
         dlgIStep = 0
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
         ' dlgIsCancel and dlgIStep keep whatever values they already had.
-        Me.Hide()
+        Me.Close()
     End Sub
 #End Region
 

@@ -111,7 +111,7 @@ Public Partial Class ucOwner
         If MsgBox(sqlstr, MsgBoxStyle.YesNo + MsgBoxStyle.Question, "소유자 삭제") = MsgBoxResult.No Then Exit Sub
 
         ' The grid row is removed only after the database delete succeeds.
-        sqlstr = "DELETE * FROM ownerinfo WHERE owidx=" & row("owidx")
+        sqlstr = "DELETE * FROM ownerinfo WHERE owidx='" & Replace(row("owidx"), "'", "''") & "'"
         If ExecuteNonQuery(ucMFile.MBookCon, sqlstr, "소유자 삭제") Then
             row.Delete()
             gvLists.UpdateCurrentRow()

@@ -290,6 +290,7 @@ Namespace DevExpress.XtraEditors
             If ce.Cancel Then Return
             Dim c = CreatePopupControl()
             If c Is Nothing Then Return
+            c.Location = Point.Empty : c.Visible = True
             mDrop = New ToolStripDropDown With {.AutoSize = True, .Padding = Padding.Empty}
             Dim h As New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
             mDrop.Items.Add(h)
@@ -505,7 +506,7 @@ Namespace DevExpress.XtraEditors
                 g.Columns.Add(New DataGridViewTextBoxColumn With {.DataPropertyName = c.Item1, .HeaderText = c.Item2, .Width = If(c.Item3 > 0, c.Item3, 80)})
             Next
             g.ColumnHeadersVisible = Properties.ShowHeaderCore
-            g.DataSource = Properties.DataSource
+            g.BindingContext = New BindingContext : g.DataSource = Properties.DataSource
             g.Size = New Size(Math.Max(Width, If(Properties.PopupFormMinSize.Width > 0, Properties.PopupFormMinSize.Width, 0)), Math.Max(120, Properties.PopupFormMinSize.Height))
             AddHandler g.CellClick, Sub(s, ev)
                                         If ev.RowIndex < 0 Then Return
@@ -537,6 +538,10 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
             Return New RepositoryItemGridLookUpEdit
         End Function
+        Protected Overrides Sub OnEditValueChanged()
+            Dim p = TryCast(mProps, RepositoryItemGridLookUpEdit) : If p IsNot Nothing AndAlso ItemIndex >= 0 AndAlso p.View.mDV IsNot Nothing Then p.View.FocusedRowHandle = p.View.GetRowHandle(ItemIndex)
+            MyBase.OnEditValueChanged()
+        End Sub
     End Class
     Public Class PopupContainerEdit
         Inherits PopupBaseEdit

@@ -41,6 +41,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Event GotFocus As EventHandler
         Public Event CustomSummaryCalculate As CustomSummaryEventHandler
         Friend mDV As DataView
+        Friend mLookup As XtraEditors.Repository.RepositoryItemLookUpEditBase
         Friend mFocused As Integer = GridControl.InvalidRowHandle
         Friend mSel As New List(Of Integer)
         Friend mUpd As Integer
@@ -51,7 +52,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
         ' ---- data ----
         Friend Function SourceView() As DataView
-            Dim ds = If(mGrid Is Nothing, Nothing, mGrid.DataSource)
+            Dim ds = If(mGrid Is Nothing, If(mLookup Is Nothing, Nothing, mLookup.DataSource), mGrid.DataSource)
             If TypeOf ds Is BindingSource Then ds = DirectCast(ds, BindingSource).List
             If TypeOf ds Is DataSet Then
                 Dim s = DirectCast(ds, DataSet)
@@ -358,7 +359,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             BeginUpdate()
             For Each dc As DataColumn In dv.Table.Columns
                 Dim c = NewColumn()
-                c.FieldName = dc.ColumnName : c.Caption = dc.Caption : c.Name = "col" & dc.ColumnName
+                c.FieldName = dc.ColumnName : c.Caption = If(dc.Caption = dc.ColumnName, "", dc.Caption) : c.Name = "col" & dc.ColumnName
                 Columns.Add(c) : c.Visible = True
             Next
             EndUpdate()

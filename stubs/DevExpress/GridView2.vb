@@ -232,6 +232,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If mDV IsNot Nothing Then RemoveHandler mDV.ListChanged, AddressOf OnListChanged
             mDV = SourceView()
             If mDV IsNot Nothing Then AddHandler mDV.ListChanged, AddressOf OnListChanged
+            If mDV IsNot Nothing AndAlso Columns.Count = 0 Then PopulateColumns()
             mFocused = GridControl.InvalidRowHandle : mSel.Clear()
             mLayoutDirty = True
             DataChanged()

@@ -151,7 +151,17 @@ Namespace DevExpress.XtraEditors.Repository
     ' Lookup editors: DataSource rows, ValueMember kept as EditValue, DisplayMember shown.
     Public Class RepositoryItemLookUpEditBase
         Inherits RepositoryItemPopupBase
+        Private mDS As Object
         Public Property DataSource As Object
+            Get
+                Return mDS
+            End Get
+            Set(v As Object)
+                mDS = v : OnDataSourceSet()
+            End Set
+        End Property
+        Friend Overridable Sub OnDataSourceSet()
+        End Sub
         Public Property DisplayMember As String = ""
         Public Property ValueMember As String = ""
         Public Property ShowFooter As Boolean = True
@@ -244,13 +254,16 @@ Namespace DevExpress.XtraEditors.Repository
         Private mView As XtraGrid.Views.Grid.GridView
         Public Property View As XtraGrid.Views.Grid.GridView
             Get
-                If mView Is Nothing Then mView = New XtraGrid.Views.Grid.GridView
+                If mView Is Nothing Then View = New XtraGrid.Views.Grid.GridView
                 Return mView
             End Get
             Set(v As XtraGrid.Views.Grid.GridView)
-                mView = v
+                mView = v : v.mLookup = Me
             End Set
         End Property
+        Friend Overrides Sub OnDataSourceSet()
+            View.OnDataSourceChanged()
+        End Sub
         Friend Overrides ReadOnly Property ShowHeaderCore As Boolean
             Get
                 Return True
@@ -264,7 +277,15 @@ Namespace DevExpress.XtraEditors.Repository
     End Class
     Public Class RepositoryItemPopupContainerEdit
         Inherits RepositoryItemPopupBase
+        Private mPopup As PopupContainerControl
         Public Property PopupControl As PopupContainerControl
+            Get
+                Return mPopup
+            End Get
+            Set(v As PopupContainerControl)
+                mPopup = v : If v IsNot Nothing Then v.Visible = False
+            End Set
+        End Property
         Public Event QueryResultValue As QueryResultValueEventHandler
         Friend Sub RaiseQueryResultValue(s As Object, e As QueryResultValueEventArgs)
             RaiseEvent QueryResultValue(s, e)

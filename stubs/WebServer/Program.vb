@@ -137,7 +137,7 @@ Module Program
                 Else ' one line per ID under this main ID: name, ID, permit
                     t = "OK" & String.Concat(Members.Where(Function(x) x(1) = m(0)).Select(Function(x) vbLf & x(3) & vbTab & x(0) & vbTab & x(7)))
                 End If
-            Case "www.ledgerhost.example/web_prgs/get_statusbrarovan.php"
+            Case "www.ledgerhost.example/web_prgs/get_statusbrarovan.php", "www.webservice.example/web_prgs/get_statusbrarovan.php"
                 ' Replies to the requests with an owner type begin with a blank line; fields are split by the texts \n and \t.
                 Dim lead = If(f("ownertype") Is Nothing, "", vbLf), part = f("organpart"), n As Integer
                 If Integer.TryParse(part, n) Then part = If(n > 0 AndAlso n < 9, {"", "cash", "bank", "card", "stock", "insu", "other", "asset", "debt"}(n), "bank")
