@@ -65,7 +65,7 @@ Namespace DevExpress.XtraEditors
             If BorderStyle <> BorderStyles.NoBorder AndAlso BorderStyle <> BorderStyles.Default Then ControlPaint.DrawBorder(e.Graphics, r, Color.Gray, ButtonBorderStyle.Solid)
         End Sub
         Protected Overrides Sub OnPaintBackground(e As PaintEventArgs)
-            If Appearance.BackColor.IsEmpty Then MyBase.OnPaintBackground(e)
+            If Appearance.BackColor.A < 255 Then MyBase.OnPaintBackground(e)
         End Sub
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub

@@ -22,6 +22,12 @@ CREATE TABLE tradeinfotmp(uid TEXT COLLATE NOCASE, tiidx TEXT COLLATE NOCASE, ai
   tiisnew BOOLEAN DEFAULT 0);
 CREATE TABLE itemupper(uid TEXT COLLATE NOCASE, iuidx TEXT COLLATE NOCASE, iuname TEXT COLLATE NOCASE);
 CREATE TABLE itemlower(uid TEXT COLLATE NOCASE, ilidx TEXT COLLATE NOCASE, iuidx TEXT COLLATE NOCASE, ilname TEXT COLLATE NOCASE, ilorder INT DEFAULT 0, ilfixed BOOLEAN DEFAULT 0);
+-- The older names of the account-subject tables, which dlgCSV's import and mdTrade's lookups read.
+ALTER TABLE itemupper ADD COLUMN classidx TEXT GENERATED ALWAYS AS (iuidx) VIRTUAL;
+ALTER TABLE itemupper ADD COLUMN upperidx TEXT GENERATED ALWAYS AS (iuidx) VIRTUAL;
+ALTER TABLE itemlower ADD COLUMN upperidx TEXT GENERATED ALWAYS AS (iuidx) VIRTUAL;
+ALTER TABLE itemlower ADD COLUMN lowername TEXT GENERATED ALWAYS AS (ilname) VIRTUAL;
+CREATE VIEW itemclass AS SELECT iuidx AS classidx, iuname AS classname, IIF(iuidx LIKE '%\_1' ESCAPE '\', 1, -1) AS classtype FROM itemupper;
 CREATE TABLE tagmain(uid TEXT COLLATE NOCASE, tmidx TEXT COLLATE NOCASE, tmname TEXT COLLATE NOCASE, tmmemo TEXT COLLATE NOCASE, tmtype INT DEFAULT 0, tmfixed BOOLEAN DEFAULT 0);
 CREATE TABLE tagsub(uid TEXT COLLATE NOCASE, tmidx TEXT COLLATE NOCASE, targetidx TEXT COLLATE NOCASE);
 CREATE TABLE autokeyword(uid TEXT COLLATE NOCASE, akwidx TEXT COLLATE NOCASE, ilidx TEXT COLLATE NOCASE, akwkeyword TEXT COLLATE NOCASE, akwconditionidx INT DEFAULT 0, akwconditionname TEXT COLLATE NOCASE,
