@@ -130,10 +130,10 @@ Partial Public Class dlgAccountLists
     End Sub
 #End Region
     Private Sub btCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btCancel.Click
-        ' Hide keeps the form alive so the caller can read dlgStep and dlgAccountLists. dlgStep is
+        ' Close leaves the modal form undisposed, so the caller can read dlgStep and dlgAccountLists. dlgStep is
         ' 1 after a save and 0 after a cancel.
         dlgStep = 0
-        Me.Hide()
+        Me.Close()
     End Sub
     Private Sub btSave_Click(sender As Object, e As EventArgs) Handles btNext.Click
 
@@ -166,7 +166,7 @@ Partial Public Class dlgAccountLists
         End If
 
         dlgStep = 1
-        Me.Hide()
+        Me.Close()
 
     End Sub
     Private Sub gvLists_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles gvLists.Click
@@ -505,16 +505,16 @@ Partial Public Class dlgAccountLists
     Private Sub imgButtonDN(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.MouseDown, btCancel.MouseDown
         ' Images are loaded from dlgImagePath\refresh\<Tag>_dn.png or _up.png, using the Tag set
         ' in the designer.
-        sender.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "\refresh\" & sender.tag & "_dn.png")
+        sender.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "/refresh/" & sender.tag & "_dn.png")
     End Sub
     Private Sub imgButtonUP(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.MouseUp, btCancel.MouseUp
-        sender.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "\refresh\" & sender.tag & "_up.png")
+        sender.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "/refresh/" & sender.tag & "_up.png")
     End Sub
     Private Sub FormImage()
-        Icon = New System.Drawing.Icon(dlgImagePath & "\service.ico")
+        Icon = New System.Drawing.Icon(dlgImagePath & "/service.ico")
         Me.Text = "온라인 계좌 목록 조회"
-        Me.btNext.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "\refresh\" & btNext.Tag & "_up.png")
-        Me.btCancel.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "\refresh\" & btCancel.Tag & "_up.png")
+        Me.btNext.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "/refresh/" & btNext.Tag & "_up.png")
+        Me.btCancel.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "/refresh/" & btCancel.Tag & "_up.png")
     End Sub
     Private Function DisplayData_Error() As Boolean
         Dim dt As DataTable, dr As DataRow

@@ -49,12 +49,12 @@ Friend Class dlgProg
     Private Sub Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         ' dlgAppPath must be set before Load. A missing icon or image file makes Load throw.
-        Icon = New Drawing.Icon(Me.dlgAppPath & "\service.ico")
+        Icon = New Drawing.Icon(Me.dlgAppPath & "/service.ico")
 
         'btCancel 버튼처리
-        btCancel.Appearance.Image = Image.FromFile(Me.dlgAppPath & "\refresh\" & btCancel.Tag & "_up.png")
+        btCancel.Appearance.Image = Image.FromFile(Me.dlgAppPath & "/refresh/" & btCancel.Tag & "_up.png")
 
-        picAni.Image = Image.FromFile(Me.dlgAppPath & "\refresh\refresh_circle.gif")
+        picAni.Image = Image.FromFile(Me.dlgAppPath & "/refresh/refresh_circle.gif")
 
         ' The overall bar shows only in method 1 with more than one sheet. Its label shows in
         ' method 1 even for a single sheet.
@@ -199,11 +199,11 @@ Friend Class dlgProg
 
 #Region "버튼 마우스 이벤트"
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown
-        sender.Appearance.image = Image.FromFile(Me.dlgAppPath & "\refresh\" & sender.Tag & "_up.png")
+        sender.Appearance.image = Image.FromFile(Me.dlgAppPath & "/refresh/" & sender.Tag & "_up.png")
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp
-        sender.Appearance.image = Image.FromFile(Me.dlgAppPath & "\refresh\" & sender.Tag & "_dn.png")
+        sender.Appearance.image = Image.FromFile(Me.dlgAppPath & "/refresh/" & sender.Tag & "_dn.png")
     End Sub
 
 #End Region
@@ -219,7 +219,7 @@ Friend Class dlgProg
             frmEngine = Nothing
         End If
 
-        Me.Hide()
+        Me.Close()
 
     End Sub
 

@@ -55,7 +55,7 @@ Partial Public Class dlgTradeLists
 
     Private Sub btCancel_Click(sender As System.Object, e As System.EventArgs) Handles btClose.Click
         dlgIsSaved = False
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btRefresh_Click(sender As Object, e As EventArgs) Handles btRefresh.Click
@@ -142,8 +142,8 @@ Partial Public Class dlgTradeLists
             frmProg = Nothing
         End Try
 
-        ' The form is hidden rather than closed, so the caller can still read dlgIsSaved.
-        Me.Hide()
+        ' A modal form is not disposed by Close, so the caller can still read dlgIsSaved.
+        Me.Close()
     End Sub
 
     Private Sub frmProg_DataSave() Handles frmProg.DataSave

@@ -375,15 +375,15 @@ Partial Public Class dlgTradeLists
 
 
     Private Sub SetFormImage()
-        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "\service.ico")
+        Me.Icon = New System.Drawing.Icon(dlgMFile.MBookImagePath & "/service.ico")
 
         Me.Text = "온라인 내역 조회"
-        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\img_title.png")
+        pnTitle.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/img_title.png")
 
         ' Each button's Tag plus "_up.png" names its resting image under the refresh folder.
-        btRefresh.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & btRefresh.Tag & "_up.png")
-        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & btSave.Tag & "_up.png")
-        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & btClose.Tag & "_up.png")
+        btRefresh.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & btRefresh.Tag & "_up.png")
+        btSave.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & btSave.Tag & "_up.png")
+        btClose.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & btClose.Tag & "_up.png")
 
     End Sub
 
@@ -391,16 +391,16 @@ Partial Public Class dlgTradeLists
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown, btRefresh.MouseDown
         ' sender is late-bound, so every handled control needs Appearance.Image and a Tag. The Tag
         ' holds the image base name, and the suffix picks the state image.
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & sender.tag & "_dn.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_dn.png")
     End Sub
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp, btRefresh.MouseUp
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & sender.tag & "_up.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_up.png")
     End Sub
     Private Sub bt_MouseIn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseEnter, btClose.MouseEnter, btRefresh.MouseEnter
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & sender.tag & "_in.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_in.png")
     End Sub
     Private Sub bt_MouseOut(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseLeave, btClose.MouseLeave, btRefresh.MouseLeave
-        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "\refresh\" & sender.tag & "_up.png")
+        sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_up.png")
     End Sub
 
     Private Function CreateListTable() As Boolean
