@@ -5,7 +5,7 @@ Public Class CmpSeedTests
     ' As the program's getEncryptData/getDecryptData call it: a seed key, then a key from the user ID.
     <Fact>
     Public Sub EncryptThenDecryptGivesTheInputBackUnderItsKeyOnly()
-        Dim seed As New CmpSeed With {.SeedKey = "<SEED_KEY>"}
+        Dim seed As New CmpSeed With {.SeedKey = "SEED_KEY_PLACEHOLDER"}
         Dim key = seed.GetSeedKeyID("user01")
         Assert.Equal(16, key.Length)
         Dim enc = seed.SetEncryptData(key, "800101-1234567 가나다")

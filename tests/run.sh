@@ -12,11 +12,12 @@ cd bin
 mono WebServer.exe "$port" >/tmp/webserver-test.log 2>&1 & srv=$!
 sleep 1
 rm -f ../TestResults.xml
-timeout ${TEST_TIMEOUT:-1500} xvfb-run -a mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none -noshadow "$@"
+timeout -k 10 ${TEST_TIMEOUT:-300} xvfb-run -a -n $port mono "$runner" BraroVan.Tests.dll -xml ../TestResults.xml -parallel none -noshadow "$@"
 rc=$?
 kill $srv
 python3 - <<'PY'
-import xml.etree.ElementTree as E
+import xml.etree.ElementTree as E, os
+if not os.path.exists('../TestResults.xml'): exit(print('no results (timed out?)'))
 a=E.parse('../TestResults.xml').getroot().find('assembly')
 print(f"{a.get('passed')} passed, {a.get('failed')} failed, {a.get('skipped')} skipped")
 PY

@@ -1,0 +1,48 @@
+Imports braroVanOwner
+Imports Xunit
+
+''' <summary>Owners (015, menu m7s1, issue 8) through cOwner.ShowOwnerLits, as BraroVanMain.ShowOwnerLists opens it.</summary>
+Public Class OwnerTests
+    Private Shared Function Lists(act As Action(Of dlgOwnerLists)) As Func(Of Form, Action)
+        Return OnForm("dlgOwnerLists", Sub(x) act(x), Function(x) Not DirectCast(x, dlgOwnerLists).tmrStart.Enabled)
+    End Function
+    Private Shared Function Input(name As String, type As Integer, sid As String, ParamArray bts() As String) As Func(Of Form, Action)
+        Return OnForm("dlgOwnerInput", Sub(x)
+                                           C(x, "txtOwnerName").Text = name : C(x, "rgType").SelectedIndex = type : C(x, "txtOwnerSID").Text = sid
+                                           For Each b In bts : Click(x, b) : Next
+                                       End Sub)
+    End Function
+    Private Shared Function Grid(x As dlgOwnerLists) As String()
+        Return DirectCast(x.UcOwnerLists.gcLists.DataSource, DataTable).Select().Select(Function(r) $"{r("owname")} {r("ownertype")} {r("dispsid")}").ToArray()
+    End Function
+    Private Shared Sub Focus(x As dlgOwnerLists, name As String)
+        Dim v = x.UcOwnerLists.gvLists
+        v.FocusedRowHandle = Enumerable.Range(0, v.RowCount).First(Function(h) CStr(v.GetRowCellValue(h, "owname")) = name)
+    End Sub
+
+    <Fact>
+    Public Sub AddEditAndDeleteOwners()
+        Dim f = DataFile.NewFile(), seen As New List(Of String)
+        Play(Sub() Call (New cOwner With {.mbFile = f}).ShowOwnerLits(False, Nothing),
+             Lists(Sub(x) Click(x, "btAdd")), Input("홍길동", 0, "8001011234567", "btSave"), Input("홍길동", 0, "900101", "btSave"), Msg(),
+             Input("행복상사", 1, "1234567890", "btSave", "btClose"),
+             Lists(Sub(x)
+                       seen.AddRange(Grid(x)) : Focus(x, "행복상사") : Click(x, "btEdit")
+                   End Sub), Input("행복상사2", 1, "123-45-67891", "btSave"),
+             Lists(Sub(x)
+                       Focus(x, "홍길동") : Click(x, "btDel")
+                   End Sub), Msg(DialogResult.Yes),
+             Lists(Sub(x)
+                       seen.AddRange(Grid(x)) : Click(x, "btClose")
+                   End Sub))
+        Assert.Equal({"해당 소유주는 이미 사용되고 있습니다.", "[홍길동]을 삭제하면, 등록된 장부와 거래내역이 모두 삭제됩니다." & vbCrLf & "그래도 삭제할까요?"}, Msgs.ToArray())
+        Assert.Equal({"홍길동 개인 800101-*******", "행복상사 사업자 123-45-67890", "행복상사2 사업자 123-45-67891"}, seen.ToArray())
+        ' The ID number is kept encrypted through CmpSeed under the book's key.
+        Dim enc As String = DataFile.Scalar(f, "SELECT owsid FROM ownerinfo")
+        Assert.NotEqual("1234567891", enc)
+        Assert.Equal("1234567891", mdCommon.getDecryptData(f.MBookID, enc))
+        Assert.Equal({"u1_2", "행복상사2", "2", "2"}, {DataFile.Scalar(f, "SELECT owidx FROM ownerinfo"), DataFile.Scalar(f, "SELECT owname FROM ownerinfo"),
+                     DataFile.Scalar(f, "SELECT owtype FROM ownerinfo").ToString(), DataFile.Scalar(f, "SELECT unbrowner FROM userkey").ToString()})
+        Assert.Equal(1L, DataFile.Scalar(f, "SELECT COUNT(*) FROM ownerinfo"))
+    End Sub
+End Class
