@@ -107,11 +107,12 @@ Public Class LedgerTests
         Assert.Equal("주거래", Row(uc, "u1_1")("ainame"))
         Assert.Equal({"주거래", "메모"}, {DataFile.Scalar(f, "SELECT ainame FROM account"), DataFile.Scalar(f, "SELECT aimemo FROM account")})
         Assert.Equal("id2", mdCommon.getDecryptData("u1", DataFile.Scalar(f, "SELECT oiid FROM organinfo")))
+        DataFile.Sql(f, "INSERT INTO tradeinfo (aiidx,tilmoney) VALUES (?,?)", "u1_1", 1000.0)
         Focus(uc, "u1_1")
         Play(Sub() TradeTests.Call(uc, "btDelete_Click", uc, EventArgs.Empty), Msg(DialogResult.Yes))
         Assert.StartsWith("[주거래] 장부를 삭제합니다.", Msgs(0))
         Assert.Equal(0, uc.gvLists.DataRowCount)
-        Assert.Equal(0L, DataFile.Scalar(f, "SELECT COUNT(*) FROM account"))
+        Assert.Equal({0L, 0L}, {CLng(DataFile.Scalar(f, "SELECT COUNT(*) FROM account")), CLng(DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo"))})
     End Sub
 
     <Fact>
