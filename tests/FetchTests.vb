@@ -6,10 +6,6 @@ Imports Xunit
 ''' <summary>J7 find accounts and J8 fetch against the test bank of the web server stand-in, from behind the expiry check:
 ''' the code that btAdd / gvLists_Click guard is called, and a timer acts in the dialogs as the user would.</summary>
 Public Class FetchTests
-    Private Shared Sub Press(c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
-    End Sub
-
     ' Runs work() while a timer offers every open form to act (it returns True once it has acted on it).
     Private Shared Sub Drive(work As Action, act As Func(Of Form, Boolean))
         Dim done As New HashSet(Of Form), t As New Timer With {.Interval = 300}, limit = Now.AddSeconds(90)
@@ -25,7 +21,7 @@ Public Class FetchTests
     ' The rows of a query, fields joined by "|" and rows by ",".
     ' dlgTradeLists clears frmProg just before it redraws its trades grid.
     Private Shared Function ProgOf(d As zenvoDor.dlgTradeLists) As Object
-        Return GetType(zenvoDor.dlgTradeLists).GetField("_frmProg", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(d)
+        Return GetType(zenvoDor.dlgTradeLists).GetField("_frmProg", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(d)
     End Function
     Private Shared Function Query(f As sylaVio.cMBFile, sql As String) As String
         Dim rs = DataFile.Sql(f, sql), l As New List(Of String)
@@ -54,7 +50,7 @@ Public Class FetchTests
         Dim s3 As New dlgStepMethod With {.dlgStep = 4, .dlgRefreshType = 2, .dlgOwnerIDX = s2.dlgOwnerIDX, .dlgOrganName = "테스트은행",
             .dlgOrganCode = "testbank", .dlgSiteID = "bankuser", .dlgSitePWD = pwd, .dlgScriptName = "testbank_id.xml"}
         Dim a As Object() = {s1, s2, s3, ""}
-        Drive(Sub() GetType(ucAccountMain).GetMethod("AddNewAccountNextStep", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(uc, a), act)
+        Drive(Sub() TradeTests.Call(uc, "AddNewAccountNextStep", a), act)
         Return a(3)
     End Function
 

@@ -4,27 +4,20 @@ Imports sylaVio
 Imports Xunit
 <Assembly: Watch>
 
-' Calls into 012's Friend modules (mdLogin, mdWebCom, mdCommon) as the program's own forms do.
+' Test helpers; 012's Friend modules (mdLogin, mdWebCom, mdCommon) are called as the program's own forms call them.
 Friend Module Sv
-    Private ReadOnly Asm As Assembly = GetType(cMBFile).Assembly
-    Function Run(ByVal md As String, ByVal name As String, ByVal ParamArray args() As Object) As Object
-        Return Asm.GetType("sylaVio." & md).GetMethods(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic).
-            First(Function(m) m.Name = name AndAlso m.GetParameters().Length = args.Length).Invoke(Nothing, args)
-    End Function
     Function NewID() As String
         Return "t" & Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
     ' Registers a member as dlgMemberJoin.btJoin_Click posts it.
     Function Join(ByVal uid As String, ByVal pw As String, Optional ByVal mid As String = "") As Boolean
-        Dim d = "username=" & uid & "&uid=" & uid & "&mid=" & If(mid = "", uid, mid) & "&upass=" & Run("mdWebCom", "EncryptPassword", pw) &
+        Dim d = "username=" & uid & "&uid=" & uid & "&mid=" & If(mid = "", uid, mid) & "&upass=" & sylaVio.mdWebCom.EncryptPassword(pw) &
             "&bizname=행복의원&mphone=010-1234-5678&email=a@b.example&utype=register&srvicecode=brarovan"
-        Return Run("mdLogin", "MemberJoin", d, "")
+        Return sylaVio.mdLogin.MemberJoin(d, "")
     End Function
     ' mdLogin.LoginOnLine: returns its code, the server's answer and the message.
     Function Login(ByVal id As String, ByVal pw As String, Optional ByRef answer As String = "", Optional ByRef msg As String = "") As Integer
-        Dim a() As Object = {"brarovan", id, pw, "", ""}
-        Dim r = Run("mdLogin", "LoginOnLine", a) : answer = a(3) : msg = a(4)
-        Return r
+        Return sylaVio.mdLogin.LoginOnLine("brarovan", id, pw, answer, msg)
     End Function
     ' Folder holding dbimages\ (the program's output folder once 006 builds).
     Function AppDir() As String
@@ -70,7 +63,10 @@ Friend Module UI
         Return f.Controls.Find(name, True).First()
     End Function
     Sub Click(ByVal f As Form, ByVal name As String)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C(f, name), {EventArgs.Empty})
+        Press(C(f, name))
+    End Sub
+    Sub Press(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
     ' cMBFile.ShowLogin run from the folder holding dbimages\, as the program starts.
     Function ShowLogin(ByVal file As cMBFile, ByVal ParamArray steps() As Func(Of Form, Action)) As Boolean
@@ -143,7 +139,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub ServerTimeComesFromTheServer()
-        Dim s As String = Run("mdWebCom", "GetServerTime")
+        Dim s As String = sylaVio.mdWebCom.GetServerTime()
         Assert.Matches("^\d{4}-\d\d-\d\d \d\d:\d\d$", s)
         Assert.InRange((Date.Parse(s) - Now).TotalMinutes, -2, 2)
     End Sub

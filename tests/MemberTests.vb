@@ -9,8 +9,7 @@ Public Class MemberTests
     Public Sub IDCheckAndJoinRules()
         Dim main = NewID(), sub1 = NewID(), r = ""
         Dim check = Function(id As String, t As String)
-                        Dim q() As Object = {"uid=" & id & "&uidtype=" & t & "&utype=require&servercode=brarovan", ""}
-                        Dim ok = CBool(Run("mdLogin", "UserIDExists", q)) : r = q(1) : Return ok
+                        Return sylaVio.mdLogin.UserIDExists("uid=" & id & "&uidtype=" & t & "&utype=require&servercode=brarovan", r)
                     End Function
         Assert.True(check(main, "u"))
         Assert.True(Join(main, "pw1"))
@@ -18,9 +17,9 @@ Public Class MemberTests
         Assert.True(check(main, "m")) : Assert.Equal("행복의원", r)
         Assert.True(Join(sub1, "pw2", main))
         Assert.False(check(sub1, "m"))
-        Dim a() As Object = {"uid=" & main & "&mid=" & main & "&upass=" & Run("mdWebCom", "EncryptPassword", "x") & "&utype=register", ""}
-        Assert.False(Run("mdLogin", "MemberJoin", a))
-        Assert.Equal("이미 사용중인 아이디입니다.", a(1))
+        Dim msg = ""
+        Assert.False(sylaVio.mdLogin.MemberJoin("uid=" & main & "&mid=" & main & "&upass=" & sylaVio.mdWebCom.EncryptPassword("x") & "&utype=register", msg))
+        Assert.Equal("이미 사용중인 아이디입니다.", msg)
     End Sub
 
     <Fact>
@@ -68,7 +67,7 @@ Public Class MemberTests
         Play(Sub() dlg.ShowDialog(), save("pw4"), Msg(), save("pw3"), Msg())
         Assert.Equal({"입력한 비밀번호가 일치하지 않습니다. 비밀번호 확인을 다시 입력하세요.", "고객정보를 변경하였습니다."}, Msgs.ToArray())
         Assert.Equal(-1, Login(id, "pw3"))
-        Dim dec = Function(k As String, v As String) CStr(Run("mdCommon", "getDecryptData", k, v))
+        Dim dec = Function(k As String, v As String) sylaVio.mdCommon.getDecryptData(k, v)
         Assert.Equal("pw3", dec("ENCRYPTION_KEY_PLACEHOLDER", GetSetting("brarovan", "config", "userpwd")))
         Assert.Equal("pw3", dec(id, f.MBookCon.Execute("SELECT userpwd FROM userinfo WHERE userid='" & id & "'").Fields("userpwd").Value))
         f.MBookCon.Close()
