@@ -33,6 +33,8 @@ Public Class ReportTests
         t = CType(uc.gcSale.DataSource, DataTable)
         Assert.Equal({210000.0, 0.0, 0.0, 100000.0, 30000.0, 500000.0, 0.0, 840000.0}, t.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("tsum1"))).ToArray())
         Assert.Equal(0, uc.gvEtc.DataRowCount)
+        uc.UcDateSelect.ucTermIndex = 19 ' 하반기, the list's last item: July to December hold no sample rows
+        Assert.Equal(0.0, CDbl(CType(uc.gcSale.DataSource, DataTable).Rows(7)("tsum1")))
         f.MBookCon.Close()
     End Sub
 

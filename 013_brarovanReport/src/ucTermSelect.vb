@@ -35,12 +35,7 @@ Public Class ucTermSelect
         ' -1 means the selection was cleared, so the dates are left as they are.
         If cmbDateSelect.SelectedIndex = -1 Then Exit Sub
         Call DateSetting(cmbDateSelect.SelectedIndex)
-
-        ' The last item does not raise DateChanged from here.
-        If cmbDateSelect.SelectedIndex = cmbDateSelect.Properties.Items.Count - 1 Then
-        Else
-            RaiseEvent DateChanged(cmbDateSelect.SelectedIndex, Dat1.EditValue, Dat2.EditValue)
-        End If
+        RaiseEvent DateChanged(cmbDateSelect.SelectedIndex, Dat1.EditValue, Dat2.EditValue)
     End Sub
 
     Private Sub Dat1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Dat1.EditValueChanged
