@@ -30,6 +30,11 @@ Public Class OwnerTests
                        seen.AddRange(Grid(x)) : Focus(x, "행복상사") : Click(x, "btEdit")
                    End Sub), Input("행복상사2", 1, "123-45-67891", "btSave"),
              Lists(Sub(x)
+                       For Each a In {"u1_1", "u1_1", "u1_2"} ' two ledgers of 홍길동 and one of 행복상사2, each with a trade
+                           Dim ai = "a" & DataFile.Scalar(f, "SELECT COUNT(*) FROM account").ToString()
+                           DataFile.Sql(f, "INSERT INTO account (uid,aiidx,owidx,ainame) VALUES ('u1',?,?,?)", ai, a, ai)
+                           DataFile.Sql(f, "INSERT INTO tradeinfo (uid,tiidx,aiidx) VALUES ('u1',?,?)", "t" & ai, ai)
+                       Next
                        Focus(x, "홍길동") : Click(x, "btDel")
                    End Sub), Msg(DialogResult.Yes),
              Lists(Sub(x)
@@ -44,5 +49,6 @@ Public Class OwnerTests
         Assert.Equal({"u1_2", "행복상사2", "2", "2"}, {DataFile.Scalar(f, "SELECT owidx FROM ownerinfo"), DataFile.Scalar(f, "SELECT owname FROM ownerinfo"),
                      DataFile.Scalar(f, "SELECT owtype FROM ownerinfo").ToString(), DataFile.Scalar(f, "SELECT unbrowner FROM userkey").ToString()})
         Assert.Equal(1L, DataFile.Scalar(f, "SELECT COUNT(*) FROM ownerinfo"))
+        Assert.Equal("a2:ta2", DataFile.Scalar(f, "SELECT group_concat(a.aiidx||':'||t.tiidx) FROM account a, tradeinfo t")) ' the owner's ledgers and their trades went with it
     End Sub
 End Class

@@ -22,9 +22,10 @@ CREATE TABLE tradeinfotmp(uid TEXT COLLATE NOCASE, tiidx TEXT COLLATE NOCASE, ai
   tiisnew BOOLEAN DEFAULT 0);
 CREATE TABLE itemupper(uid TEXT COLLATE NOCASE, iuidx TEXT COLLATE NOCASE, iuname TEXT COLLATE NOCASE);
 CREATE TABLE itemlower(uid TEXT COLLATE NOCASE, ilidx TEXT COLLATE NOCASE, iuidx TEXT COLLATE NOCASE, ilname TEXT COLLATE NOCASE, ilorder INT DEFAULT 0, ilfixed BOOLEAN DEFAULT 0);
--- A deleted ledger takes its trades with it, as the delete message says (cascading relationships).
+-- A deleted ledger takes its trades with it, and a deleted owner its ledgers, as the delete messages say (cascading relationships).
 CREATE TRIGGER account_delete AFTER DELETE ON account BEGIN
  DELETE FROM tradeinfo WHERE aiidx=OLD.aiidx; DELETE FROM tradeinfoon WHERE aiidx=OLD.aiidx; END;
+CREATE TRIGGER ownerinfo_delete AFTER DELETE ON ownerinfo BEGIN DELETE FROM account WHERE owidx=OLD.owidx; END;
 -- The older names of the account-subject tables, which dlgCSV's import and mdTrade's lookups read.
 ALTER TABLE itemupper ADD COLUMN classidx TEXT GENERATED ALWAYS AS (iuidx) VIRTUAL;
 ALTER TABLE itemupper ADD COLUMN upperidx TEXT GENERATED ALWAYS AS (iuidx) VIRTUAL;
