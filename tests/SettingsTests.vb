@@ -35,15 +35,15 @@ Public Class SettingsTests
         Dim x As New dlgCSV With {.dlgMFile = f}
         Assert.True(TradeTests.Call(x, "LoadDB"))
         x.gvLists.ExportToText(csv, New DevExpress.XtraPrinting.TextExportOptions(","))
-        Assert.Contains("KT 통신", IO.File.ReadAllText(csv, Text.Encoding.Default))
+        Assert.Contains("KT 통신,0,0,0,통신비,", IO.File.ReadAllText(csv, Text.Encoding.Default)) ' the form's rule with its subject
         Dim y As New dlgCSV With {.dlgMFile = f}
         Assert.True(TradeTests.Call(y, "DisplayCSVFile", csv))
         Assert.Equal(6, y.gvLists.RowCount) ' the header line and five rules
-        IO.File.WriteAllText(csv, "키워드,조건,거래처,적요,계정과목,거래처명,메모" & vbCrLf & "SKT,1,0,0,통신비,," & vbCrLf & "LGU,1,0,0,없는과목,," & vbCrLf, Text.Encoding.UTF8) ' as ExportToText writes; Mono's Default here is ASCII
+        IO.File.WriteAllText(csv, IO.File.ReadAllText(csv, Text.Encoding.Default).Replace("KT 통신", "SKT") & "LGU,1,0,0,없는과목,," & vbCrLf, Text.Encoding.Default)
         Dim z As New dlgCSV With {.dlgMFile = f}
         Assert.True(TradeTests.Call(z, "DisplayCSVFile", csv))
         Assert.True(TradeTests.Call(z, "SaveKeyWord"))
-        Assert.Equal("SKT:통신비:-1", DataFile.Scalar(f, "SELECT group_concat(akwkeyword||':'||akwlowername||':'||akwitemtype) FROM autokeyword WHERE akwkeyword IN ('SKT','LGU')"))
+        Assert.Equal("SKT:통신비:u1:u1_12:u1_202", DataFile.Scalar(f, "SELECT group_concat(akwkeyword||':'||akwlowername||':'||uid||':'||ilidx||':'||akwidx) FROM autokeyword WHERE akwkeyword IN ('SKT','LGU')"))
         a.Close()
     End Sub
 End Class

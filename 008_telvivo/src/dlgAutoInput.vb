@@ -159,6 +159,8 @@ Public Class dlgAutoInput
             dataCur.ilIDX = dataRow.Item("ilidx")
             dataCur.ilName = dataRow.Item("ilname")
         End If
+        ' The subject's name is kept too, where dlgCSV's export reads it.
+        rsTmp.Fields("akwlowername").Value = dataCur.ilName
         ' Stores whether the rule applies to all books. When it is set, autokeyaccount holds no
         ' rows for this rule.
         rsTmp.Fields("akwallaccount").Value = chkALL.EditValue

@@ -400,7 +400,13 @@ Friend Class dlgCSV
                             rs.Fields("akwmemo").Value = "" & row(6)
                             rs.Fields("akwallaccount").Value = True
                             rs.Fields("akwitemtype").Value = iItemType
+                            ' The rule gets its key, owner and subject as dlgAutoInput gives a new one.
+                            dlgMFile.UserKeyAutoItem += 1
+                            rs.Fields("akwidx").Value = dlgMFile.MBookID & "_" & dlgMFile.UserKeyAutoItem.ToString
+                            rs.Fields("uid").Value = dlgMFile.MBookID
+                            rs.Fields("ilidx").Value = getItemIDX(row(4))
                             rs.Update()
+                            dlgMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_AUTOKEY)
 
                         Catch ex As Exception
                             '저장실패시 해당 행 제외
@@ -529,6 +535,16 @@ Friend Class dlgCSV
         strSQL = strSQL & "WHERE il.lowername='" & Replace(strItem, "'", "''") & "'"
 
         Return mdDB.FindFieldInteger(dlgMFile.MBookCon, strSQL, "classtype")
+    End Function
+
+    ''' <summary>
+    ''' 계정이름으로 이 사용자의 계정과목 코드 조회
+    ''' </summary>
+    Private Function getItemIDX(ByVal strItem As String) As String
+        Dim cmd As New ADODB.Command With {.ActiveConnection = dlgMFile.MBookCon, .CommandText = "SELECT ilidx FROM itemlower WHERE uid=? AND ilname=?"}
+        cmd.Parameters.Append(cmd.CreateParameter("uid", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, dlgMFile.MBookID))
+        cmd.Parameters.Append(cmd.CreateParameter("ilname", ADODB.DataTypeEnum.adVarWChar, ADODB.ParameterDirectionEnum.adParamInput, 255, strItem))
+        Return "" & cmd.Execute().Fields("ilidx").Value
     End Function
 
     ''' <summary>
