@@ -2,13 +2,9 @@
 ' Scripts are scrap/<code>.xml, one per institution for every method (<code>_cert/_id/_quick.xml); the bank's users,
 ' accounts and trades are read from scrap/testbank.txt on each request.
 Module ScrapSite
-    Private ReadOnly Folder As String = Path.Combine(Path.GetDirectoryName(Here()), "scrap")
+    Private ReadOnly Folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "scrap")
     ' session token -> user ID, and the account number (digits) when logged in by the quick method
     Private ReadOnly Sessions As New Dictionary(Of String, String())
-
-    Private Function Here(<Runtime.CompilerServices.CallerFilePath> Optional ByVal f As String = "") As String
-        Return f
-    End Function
 
     Private Function Digits(ByVal s As String) As String
         Return New String(If(s, "").Where(AddressOf Char.IsDigit).ToArray())

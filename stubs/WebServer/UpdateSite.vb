@@ -1,10 +1,6 @@
-' Stands in for the update server that Start.exe reads: serves the files of update/ beside this source by their name.
+' Stands in for the update server that Start.exe reads: serves the files of update/ beside WebServer.exe by their name.
 Module UpdateSite
-    Private ReadOnly Folder As String = Path.Combine(Path.GetDirectoryName(Here()), "update")
-
-    Private Function Here(<Runtime.CompilerServices.CallerFilePath> Optional ByVal f As String = "") As String
-        Return f
-    End Function
+    Private ReadOnly Folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update")
 
     Public Function Serve(ByVal ctx As HttpListenerContext) As Boolean
         Dim f = Path.Combine(Folder, Path.GetFileName(ctx.Request.Url.AbsolutePath))
