@@ -7,7 +7,9 @@ Module Program
     ' uid, main id, password, name, business name, phone, e-mail, permit (Y/N)
     Private Members As New List(Of String())
     Private ReadOnly Organs As String()() = ("bank:테스트은행:testbank|bank:국민은행:kbstar|bank:신한은행:shinhan|bank:우리은행:woori|" &
-        "card:테스트카드:testcard|card:국민카드:kbcard|card:신한카드:shinhancard|card:삼성카드:samsungcard").Split("|"c).Select(Function(s) s.Split(":"c)).ToArray()
+        "card:테스트카드:testcard|card:국민카드:kbcard|card:신한카드:shinhancard|card:삼성카드:samsungcard|cash:현금:cash|stock:테스트증권:teststock|" &
+        "insu:테스트보험:testinsu|other:건강보험심사평가원:hira|other:여신금융(카드매출):cardsales|other:요양정보(보험매출):medicare|" &
+        "other:홈택스(개인):hometaxp|other:홈택스(사업자):hometaxb|asset:자산:asset|debt:부채:debt").Split("|"c).Select(Function(s) s.Split(":"c)).ToArray()
 
     Function Main(ByVal args() As String) As Integer
         If args.Length > 1 AndAlso args(0) <> "adduser" Then MembersFile = args(1)
