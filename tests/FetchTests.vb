@@ -44,11 +44,12 @@ Public Class FetchTests
     End Function
 
     ' What the wizard runs after its last page (AddnewAccount): organ, dlgAccountLists, SaveAccountON; returns the new keys.
-    Private Shared Function AddByID(uc As ucAccountMain, pwd As String, act As Func(Of Form, Boolean)) As String
-        Dim s1 As New dlgStepAccount With {.dlgAccountType = 2, .dlgAccountTypeName = "은행"}
+    ' The test bank's ledgers, or with card the test card's.
+    Private Shared Function AddByID(uc As ucAccountMain, pwd As String, act As Func(Of Form, Boolean), Optional card As Boolean = False) As String
+        Dim s1 As New dlgStepAccount With {.dlgAccountType = If(card, 3, 2), .dlgAccountTypeName = If(card, "신용카드", "은행")}
         Dim s2 As New dlgStepOwner With {.dlgOwnerIDX = uc.ucMFile.MBookID & "_1", .dlgOwnerName = "홍길동", .dlgOwnerType = 1}
-        Dim s3 As New dlgStepMethod With {.dlgStep = 4, .dlgRefreshType = 2, .dlgOwnerIDX = s2.dlgOwnerIDX, .dlgOrganName = "테스트은행",
-            .dlgOrganCode = "testbank", .dlgSiteID = "bankuser", .dlgSitePWD = pwd, .dlgScriptName = "testbank_id.xml"}
+        Dim s3 As New dlgStepMethod With {.dlgStep = 4, .dlgRefreshType = 2, .dlgOwnerIDX = s2.dlgOwnerIDX, .dlgOrganName = If(card, "테스트카드", "테스트은행"),
+            .dlgOrganCode = If(card, "testcard", "testbank"), .dlgSiteID = If(card, "carduser", "bankuser"), .dlgSitePWD = pwd, .dlgScriptName = If(card, "testcard_id.xml", "testbank_id.xml")}
         Dim a As Object() = {s1, s2, s3, ""}
         Drive(Sub() TradeTests.Call(uc, "AddNewAccountNextStep", a), act)
         Return a(3)
@@ -60,6 +61,15 @@ Public Class FetchTests
         If d Is Nothing OrElse Not TypeOf d.gcLists.DataSource Is DataTable OrElse CType(d.gcLists.DataSource, DataTable).Rows.Count = 0 Then Return False
         rows = CType(d.gcLists.DataSource, DataTable).Copy()
         Press(If(d.btNext.Enabled AndAlso rows.Columns.Contains("isselect") AndAlso rows.Select("isselect=1").Length > 0, d.btNext, d.btCancel))
+        Return True
+    End Function
+
+    ' In dlgTradeLists once every ledger has a status: list and trades get its grids; saves on success, else closes.
+    Private Shared Function Reviewed(fm As Form, ByRef list As DataTable, ByRef trades As DataTable) As Boolean
+        Dim d = TryCast(fm, zenvoDor.dlgTradeLists), st = If(d Is Nothing, Nothing, TryCast(d.gcLists.DataSource, DataTable))
+        If st Is Nothing OrElse st.Rows.Cast(Of DataRow).Any(Function(r) "" & r("status") = "") OrElse Application.OpenForms.OfType(Of zenvoDor.dlgProg).Any() OrElse ProgOf(d) IsNot Nothing Then Return False
+        list = st.Copy() : trades = CType(d.gcTrade.DataSource, DataTable).Copy()
+        Press(If(d.btSave.Enabled AndAlso "" & st.Rows(0)("status") = "성공", d.btSave, d.btClose))
         Return True
     End Function
 
@@ -94,11 +104,7 @@ Public Class FetchTests
                       If inp IsNot Nothing Then
                           inp.txtSiteID.Text = "bankuser" : inp.txtSitePWD.Text = "bank1234" : asked += 1 : Press(inp.btSave) : Return True
                       End If
-                      Dim d = TryCast(fm, zenvoDor.dlgTradeLists), st = If(d Is Nothing, Nothing, TryCast(d.gcLists.DataSource, DataTable))
-                      If st Is Nothing OrElse st.Rows.Cast(Of DataRow).Any(Function(r) "" & r("status") = "") OrElse Application.OpenForms.OfType(Of zenvoDor.dlgProg).Any() OrElse ProgOf(d) IsNot Nothing Then Return False
-                      list = st.Copy() : trades = CType(d.gcTrade.DataSource, DataTable).Copy()
-                      Press(If(d.btSave.Enabled AndAlso "" & st.Rows(0)("status") = "성공", d.btSave, d.btClose))
-                      Return True
+                      Return Reviewed(fm, list, trades)
                   End Function
         Dim one = Function(from As Date) New Dictionary(Of String, ucAccountMain.ACCOUNTREFRESHIDXS) From {{"refresh1",
             New ucAccountMain.ACCOUNTREFRESHIDXS With {.IDX = 1, .AccountIDX = "j8_1", .Date1 = from.ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
@@ -128,6 +134,29 @@ Public Class FetchTests
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one(Today.AddDays(-30)), Nothing, False), bad)
         Assert.False(ok)
         Assert.Equal({"실패", "220", "아이디/패스워드를 확인하세요."}, {CStr(list.Rows(0)("status")), CStr(trades.Rows(0)(0)), CStr(trades.Rows(0)(1))})
+        Assert.Equal(want, saved())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CardFetchFindsTheCardAndSavesItsApprovalsOnce()
+        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("j8c", uc, frm), rows As DataTable = Nothing, list As DataTable = Nothing, trades As DataTable = Nothing
+        Using frm
+        Assert.Equal("'j8c_1'", AddByID(uc, "card1234", Function(fm) Pick(fm, rows), True))
+        Assert.Equal("1|9410-1234-5678-9012|테스트비즈카드-1", String.Join(",", rows.Rows.Cast(Of DataRow).Select(Function(r) r("isselect") & "|" & r("accnumber") & "|" & r("accname"))))
+        Assert.Equal("테스트비즈카드-1|10|2", Query(f, "SELECT ainame,atidx,airefreshmethod FROM account"))
+        Dim one As New Dictionary(Of String, ucAccountMain.ACCOUNTREFRESHIDXS) From {{"refresh1", New ucAccountMain.ACCOUNTREFRESHIDXS With {
+            .IDX = 1, .AccountIDX = "j8c_1", .Date1 = Today.AddDays(-30).ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
+        Dim ok As Boolean, saved = Function() Query(f, "SELECT tiremark,tilmoney,tirmoney,ticardname,ticardnumber,tibiznumber,timemo FROM tradeinfo WHERE aiidx='j8c_1' ORDER BY tidate")
+        Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one, Nothing, False), Function(fm) Reviewed(fm, list, trades))
+        Assert.True(ok)
+        Assert.Equal({"성공", "3"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount"))})
+        Const want = "한빛약국|0|45000|테스트카드|9410123456789012|123-45-67890|의약품,서울식당|0|38000|테스트카드|9410123456789012|234-56-78901|식대," &
+            "오피스마트|0|120000|테스트카드|9410123456789012|345-67-89012|사무용품"
+        Assert.Equal(want, saved())
+        ' The same period again adds nothing.
+        Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one, Nothing, False), Function(fm) Reviewed(fm, list, trades))
+        Assert.Equal({"성공", "0"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount"))})
         Assert.Equal(want, saved())
         End Using
     End Sub

@@ -1,6 +1,7 @@
-' Stands in for the scraping script server (www.bookscripts.example, scripts.example) and a test bank site (testbank.example).
-' Scripts are scrap/<code>.xml, one per institution for every method (<code>_cert/_id/_quick.xml); the bank's users,
-' accounts and trades are read from scrap/testbank.txt on each request.
+' Stands in for the scraping script server (www.bookscripts.example, scripts.example), a test bank site (testbank.example)
+' and a test card site (testcard.example). Scripts are scrap/<code>.xml, one per institution for every method
+' (<code>_cert/_id/_quick.xml); a site's users, accounts (cards) and trades (approvals) are read from scrap/<site>.txt
+' on each request.
 Module ScrapSite
     Private ReadOnly Folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "scrap")
     ' session token -> user ID, and the account number (digits) when logged in by the quick method
@@ -26,10 +27,10 @@ Module ScrapSite
             Send(ctx, File.ReadAllBytes(fn), "text/xml")
             Return True
         End If
-        If host <> "testbank.example" Then Return False
+        If host <> "testbank.example" AndAlso host <> "testcard.example" Then Return False
         ' U,id,password,name | A,user id,number,password,deposit type,name | T,number,date or -days,time,remark,content,custom,in,out
         Dim f = Program.Form(ctx), s As String() = Nothing, t As String
-        Dim rows = File.ReadAllLines(Path.Combine(Folder, "testbank.txt")).Where(Function(l) l <> "" AndAlso Not l.StartsWith("#")).Select(Function(l) l.Split(","c)).ToArray()
+        Dim rows = File.ReadAllLines(Path.Combine(Folder, host.Split("."c)(0) & ".txt")).Where(Function(l) l <> "" AndAlso Not l.StartsWith("#")).Select(Function(l) l.Split(","c)).ToArray()
         Sessions.TryGetValue(If(f("session"), ""), s)
         Dim mine = rows.Where(Function(r) r(0) = "A" AndAlso s IsNot Nothing AndAlso r(1) = s(0) AndAlso (s(1) = "" OrElse Digits(r(2)) = s(1))).ToList()
         ' An account's trades in date order with the running balance: date, time, remark, content, custom, in, out, balance.
@@ -76,7 +77,7 @@ Module ScrapSite
             Case Else
                 Return False
         End Select
-        Send(ctx, Encoding.UTF8.GetBytes("<html><head><meta charset=""utf-8""><title>테스트은행</title></head><body>" & vbLf & t & vbLf & "</body></html>"), "text/html")
+        Send(ctx, Encoding.UTF8.GetBytes("<html><head><meta charset=""utf-8""><title>" & If(host = "testcard.example", "테스트카드", "테스트은행") & "</title></head><body>" & vbLf & t & vbLf & "</body></html>"), "text/html")
         Return True
     End Function
 End Module
