@@ -9,10 +9,10 @@ Friend Module Sv
     Function NewID() As String
         Return "t" & Guid.NewGuid().ToString("N").Substring(0, 8)
     End Function
-    ' Registers a member as dlgMemberJoin.btJoin_Click posts it.
+    ' Registers a member as dlgMemberJoin.btJoin_Click posts it, without the optional e-mail.
     Function Join(ByVal uid As String, ByVal pw As String, Optional ByVal mid As String = "") As Boolean
         Dim d = "username=" & uid & "&uid=" & uid & "&mid=" & If(mid = "", uid, mid) & "&upass=" & sylaVio.mdWebCom.EncryptPassword(pw) &
-            "&bizname=행복의원&mphone=010-1234-5678&email=a@b.example&utype=register&srvicecode=brarovan"
+            "&bizname=행복의원&mphone=010-1234-5678&email=&utype=register&srvicecode=brarovan"
         Return sylaVio.mdLogin.MemberJoin(d, "")
     End Function
     ' mdLogin.LoginOnLine: returns its code, the server's answer and the message.

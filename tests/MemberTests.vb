@@ -46,7 +46,7 @@ Public Class MemberTests
         p.StandardInput.Close() : p.WaitForExit()
     End Sub
 
-    ' m8s8: the password check (a wrong one first), then dlgMember with a mismatch, then the change.
+    ' m8s8: the password check (a wrong one first), then dlgMember with a mismatch, then the change (no e-mail: an empty box).
     <Fact>
     Public Sub MemberInfoChangeAfterThePasswordCheck()
         Dim id = NewID()

@@ -196,6 +196,16 @@ Namespace DevExpress.XtraEditors
             MyBase.OnTextChanged(e)
             If Not mLock Then SetValue(ParseText(Text), False)
         End Sub
+        ' Setting Text sets EditValue, also when the text is already the same (no TextChanged then).
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(v As String)
+                MyBase.Text = v
+                If Not mLock Then SetValue(ParseText(Text), False)
+            End Set
+        End Property
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
             MyBase.OnKeyPress(e)
             If e.Handled OrElse Char.IsControl(e.KeyChar) Then Return
