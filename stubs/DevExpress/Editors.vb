@@ -612,7 +612,7 @@ Namespace DevExpress.XtraEditors
         Public Event EditValueChanged As EventHandler
         Public Event EditValueChanging As ChangingEventHandler
         Public Event SelectedIndexChanged As EventHandler
-        Private mIdx As Integer = -1, mBuilding As Boolean
+        Private mIdx As Integer = -1, mBuilding As Boolean, mValue As Object
         Public Sub New()
             AddHandler Properties.Items.Changed, Sub() Build()
         End Sub
@@ -626,17 +626,17 @@ Namespace DevExpress.XtraEditors
                 Dim ce As New ChangingEventArgs(EditValue, If(i >= 0, Properties.Items(i).Value, Nothing))
                 RaiseEvent EditValueChanging(Me, ce) : Properties.RaiseChanging(Me, ce)
                 If ce.Cancel Then Build() : Return
-                mIdx = i : Build()
+                mIdx = i : mValue = Nothing : Build()
                 RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
                 RaiseEvent EditValueChanged(Me, EventArgs.Empty) : Properties.RaiseChanged(Me, EventArgs.Empty)
             End Set
         End Property
         Public Property EditValue As Object
             Get
-                Return If(mIdx >= 0 AndAlso mIdx < Properties.Items.Count, Properties.Items(mIdx).Value, Nothing)
+                Return If(mIdx >= 0 AndAlso mIdx < Properties.Items.Count, Properties.Items(mIdx).Value, mValue)
             End Get
             Set(v As Object)
-                SelectedIndex = Properties.Items.GetItemIndexByValue(v)
+                SelectedIndex = Properties.Items.GetItemIndexByValue(v) : mValue = v
             End Set
         End Property
         Private Sub Build()
