@@ -1,5 +1,4 @@
 Imports braroVanAccount
-Imports DevExpress.XtraEditors.Controls
 Imports Xunit
 
 ''' <summary>Ledgers (004 ucAccountMain, menu m2s1, issue 8), hosted as 006 account.vb hosts it; owner u1_o 홍길동, and the
@@ -117,18 +116,20 @@ Public Class LedgerTests
 
     <Fact>
     Public Sub FetchMethodAndPeriodPopups()
-        Dim f = NewFile(True), uc = Host(f)
+        Dim f = NewFile(True), uc = Host(f), g = uc.gcLists.Controls.OfType(Of DataGridView)().First()
         Focus(uc, "u1_1")
-        Dim c As New ComponentModel.CancelEventArgs, m As New QueryResultValueEventArgs, p As New QueryResultValueEventArgs
-        TradeTests.Call(uc, "ripopeRType_QueryPopUp", uc, c) ' RefreshStatus asks the institution's status
-        Assert.False(c.Cancel)
+        ' A cell's popup opened as its button opens it, an item picked, then the popup's OK; RefreshStatus asks the institution's status.
+        Dim pick = Sub(caption As String, choose As Action, ok As Control)
+                       g.CurrentCell = g.CurrentRow.Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.HeaderText = caption).Index)
+                       g.BeginEdit(True)
+                       Dim ed = DirectCast(uc.gvLists.ActiveEditor, DevExpress.XtraEditors.PopupBaseEdit)
+                       ed.ShowPopup() : choose() : Press(ok)
+                       Assert.False(ed.IsPopupOpen)
+                   End Sub
+        pick("조회방법", Sub() uc.rgRefreshType.EditValue = 2, uc.btRTypeOK)
         Assert.Equal({True, True, True}, uc.rgRefreshType.Properties.Items.Take(3).Select(Function(i) i.Enabled).ToArray())
-        uc.rgRefreshType.EditValue = 2
-        TradeTests.Call(uc, "ripopeRType_QueryResultValue", uc, m)
-        TradeTests.Call(uc, "ripopcRDate_QueryPopUp", uc, c)
-        uc.rgRefreshTerm.SelectedIndex = 2
-        TradeTests.Call(uc, "ripopcRDate_QueryResultValue", uc, p)
-        Assert.Equal({"아이디", "3개월", "1"}, {m.Value, p.Value, Row(uc, "u1_1")("refreshrun").ToString()})
+        pick("기간", Sub() uc.rgRefreshTerm.SelectedIndex = 2, uc.btTermOK)
+        Assert.Equal({"아이디", "3개월", "1"}, {uc.gvLists.GetFocusedRowCellDisplayText("methodcaption"), uc.gvLists.GetFocusedRowCellDisplayText("termcaption"), Row(uc, "u1_1")("refreshrun").ToString()})
         Assert.Equal({2L, 2L}, {CLng(DataFile.Scalar(f, "SELECT airefreshmethod FROM account")), CLng(DataFile.Scalar(f, "SELECT airefreshterm FROM account"))})
     End Sub
 

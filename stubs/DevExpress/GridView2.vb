@@ -187,6 +187,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Footer IsNot Nothing Then Footer.Invalidate()
         End Sub
         Public Sub Focus()
+            If TypeOf mEditor Is PopupBaseEdit Then DirectCast(mEditor, PopupBaseEdit).ClosePopup()
             If Dgv IsNot Nothing Then Dgv.Focus()
         End Sub
         Public ReadOnly Property IsFocusedView As Boolean
