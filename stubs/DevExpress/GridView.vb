@@ -147,6 +147,8 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim t As String
             If c.ColumnEdit IsNot Nothing AndAlso Not TypeOf c.ColumnEdit Is RepositoryItemCheckEdit Then
                 t = If(c.DisplayFormat.FormatString <> "" AndAlso TypeOf c.ColumnEdit Is RepositoryItemTextEdit AndAlso Not TypeOf c.ColumnEdit Is RepositoryItemLookUpEditBase AndAlso Not DirectCast(c.ColumnEdit, RepositoryItemTextEdit).Mask.UseMaskAsDisplayFormat, c.DisplayFormat.GetDisplayText(v), c.ColumnEdit.GetDisplayText(v))
+            ElseIf TypeOf v Is Date AndAlso c.DisplayFormat.FormatString = "" Then
+                t = CDate(v).ToShortDateString()
             Else
                 t = c.DisplayFormat.GetDisplayText(v)
             End If
