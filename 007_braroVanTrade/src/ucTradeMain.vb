@@ -144,6 +144,9 @@ Public Class ucTradeMain
         If cmbInsuType.Visible = True AndAlso cmbInsuType.SelectedIndex = -1 Then Return True
         iAccountType = Val(ucAccountSelect.ucReadSelectRowValue("attype"))
         iAccountPart = Val(ucAccountSelect.ucReadSelectRowValue("atpart"))
+        ' Mono lays out only visible anchored controls, so a hidden list keeps a stale size; both
+        ' lists take their anchored bounds (3 px margins) before one is shown.
+        ucTCLists.Bounds = New Rectangle(3, ucTCLists.Top, Width - 6, Height - ucTCLists.Top - 3) : ucTSLists.Bounds = ucTCLists.Bounds
 
         If IsCommonFormType(iAccountType, iAccountPart) = True Then
             ucTCLists.ucAccountIDX = ucAccountSelect.ucSelectIDX
