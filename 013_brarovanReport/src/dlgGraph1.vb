@@ -1008,12 +1008,8 @@ Public Class dlgGraph1
         End Try
         SetGridRowStyle = True
     End Function
-    ' The preview part of a row takes the back colour of the row style whose value it holds.
     Private Sub gvLists_CustomDrawRowPreview(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowObjectCustomDrawEventArgs)
-        Dim gv As DevExpress.XtraGrid.Views.Grid.GridView = sender
-        For Each fc As DevExpress.XtraGrid.StyleFormatCondition In gv.FormatConditions
-            If "" & gv.GetRowCellValue(e.RowHandle, fc.Column) = "" & fc.Value1 Then e.Appearance.BackColor = fc.Appearance.BackColor
-        Next
+        mdGrid.DrawRowPreviewBack(sender, e)
     End Sub
     ''' <summary>
     ''' Right-aligns every column from iStart on. Column 0, the label, keeps its default alignment.

@@ -681,4 +681,10 @@ errorroutine:
   End Sub
 
 
+  ' The preview part of a row takes the back colour of the row style whose value it holds.
+  Friend Sub DrawRowPreviewBack(ByVal gv As GridView, ByVal e As RowObjectCustomDrawEventArgs)
+    For Each fc As StyleFormatCondition In gv.FormatConditions
+      If "" & gv.GetRowCellValue(e.RowHandle, fc.Column) = "" & fc.Value1 Then e.Appearance.BackColor = fc.Appearance.BackColor
+    Next
+  End Sub
 End Module
