@@ -147,12 +147,12 @@ Public Class FetchTests
         Assert.Equal("테스트비즈카드-1|10|2", Query(f, "SELECT ainame,atidx,airefreshmethod FROM account"))
         Dim one As New Dictionary(Of String, ucAccountMain.ACCOUNTREFRESHIDXS) From {{"refresh1", New ucAccountMain.ACCOUNTREFRESHIDXS With {
             .IDX = 1, .AccountIDX = "j8c_1", .Date1 = Today.AddDays(-30).ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
-        Dim ok As Boolean, saved = Function() Query(f, "SELECT tiremark,tilmoney,tirmoney,ticardname,ticardnumber,tibiznumber,timemo FROM tradeinfo WHERE aiidx='j8c_1' ORDER BY tidate")
+        Dim ok As Boolean, saved = Function() Query(f, "SELECT tiremark,titime,tilmoney,tirmoney,ticardname,ticardnumber,tibiznumber,timemo FROM tradeinfo WHERE aiidx='j8c_1' ORDER BY tidate")
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one, Nothing, False), Function(fm) Reviewed(fm, list, trades))
         Assert.True(ok)
         Assert.Equal({"성공", "3"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount"))})
-        Const want = "한빛약국|0|45000|테스트카드|9410123456789012|123-45-67890|의약품,서울식당|0|38000|테스트카드|9410123456789012|234-56-78901|식대," &
-            "오피스마트|0|120000|테스트카드|9410123456789012|345-67-89012|사무용품"
+        Const want = "한빛약국|12:30:00|0|45000|테스트카드|9410123456789012|123-45-67890|의약품,서울식당|19:05:00|0|38000|테스트카드|9410123456789012|234-56-78901|식대," &
+            "오피스마트|09:40:00|0|120000|테스트카드|9410123456789012|345-67-89012|사무용품"
         Assert.Equal(want, saved())
         ' The same period again adds nothing.
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one, Nothing, False), Function(fm) Reviewed(fm, list, trades))

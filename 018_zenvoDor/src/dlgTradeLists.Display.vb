@@ -259,6 +259,7 @@ Partial Public Class dlgTradeLists
 				rsz.Fields("aiidx").Value = rsv.Fields("aiidx").Value
 				rsz.Fields("tiorder").Value = rsv.Fields("tiorder").Value
 				rsz.Fields("tidate").Value = rsv.Fields("tidate").Value
+				rsz.Fields("titime").Value = rsv.Fields("titime").Value
 				rsz.Fields("tistatus").Value = rsv.Fields("tistatus").Value
 				rsz.Fields("ilidx").Value = rsv.Fields("loweridx").Value
 				rsz.Fields("tilmoney").Value = rsv.Fields("tilmoney").Value
