@@ -118,12 +118,17 @@ Public Class LedgerTests
     Public Sub FetchMethodAndPeriodPopups()
         Dim f = NewFile(True), uc = Host(f), g = uc.gcLists.Controls.OfType(Of DataGridView)().First()
         Focus(uc, "u1_1")
-        ' A cell's popup opened as its button opens it, an item picked, then the popup's OK; RefreshStatus asks the institution's status.
+        ' A click on a cell opens its editor, which stays open (the licence is unexpired, so the grid's click handler runs
+        ' on), and its button opens the popup; an item picked, then the popup's OK; RefreshStatus asks the institution's status.
         Dim pick = Sub(caption As String, choose As Action, ok As Control)
-                       g.CurrentCell = g.CurrentRow.Cells(g.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.HeaderText = caption).Index)
-                       g.BeginEdit(True)
+                       Dim r = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.HeaderText = caption).Index, g.CurrentRow.Index, False)
+                       For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                           GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
+                       Next
                        Dim ed = DirectCast(uc.gvLists.ActiveEditor, DevExpress.XtraEditors.PopupBaseEdit)
-                       ed.ShowPopup() : choose() : Press(ok)
+                       Press(ed.Controls.OfType(Of Button)().Single())
+                       Assert.True(ed.IsPopupOpen)
+                       choose() : Press(ok)
                        Assert.False(ed.IsPopupOpen)
                    End Sub
         pick("조회방법", Sub() uc.rgRefreshType.EditValue = 2, uc.btRTypeOK)

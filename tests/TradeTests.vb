@@ -96,4 +96,22 @@ Public Class TradeTests
         Assert.Equal(2L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE timemo='일괄'"))
         d.Close() : b.Close()
     End Sub
+
+    ' The trades page's add button opens dlgCommImput; both amounts emptied save a trade of 0, as the form's checks allow.
+    <Fact>
+    Public Sub EmptiedAmountsSaveAsZero()
+        Dim f = DataFile.NewFile() : DataFile.AddSampleRows(f)
+        BraroVan.mdmain.gFile = f : BraroVan.mdmain.gTradeForm.iAccountIDX = "u1_3"
+        Using t As New BraroVan.Trade
+            t.Show()
+            DataTests.WaitFor(Function() t.ucTMain.ucTCLists.gcLists.DataSource IsNot Nothing)
+            Play(Sub() Press(t.ucTMain.ucTCLists.btAdd), OnForm("dlgCommImput", Sub(x)
+                                                                                    Dim d = DirectCast(x, dlgCommImput)
+                                                                                    d.txtRemark.Text = "빈금액" : d.txtLMoney.Text = "" : d.txtRMoney.Text = ""
+                                                                                    Press(d.btSave)
+                                                                                End Sub), OnForm("dlgCommImput", Sub(x) Click(x, "btClose")))
+            Assert.Empty(Msgs)
+            Assert.Equal(1L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE tiremark='빈금액' AND tilmoney=0 AND tirmoney=0"))
+        End Using
+    End Sub
 End Class

@@ -133,6 +133,7 @@ Namespace DevExpress.XtraEditors
         Protected mProps As RepositoryItemTextEdit
         Protected mValue As Object
         Protected mLock As Boolean
+        Private mLeaving As Boolean
         Public Event EditValueChanged As EventHandler
         Public Event EditValueChanging As ChangingEventHandler
         Public Sub New()
@@ -187,7 +188,7 @@ Namespace DevExpress.XtraEditors
             RaiseEvent EditValueChanged(Me, EventArgs.Empty) : mProps.RaiseChanged(Me, EventArgs.Empty)
         End Sub
         Protected Overridable Function FormatValue(v As Object) As String
-            Return mProps.FormatEditValue(v, Focused)
+            Return mProps.FormatEditValue(v, Focused AndAlso Not mLeaving)
         End Function
         Protected Overridable Function ParseText(t As String) As Object
             Return mProps.ParseText(t)
@@ -218,7 +219,8 @@ Namespace DevExpress.XtraEditors
         End Sub
         Protected Overrides Sub OnLeave(e As EventArgs)
             MyBase.OnLeave(e)
-            mLock = True : Text = mProps.FormatEditValue(mValue, False) : mLock = False
+            ' The editor's own display text; Focused is still True while Leave is raised.
+            mLeaving = True : mLock = True : Text = FormatValue(mValue) : mLock = False : mLeaving = False
         End Sub
         Protected Overrides Sub OnCreateControl()
             MyBase.OnCreateControl()
@@ -300,11 +302,18 @@ Namespace DevExpress.XtraEditors
             If ce.Cancel Then Return
             Dim c = CreatePopupControl()
             If c Is Nothing Then Return
-            c.Location = Point.Empty : c.Visible = True
+            FreePopup()
+            ' The control sits in a panel of the popup's own, so that disposing the popup (at the next open or with the
+            ' editor) takes the lists it made, while a designer's PopupContainerControl goes back to its form on closing.
+            Dim home = If(TypeOf c Is PopupContainerControl, c.Parent, Nothing), p As New Panel With {.Size = c.Size}
+            c.Location = Point.Empty : c.Visible = True : p.Controls.Add(c)
             mDrop = New ToolStripDropDown With {.AutoSize = True, .Padding = Padding.Empty}
-            Dim h As New ToolStripControlHost(c) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
+            Dim h As New ToolStripControlHost(p) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
             mDrop.Items.Add(h)
-            AddHandler mDrop.Closed, Sub(s, ev) OnPopupClosed(c)
+            AddHandler mDrop.Closed, Sub(s, ev)
+                                         If home IsNot Nothing Then c.Visible = False : c.Parent = home
+                                         OnPopupClosed(c)
+                                     End Sub
             RaiseEvent Popup(Me, EventArgs.Empty)
             mDrop.Show(Me, New Point(0, Height))
             c.Focus()
@@ -314,6 +323,14 @@ Namespace DevExpress.XtraEditors
         End Sub
         Public Sub ClosePopup()
             If mDrop IsNot Nothing Then mDrop.Close()
+        End Sub
+        Private Sub FreePopup()
+            If IsPopupOpen Then ClosePopup()
+            If mDrop IsNot Nothing Then mDrop.Dispose() : mDrop = Nothing
+        End Sub
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then FreePopup()
+            MyBase.Dispose(disposing)
         End Sub
         Friend Overrides Sub PerformButtonClick(b As EditorButton)
             MyBase.PerformButtonClick(b)
@@ -646,7 +663,7 @@ Namespace DevExpress.XtraEditors
             For i = 0 To n - 1
                 Dim k = i
                 Dim r As New RadioButton With {.Text = Properties.Items(i).Description, .Checked = (i = mIdx), .AutoSize = False, .Enabled = Properties.Items(i).Enabled AndAlso Not Properties.ReadOnly}
-                If Properties.Columns = 1 OrElse Height > Width Then r.SetBounds(2, 2 + i * Math.Max(20, (Height - 4) \ Math.Max(n, 1)), Width - 4, 20) Else r.SetBounds(2 + i * ((Width - 4) \ n), (Height - 20) \ 2, (Width - 4) \ n, 20)
+                If Properties.Columns = 1 OrElse Height > Width OrElse (Properties.Columns = 0 AndAlso n * 20 <= Height - 4) Then r.SetBounds(2, 2 + i * Math.Max(20, (Height - 4) \ Math.Max(n, 1)), Width - 4, 20) Else r.SetBounds(2 + i * ((Width - 4) \ n), (Height - 20) \ 2, (Width - 4) \ n, 20)
                 Ap.Apply(r, Properties.Appearance)
                 AddHandler r.CheckedChanged, Sub(s, e) If Not mBuilding AndAlso DirectCast(s, RadioButton).Checked Then SelectedIndex = k
                 Controls.Add(r)

@@ -245,7 +245,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Next
         End Sub
         Public Function UpdateCurrentRow() As Boolean
-            CloseEditor()
             Dim r = GetDataRow(mFocused)
             If r IsNot Nothing Then r.EndEdit()
             Return True

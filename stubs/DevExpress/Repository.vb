@@ -74,7 +74,7 @@ Namespace DevExpress.XtraEditors.Repository
             If Mask.MaskType = XtraEditors.Mask.MaskType.Numeric Then
                 Dim d As Decimal
                 If Decimal.TryParse(t.Replace(",", "").Replace("%", ""), d) Then Return d
-                Return If(t = "", Nothing, CObj(0D))
+                Return 0D
             End If
             Return t
         End Function
