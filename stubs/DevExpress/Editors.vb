@@ -296,6 +296,15 @@ Namespace DevExpress.XtraEditors
                 Return mDrop IsNot Nothing AndAlso mDrop.Visible
             End Get
         End Property
+        ' Mono's Close leaves a closed popup as the keyboard capture that later clicks read; Escape (its Dismiss)
+        ' releases it before the popup is disposed.
+        Private Class PopupWindow
+            Inherits ToolStripDropDown
+            Protected Overrides Sub Dispose(disposing As Boolean)
+                If disposing Then ProcessDialogKey(Keys.Escape)
+                MyBase.Dispose(disposing)
+            End Sub
+        End Class
         Public Overridable Sub ShowPopup()
             Dim ce As New CancelEventArgs
             RaiseEvent QueryPopUp(Me, ce) : DirectCast(mProps, RepositoryItemPopupBase).RaiseQueryPopUp(Me, ce)
@@ -307,7 +316,7 @@ Namespace DevExpress.XtraEditors
             ' editor) takes the lists it made, while a designer's PopupContainerControl goes back to its form on closing.
             Dim home = If(TypeOf c Is PopupContainerControl, c.Parent, Nothing), p As New Panel With {.Size = c.Size}
             c.Location = Point.Empty : c.Visible = True : p.Controls.Add(c)
-            mDrop = New ToolStripDropDown With {.AutoSize = True, .Padding = Padding.Empty}
+            mDrop = New PopupWindow With {.AutoSize = True, .Padding = Padding.Empty}
             Dim h As New ToolStripControlHost(p) With {.Margin = Padding.Empty, .Padding = Padding.Empty, .AutoSize = False, .Size = c.Size}
             mDrop.Items.Add(h)
             AddHandler mDrop.Closed, Sub(s, ev)
