@@ -73,6 +73,8 @@ Public Class LedgerTests
         Dim a = Row(uc, "u1_1"), b = Row(uc, "u1_2")
         Assert.Equal({"생활비", "110-123-456789", "OFF", "홍길동", "테스트은행"}, {a("ainame"), a("ainumber"), a("methodcaption"), a("owname"), a("oiname")})
         Assert.Equal({"입출금", "333-22-111111", "아이디", "홍길동", "테스트은행"}, {b("ainame"), b("ainumber"), b("methodcaption"), b("owname"), b("oiname")})
+        ' The list opened empty: its balance column is still a number (formatted n0) for the ledgers added to it.
+        Assert.IsType(Of Double)(b("accountsum"))
         Assert.Equal("110-123-456789", mdCommon.getDecryptData("u1", DataFile.Scalar(f, "SELECT ainumber FROM account WHERE aiidx='u1_1'")))
         ' The institution login is kept encrypted in organinfo and goes with the request for the institution's accounts.
         Dim rs = DataFile.Sql(f, "SELECT oiid,oipwd FROM organinfo")

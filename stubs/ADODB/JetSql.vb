@@ -122,7 +122,27 @@ Friend Module JetSql
         For Each t In {GetType(String), GetType(Double), GetType(Long), GetType(Integer), GetType(Boolean), GetType(Date)}
             If ts.Contains(t) Then Return t
         Next
-        Return GetType(String)
+        Return If(Computed(rs.Jet, rs.Names(i)), GetType(String))
+    End Function
+
+    ''' <summary>With no value to go by, Jet types a computed column by what it computes: SUM, AVG and VAL give Double and
+    ''' COUNT Integer, also as a branch of IIF. The column is found by its alias in the outer select list.</summary>
+    Private Function Computed(jet As String, name As String) As Type
+        Dim t = Tok.Matches(If(jet, "")).Cast(Of Match)().Select(Function(m) m.Value).Where(Function(s) s.Trim() <> "").ToList()
+        Dim start = t.FindIndex(Function(s) s.Equals("SELECT", StringComparison.OrdinalIgnoreCase)) + 1, d = 0
+        For k = start To t.Count - 1
+            If t(k) = "(" Then d += 1
+            If t(k) = ")" Then d -= 1
+            If d > 0 OrElse Not (t(k) = "," OrElse t(k).Equals("FROM", StringComparison.OrdinalIgnoreCase)) Then Continue For
+            If k - start >= 3 AndAlso t(k - 2).Equals("AS", StringComparison.OrdinalIgnoreCase) AndAlso t(k - 1).Trim("["c, "]"c).Equals(name, StringComparison.OrdinalIgnoreCase) Then
+                Dim m = Regex.Match(String.Join(" ", t.GetRange(start, k - 2 - start)), "^(IIF \( .* , )?(SUM|AVG|VAL|COUNT) \(", RegexOptions.IgnoreCase)
+                If Not m.Success Then Return Nothing
+                Return If(m.Groups(2).Value.ToUpperInvariant() = "COUNT", GetType(Integer), GetType(Double))
+            End If
+            If t(k) <> "," Then Exit For
+            start = k + 1
+        Next
+        Return Nothing
     End Function
 
     Friend Function Column(c As Connection, sql As String) As List(Of String)

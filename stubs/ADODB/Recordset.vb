@@ -5,7 +5,7 @@ Public Class Recordset
     Public Property CursorLocation As CursorLocationEnum = CursorLocationEnum.adUseServer
     Public Property Index As String = ""
     Friend Names As New List(Of String), Decl As New List(Of String), Rows As New List(Of Object()), Rids As New List(Of Long)
-    Friend Pos As Integer, Table As String, Con As Connection, IsOpen As Boolean
+    Friend Pos As Integer, Table As String, Jet As String, Con As Connection, IsOpen As Boolean
     Friend Pending As Dictionary(Of Integer, Object), Adding As Boolean
     Private ReadOnly _fields As New Fields(Me)
 
@@ -22,7 +22,7 @@ Public Class Recordset
     Private Shared ReadOnly Simple As New Text.RegularExpressions.Regex("^\s*SELECT\s+(?!DISTINCT\b|TOP\b)([^()]*?)\s+FROM\s+\[?(\w+)\]?(\s+(AS\s+)?(?!WHERE\b|ORDER\b)\w+)?\s*((WHERE|ORDER\s+BY)\b.*)?;?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
 
     Friend Sub Load(c As Connection, jet As String, edit As Boolean, prms As Parameters, Optional tbl As String = Nothing)
-        Con = c
+        Con = c : Me.Jet = jet
         If edit AndAlso tbl Is Nothing Then
             Dim m = Simple.Match(jet)
             If m.Success AndAlso jet.IndexOf(" JOIN ", StringComparison.OrdinalIgnoreCase) < 0 Then tbl = m.Groups(2).Value
