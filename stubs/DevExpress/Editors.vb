@@ -296,13 +296,13 @@ Namespace DevExpress.XtraEditors
                 Return mDrop IsNot Nothing AndAlso mDrop.Visible
             End Get
         End Property
-        ' Mono's Close leaves a closed popup as the keyboard capture that later clicks read; Escape (its Dismiss)
-        ' releases it before the popup is disposed.
+        ' Mono's Close leaves a closed popup as the keyboard capture that takes the form's typing and later clicks;
+        ' Escape (its Dismiss) releases it as soon as the popup is closed, however it closes.
         Private Class PopupWindow
             Inherits ToolStripDropDown
-            Protected Overrides Sub Dispose(disposing As Boolean)
-                If disposing Then ProcessDialogKey(Keys.Escape)
-                MyBase.Dispose(disposing)
+            Protected Overrides Sub OnClosed(e As ToolStripDropDownClosedEventArgs)
+                MyBase.OnClosed(e)
+                ProcessDialogKey(Keys.Escape)
             End Sub
         End Class
         Public Overridable Sub ShowPopup()
@@ -485,7 +485,8 @@ Namespace DevExpress.XtraEditors
             RaiseEvent DateTimeChanged(Me, EventArgs.Empty)
         End Sub
         Protected Overrides Function CreatePopupControl() As Control
-            Dim mc As New MonthCalendar With {.MaxSelectionCount = 1}
+            ' A font of the calendar's own: Mono's MonthCalendar draws no days in the form's Korean font.
+            Dim mc As New MonthCalendar With {.MaxSelectionCount = 1, .Font = New Font(FontFamily.GenericSansSerif, 8)}
             If TypeOf mValue Is Date Then mc.SetDate(CDate(mValue))
             AddHandler mc.DateSelected, Sub(s, ev)
                                             ClosePopup()
