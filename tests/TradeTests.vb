@@ -109,7 +109,7 @@ Public Class TradeTests
                                                                                     Dim d = DirectCast(x, dlgCommImput)
                                                                                     d.txtRemark.Text = "빈금액" : d.txtLMoney.Text = "" : d.txtRMoney.Text = ""
                                                                                     Press(d.btSave)
-                                                                                End Sub), OnForm("dlgCommImput", Sub(x) Click(x, "btClose")))
+                                                                                End Sub, Function(x) Not DirectCast(x, dlgCommImput).tmrStart.Enabled), OnForm("dlgCommImput", Sub(x) Click(x, "btClose")))
             Assert.Empty(Msgs)
             Assert.Equal(1L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE tiremark='빈금액' AND tilmoney=0 AND tirmoney=0"))
         End Using
