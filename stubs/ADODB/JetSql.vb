@@ -128,19 +128,14 @@ Friend Module JetSql
     ''' <summary>With no value to go by, Jet types a computed column by what it computes: SUM, AVG and VAL give Double and
     ''' COUNT Integer, also as a branch of IIF. The column is found by its alias in the outer select list.</summary>
     Private Function Computed(jet As String, name As String) As Type
-        Dim t = Tok.Matches(If(jet, "")).Cast(Of Match)().Select(Function(m) m.Value).Where(Function(s) s.Trim() <> "").ToList()
-        Dim start = t.FindIndex(Function(s) s.Equals("SELECT", StringComparison.OrdinalIgnoreCase)) + 1, d = 0
-        For k = start To t.Count - 1
-            If t(k) = "(" Then d += 1
-            If t(k) = ")" Then d -= 1
-            If d > 0 OrElse Not (t(k) = "," OrElse t(k).Equals("FROM", StringComparison.OrdinalIgnoreCase)) Then Continue For
-            If k - start >= 3 AndAlso t(k - 2).Equals("AS", StringComparison.OrdinalIgnoreCase) AndAlso t(k - 1).Trim("["c, "]"c).Equals(name, StringComparison.OrdinalIgnoreCase) Then
-                Dim m = Regex.Match(String.Join(" ", t.GetRange(start, k - 2 - start)), "^(IIF \( .* , )?(SUM|AVG|VAL|COUNT) \(", RegexOptions.IgnoreCase)
-                If Not m.Success Then Return Nothing
-                Return If(m.Groups(2).Value.ToUpperInvariant() = "COUNT", GetType(Integer), GetType(Double))
-            End If
-            If t(k) <> "," Then Exit For
-            start = k + 1
+        Dim t = Tok.Matches(If(jet, "")).Cast(Of Match)().Select(Function(m) m.Value).ToList()
+        Dim s = t.FindIndex(Function(x) x.Equals("SELECT", StringComparison.OrdinalIgnoreCase))
+        If s < 0 Then Return Nothing
+        For Each it In SelectItems(t, s)
+            If it.Count < 3 OrElse Not t(it(it.Count - 2)).Equals("AS", StringComparison.OrdinalIgnoreCase) OrElse Not t(it(it.Count - 1)).Trim("["c, "]"c).Equals(name, StringComparison.OrdinalIgnoreCase) Then Continue For
+            Dim m = Regex.Match(String.Join(" ", it.Take(it.Count - 2).Select(Function(x) t(x))), "^(IIF \( .* , )?(SUM|AVG|VAL|COUNT) \(", RegexOptions.IgnoreCase)
+            If Not m.Success Then Return Nothing
+            Return If(m.Groups(2).Value.ToUpperInvariant() = "COUNT", GetType(Integer), GetType(Double))
         Next
         Return Nothing
     End Function
@@ -206,20 +201,26 @@ Friend Module JetSql
         Return If(limit Is Nothing, sql, sql & " LIMIT " & limit)
     End Function
 
+    ''' <summary>The items of the select list that starts at token s: each item's token indices, whitespace left out.</summary>
+    Private Function SelectItems(t As List(Of String), s As Integer) As List(Of List(Of Integer))
+        Dim items As New List(Of List(Of Integer)), cur As New List(Of Integer), d = 0, k = s + 1
+        While k < t.Count
+            Dim u = t(k).ToUpperInvariant()
+            If d = 0 AndAlso (u = "FROM" OrElse u = "UNION" OrElse u = ")") Then Exit While
+            If u = "(" Then d += 1
+            If u = ")" Then d -= 1
+            If d = 0 AndAlso u = "," Then items.Add(cur) : cur = New List(Of Integer) Else If t(k).Trim() <> "" Then cur.Add(k)
+            k += 1
+        End While
+        items.Add(cur)
+        Return items
+    End Function
+
     ''' <summary>Jet lets a select item use an alias defined before it in the same list; SQLite needs the expression.</summary>
     Private Sub ReuseAliases(c As Connection, t As List(Of String))
         For s = 0 To t.Count - 1
             If Not t(s).Equals("SELECT", StringComparison.OrdinalIgnoreCase) Then Continue For
-            Dim items As New List(Of List(Of Integer)), cur As New List(Of Integer), d = 0, k = s + 1
-            While k < t.Count
-                Dim u = t(k).ToUpperInvariant()
-                If d = 0 AndAlso (u = "FROM" OrElse u = "UNION" OrElse u = ")") Then Exit While
-                If u = "(" Then d += 1
-                If u = ")" Then d -= 1
-                If d = 0 AndAlso u = "," Then items.Add(cur) : cur = New List(Of Integer) Else If t(k).Trim() <> "" Then cur.Add(k)
-                k += 1
-            End While
-            items.Add(cur)
+            Dim items = SelectItems(t, s)
             Dim aliases As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
             For Each it In items
                 For j = 0 To it.Count - 1
