@@ -98,6 +98,7 @@ Public Class TradeTests
     End Sub
 
     ' The trades page's add button opens dlgCommImput; both amounts emptied save a trade of 0, as the form's checks allow.
+    ' The dialog stays open; a sale (u1_6 현금매출) then entered as money out is refused, as before the save.
     <Fact>
     Public Sub EmptiedAmountsSaveAsZero()
         Dim f = DataFile.NewFile() : DataFile.AddSampleRows(f)
@@ -107,11 +108,15 @@ Public Class TradeTests
             DataTests.WaitFor(Function() t.ucTMain.ucTCLists.gcLists.DataSource IsNot Nothing)
             Play(Sub() Press(t.ucTMain.ucTCLists.btAdd), OnForm("dlgCommImput", Sub(x)
                                                                                     Dim d = DirectCast(x, dlgCommImput)
-                                                                                    d.txtRemark.Text = "빈금액" : d.txtLMoney.Text = "" : d.txtRMoney.Text = ""
+                                                                                    d.txtRemark.Text = "빈금액" : d.glueItem.EditValue = "u1_6" : d.txtLMoney.Text = "" : d.txtRMoney.Text = ""
                                                                                     Press(d.btSave)
-                                                                                End Sub, Function(x) Not DirectCast(x, dlgCommImput).tmrStart.Enabled), OnForm("dlgCommImput", Sub(x) Click(x, "btClose")))
-            Assert.Empty(Msgs)
+                                                                                End Sub, Function(x) Not DirectCast(x, dlgCommImput).tmrStart.Enabled),
+                 OnForm("dlgCommImput", Sub(x)
+                                            DirectCast(x, dlgCommImput).txtRMoney.Text = "30000" : Click(x, "btSave")
+                                        End Sub), Msg(), OnForm("dlgCommImput", Sub(x) Click(x, "btClose")))
+            Assert.Equal({"매출계정과목이 선택되었습니다. [입금]란에 입력하세요."}, Msgs)
             Assert.Equal(1L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE tiremark='빈금액' AND tilmoney=0 AND tirmoney=0"))
+            Assert.Equal(0L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE tirmoney=30000"))
         End Using
     End Sub
 End Class

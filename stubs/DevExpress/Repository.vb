@@ -148,7 +148,7 @@ Namespace DevExpress.XtraEditors.Repository
             Return MyBase.GetDisplayText(v)
         End Function
     End Class
-    ' Lookup editors: DataSource rows, ValueMember kept as EditValue, DisplayMember shown.
+    ' Lookup editors: DataSource rows, ValueMember kept as EditValue, DisplayMember shown. Setting the source it already holds keeps rows and focus.
     Public Class RepositoryItemLookUpEditBase
         Inherits RepositoryItemPopupBase
         Private mDS As Object
@@ -157,7 +157,7 @@ Namespace DevExpress.XtraEditors.Repository
                 Return mDS
             End Get
             Set(v As Object)
-                mDS = v : OnDataSourceSet()
+                If v IsNot mDS Then mDS = v : OnDataSourceSet()
             End Set
         End Property
         Friend Overridable Sub OnDataSourceSet()
