@@ -89,11 +89,17 @@ Public Class TradeTests
         d.txtRemark.EditValue = "문구점" : d.txtRMoney.EditValue = 45000
         Assert.Equal(-1, [Call](d, "SaveData"))
         Assert.Equal(45000.0, DataFile.Scalar(f, "SELECT titotalmoney FROM tradeinfo WHERE tiremark='문구점'"))
-        Dim b As New dlgBatchEdit With {.dlgMFile = f, .dlgAccountIDX = "u1_3", .dlgAccountType = 2, .dlgAccountPart = 1, .dlgDataRows = Rows(uc).Take(2).ToArray(), .dlgItemType = 1}
+        ' The two edited trades move to the end of the date-sorted list and stay the selected, focused rows.
+        Dim edited = Rows(uc).Take(2).ToArray()
+        uc.gvLists.ClearSelection() : uc.gvLists.FocusedRowHandle = 0 : uc.gvLists.SelectRow(0) : uc.gvLists.SelectRow(1)
+        Dim b As New dlgBatchEdit With {.dlgMFile = f, .dlgAccountIDX = "u1_3", .dlgAccountType = 2, .dlgAccountPart = 1, .dlgDataRows = edited, .dlgItemType = 1}
         b.Show() : DataTests.WaitFor(Function() Not b.tmrStart.Enabled)
         b.isMemo.Checked = True : b.txtMemo.EditValue = "일괄"
+        b.isDate.Checked = True : b.txtDate.EditValue = New Date(Year(Now), 12, 5)
         Assert.True([Call](b, "DataSave"))
         Assert.Equal(2L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE timemo='일괄'"))
+        Assert.Equal(edited, uc.gvLists.GetSelectedRows().Select(Function(h) uc.gvLists.GetDataRow(h)).OrderBy(Function(r) Array.IndexOf(edited, r)).ToArray())
+        Assert.Same(edited(0), uc.gvLists.GetDataRow(uc.gvLists.FocusedRowHandle))
         d.Close() : b.Close()
     End Sub
 

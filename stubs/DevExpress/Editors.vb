@@ -60,7 +60,7 @@ Namespace DevExpress.XtraEditors
             Dim t = Text
             If AllowHtmlString Then t = System.Text.RegularExpressions.Regex.Replace(t, "<[^>]*>", "")
             Using b As New SolidBrush(If(Enabled, If(a.ForeColor.IsEmpty, ForeColor, a.ForeColor), SystemColors.GrayText))
-                e.Graphics.DrawString(t, If(a.Font, Font), b, r, f)
+                e.Graphics.DrawString(t, If(a.Font, Font), b, Rectangle.FromLTRB(r.Left + Padding.Left, r.Top + Padding.Top, r.Right - Padding.Right, r.Bottom - Padding.Bottom), f)
             End Using
             If BorderStyle <> BorderStyles.NoBorder AndAlso BorderStyle <> BorderStyles.Default Then ControlPaint.DrawBorder(e.Graphics, r, Color.Gray, ButtonBorderStyle.Solid)
         End Sub

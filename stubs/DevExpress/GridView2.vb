@@ -65,7 +65,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
     ' Display rows: Kind 0 = data, 1 = group, 2 = group footer.
     Friend Class DRow
-        Public Kind As Integer, Handle As Integer, Level As Integer, First As Integer, Last As Integer
+        Public Kind As Integer, Handle As Integer, Level As Integer, First As Integer, Last As Integer, Row As DataRow
     End Class
 
     Public Class GridView
@@ -256,7 +256,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If mUpd > 0 OrElse mInData Then Return
             mInData = True
             Try
-                Dim focusRow = GetDataRow(mFocused), selRows = mSel.Select(Function(h) GetDataRow(h)).Where(Function(r) r IsNot Nothing).ToList()
+                ' The view may have re-sorted already: take the rows that the handles stood for when the rows were built.
+                Dim built = Function(h As Integer) If(DataHandle(h) >= 0 AndAlso DataHandle(h) < mDataDisp.Count, mDisp(mDataDisp(DataHandle(h))).Row, Nothing)
+                Dim focusRow = built(mFocused), selRows = mSel.Select(Function(h) built(h)).Where(Function(r) r IsNot Nothing).ToList()
                 Dim srt = String.Join(",", SortedColumns.Where(Function(c) mDV.Table.Columns.Contains(c.FieldName)).Select(Function(c) "[" & c.FieldName & "]" & If(c.SortOrder = ColumnSortOrder.Descending, " DESC", "")))
                 RemoveHandler mDV.ListChanged, AddressOf OnListChanged
                 If mDV.Sort <> srt Then mDV.Sort = srt
@@ -294,7 +296,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 Next
                 For Each g In open : g.Last = h : Next
                 mDataDisp.Add(mDisp.Count)
-                mDisp.Add(New DRow With {.Kind = 0, .Handle = h, .Level = keys.Length})
+                mDisp.Add(New DRow With {.Kind = 0, .Handle = h, .Level = keys.Length, .Row = mDV(h).Row})
                 prev = keys
             Next
             For l = open.Count - 1 To 0 Step -1
