@@ -82,14 +82,14 @@ Public Class TradeTests
     <Fact>
     Public Sub EnterOneTradeAndBatchEdit()
         Dim f As sylaVio.cMBFile = Nothing
-        Dim uc = BankList(f), t = CType(uc.gcLists.DataSource, DataTable)
+        Dim uc = BankList(f, pre:="UPDATE tradeinfo SET tiorder=10 WHERE tiidx='u1_t7'"), t = CType(uc.gcLists.DataSource, DataTable)
         Dim d As New dlgCommImput With {.dlgMFile = f, .dlgAccountIDX = "u1_3", .dlgAccountType = 2, .dlgAccountPart = 1, .dlgDataRow = t.NewRow()}
         d.dlgDataRow("tiidx") = ""
         d.Show() : [Call](d, "DisplayData")
         d.txtRemark.EditValue = "문구점" : d.txtRMoney.EditValue = 45000
         Assert.Equal(-1, [Call](d, "SaveData"))
         Assert.Equal(45000.0, DataFile.Scalar(f, "SELECT titotalmoney FROM tradeinfo WHERE tiremark='문구점'"))
-        ' The two edited trades move to the end of the date-sorted list and stay the selected, focused rows.
+        ' The two edited trades move to the end of the date-sorted list, their order flipped by tiorder (3/3's made 10), and stay the selected, focused rows in display order.
         Dim edited = Rows(uc).Take(2).ToArray()
         uc.gvLists.ClearSelection() : uc.gvLists.FocusedRowHandle = 0 : uc.gvLists.SelectRow(0) : uc.gvLists.SelectRow(1)
         Dim b As New dlgBatchEdit With {.dlgMFile = f, .dlgAccountIDX = "u1_3", .dlgAccountType = 2, .dlgAccountPart = 1, .dlgDataRows = edited, .dlgItemType = 1}
@@ -100,6 +100,7 @@ Public Class TradeTests
         Assert.Equal(2L, DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo WHERE timemo='일괄'"))
         Assert.Equal(edited, uc.gvLists.GetSelectedRows().Select(Function(h) uc.gvLists.GetDataRow(h)).OrderBy(Function(r) Array.IndexOf(edited, r)).ToArray())
         Assert.Same(edited(0), uc.gvLists.GetDataRow(uc.gvLists.FocusedRowHandle))
+        Assert.Equal(uc.gvLists.GetSelectedRows().OrderBy(Function(h) h), uc.gvLists.GetSelectedRows())
         d.Close() : b.Close()
     End Sub
 

@@ -265,7 +265,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 AddHandler mDV.ListChanged, AddressOf OnListChanged
                 BuildRows()
                 Dim oldF = mFocused
-                mSel = selRows.Select(Function(r) FindHandle(r, -1)).Where(Function(h) h >= 0).ToList()
+                mSel = selRows.Select(Function(r) FindHandle(r, -1)).Where(Function(h) h >= 0).OrderBy(Function(h) DispIndex(h)).ToList()
                 Dim nf = If(focusRow Is Nothing, GridControl.InvalidRowHandle, FindHandle(focusRow, oldF))
                 If nf = GridControl.InvalidRowHandle AndAlso mDisp.Count > 0 Then nf = If(oldF >= 0 AndAlso oldF < DataRowCount, oldF, If(DataRowCount > 0, Math.Max(0, Math.Min(oldF, DataRowCount - 1)), mDisp(0).Handle))
                 If mDisp.Count = 0 Then nf = GridControl.InvalidRowHandle
