@@ -25,7 +25,7 @@ Public Class CmpSeed
         Call SetKey(m_SeedKey)
         Call EncryptString(strID, strEncID)
 
-        strEncID = Replace(strEncID, vbNullChar, "")
+        strEncID = RTrim(Replace(strEncID, vbNullChar, ""))
         ' Output shorter than 16 characters yields an empty ID instead of a partial one.
         If Len(strEncID) < 16 Then
             GetSeedKeyID = ""
