@@ -104,6 +104,8 @@ Public Class smConnector
                     Return Me.ConnectXML
             End Select
         Catch ex As Exception
+            Me.ErrorNumber = Err.Number
+            Me.ErrorString = ex.Message
             Return False
         End Try
     End Function
@@ -194,18 +196,23 @@ Public Class smConnector
         Try
             ' Convert before defaulting: the defaults below are already in "name:value" form, and
             ' EditWininetHeaders would throw on them because they lack ":=:".
+            Dim strOrgHeaders As String = Me.pelbeZo.headers
             Call EditWininetHeaders(Me.pelbeZo.headers)
             Call WinInetHeaderCheck(Me.pelbeZo.headers)
             Me.m_WiniNet.HttpInfo = pelbeZo
-            isSuccess = Me.m_WiniNet.GetHtml
+            Dim strSentHeaders As String = Me.pelbeZo.headers
+            Try
+                isSuccess = Me.m_WiniNet.GetHtml
+            Finally
+                Me.pelbeZo.headers = strOrgHeaders
+            End Try
             If isSuccess = True Then
                 Me.ResponseString = Me.m_WiniNet.HTMLSource
                 Me.ResponseByte = m_WiniNet.HTMLByte
                 Me.DecodeString(Me.ResponseString, Me.pelbeZo.ResponseDataKOREncType)
                 ' ResponseHeaders gets the request header text built above, not headers read from
-                ' the reply. Because the string was passed ByRef, pelbeZo.headers now holds the
-                ' "name:value" text too.
-                Me.ResponseHeaders = Me.pelbeZo.headers
+                ' the reply.
+                Me.ResponseHeaders = strSentHeaders
             Else
                 Me.ResponseString = ""
                 Me.ResponseHeaders = ""
@@ -372,6 +379,8 @@ Public Class smConnector
             Me.ErrorString = Err.Description
             Me.ErrorNumber = Err.Number
             Return False
+        Finally
+            If Not (m_Response Is Nothing) Then m_Response.Close()
         End Try
         Return True
     End Function
@@ -616,9 +625,8 @@ Public Class smConnector
                 ' ASCII turns every non-ASCII character into "?".
                 Return System.Text.Encoding.ASCII.GetBytes(strPData)
             Case pelbeZo.enmEncType.EucKR
-                ' EucKR sends UTF-16 little-endian bytes, two per character, so "ab" becomes 4
-                ' bytes. ContentLength follows this byte count.
-                Return System.Text.Encoding.Unicode.GetBytes(strPData)
+                ' EucKR sends EUC-KR bytes. ContentLength follows this byte count.
+                Return System.Text.Encoding.GetEncoding("euc-kr").GetBytes(strPData)
             Case pelbeZo.enmEncType.JSON
                 Return System.Text.Encoding.UTF8.GetBytes(strPData)
             Case pelbeZo.enmEncType.UTF_8
@@ -634,7 +642,7 @@ Public Class smConnector
 #Region "HTTP 기본 헤더 설정"
     Private Function AddRequestHeaderHTTPDef(ByRef pReq As HttpWebRequest, ByVal strHeader As String) As Boolean
         If pReq.Accept = "" Then
-            pReq.Accept = "*.*"
+            pReq.Accept = "*/*"
         End If
         If pReq.UserAgent = "" Then
             pReq.UserAgent = "Mozilla/4.0 (compatible; MSIE 6.0; Windows NT 5.0)"
@@ -705,10 +713,9 @@ Public Class smConnector
                     Case "content-type"
                         pReq.ContentType = strKV(1)
                     Case "cookie"
-                        Dim cCookie As New System.Net.Cookie(strKV(0), strKV(1))
-                        pReq.CookieContainer.Add(cCookie)
+                        pReq.CookieContainer.SetCookies(pReq.RequestUri, Replace(strKV(1), ";", ","))
                     Case "host"
-                        pReq.Headers.Add(HttpRequestHeader.Host, strKV(1))
+                        pReq.Host = strKV(1)
                     Case "referer"
                         pReq.Referer = strKV(1)
                     Case "x-requested-with"
