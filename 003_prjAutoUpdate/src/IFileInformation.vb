@@ -126,8 +126,7 @@ Friend Class IFileInformation
 			' 파일 버전 얻기
 			m_strFileVersion = GetFileVersion
 			
-			' The error number is discarded. On failure, size and dates set before the error stay,
-			' and the rest keep their earlier values.
+			' The error number is discarded. On failure, size and dates are cleared.
 			dummy = GetFileInfo
 			
 		End Set
@@ -210,6 +209,10 @@ Friend Class IFileInformation
 		Catch ex As Exception
 			' Result is 0 on success, else the VB error number.
 			GetFileInfo = Err.Number
+			m_dFileSize = 0
+			m_strCreateDate = ""
+			m_strAppendDate = ""
+			m_strLastUpDate = ""
 		End Try
 	End Function
 	
