@@ -12,7 +12,7 @@ Friend Class IRegister
 	Private Declare Function RegDeleteKey Lib "advapi32.dll"  Alias "RegDeleteKeyA"(ByVal hKey As Integer, ByVal lpSubKey As String) As Integer
 	Private Declare Function RegDeleteValue Lib "advapi32.dll"  Alias "RegDeleteValueA"(ByVal hKey As Integer, ByVal lpValueName As String) As Integer
 	Private Declare Function RegCreateKey Lib "advapi32.dll"  Alias "RegCreateKeyA"(ByVal hKey As Integer, ByVal lpSubKey As String, ByRef phkResult As Integer) As Integer
-	Private Declare Function RegCreateKeyEx Lib "advapi32.dll"  Alias "RegCreateKeyExA"(ByVal hKey As Long, ByVal lpSubKey As String, ByVal Reserved As Long, ByVal lpClass As String, ByVal dwOptions As Long, ByVal samDesired As Long, ByVal lpSecurityAttributes As Long, ByVal phkResult As Long, ByVal lpdwDisposition As Long) As Long
+	Private Declare Function RegCreateKeyEx Lib "advapi32.dll"  Alias "RegCreateKeyExA"(ByVal hKey As Integer, ByVal lpSubKey As String, ByVal Reserved As Integer, ByVal lpClass As String, ByVal dwOptions As Integer, ByVal samDesired As Integer, ByVal lpSecurityAttributes As Integer, ByRef phkResult As Integer, ByRef lpdwDisposition As Integer) As Integer
 	Private Declare Function RegOpenKey Lib "advapi32.dll"  Alias "RegOpenKeyA"(ByVal hKey As Integer, ByVal lpSubKey As String, ByRef phkResult As Integer) As Integer
 	Private Declare Function RegOpenKeyEx Lib "advapi32.dll"  Alias "RegOpenKeyExA"(ByVal hKey As Integer, ByVal lpSubKey As String, ByVal Reserved As Integer, ByVal samDesired As Integer, ByRef phkResult As Integer) As Integer
 	Private Declare Function RegQueryValueEx Lib "advapi32.dll"  Alias "RegQueryValueExA"(ByVal hKey As Integer, ByVal lpValueName As String, ByVal lpReserved As Integer, ByRef lpType As Integer, ByRef lpData As String, ByRef lpcbData As Integer) As Integer
@@ -38,10 +38,11 @@ Friend Class IRegister
 	Private Const KEY_QUERY_VALUE As Integer = &H1
 	Private Const KEY_SET_VALUE As Integer = &H2
 	
-	Private Const KEY_READ As Boolean = STANDARD_RIGHTS_READ
-	Private Const KEY_WRITE As Boolean = STANDARD_RIGHTS_WRITE
-	Private Const KEY_EXECUTE As Boolean = KEY_READ
-	Private Const KEY_ALL_ACCESS As Boolean = STANDARD_RIGHTS_ALL
+	Private Const KEY_READ As Integer = ((STANDARD_RIGHTS_READ Or KEY_QUERY_VALUE Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY) And (Not SYNCHRONIZE))
+	Private Const KEY_WRITE As Integer = ((STANDARD_RIGHTS_WRITE Or KEY_SET_VALUE Or KEY_CREATE_SUB_KEY) And (Not SYNCHRONIZE))
+	Private Const KEY_EXECUTE As Integer = KEY_READ
+	Private Const KEY_ALL_ACCESS As Integer = ((STANDARD_RIGHTS_ALL Or KEY_QUERY_VALUE Or KEY_SET_VALUE Or KEY_CREATE_SUB_KEY Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY Or KEY_CREATE_LINK) And (Not SYNCHRONIZE))
+	Private Const ERROR_MORE_DATA As Integer = 234
 	' Reg Data Types
 	Private Const REG_SZ As Short = 1 ' Unicode nul terminated string
 	Private Const REG_BINARY As Short = 3 ' Binary data in any form
@@ -118,10 +119,12 @@ Friend Class IRegister
 	Public Function UnRegsvrLuncher(ByVal strFileName As String) As Integer
 		Dim bReturnValue As Boolean
 		
-		If UCase(Right(Trim(strFileName), 4)) = ".EXE" Then
-			bReturnValue = RegsvrLuncher(" /unregserver " & strFileName)
-		Else
-			bReturnValue = RegsvrLuncher(" /u/s " & strFileName)
+		If FileExists(strFileName) = True Then
+			If UCase(Right(Trim(strFileName), 4)) = ".EXE" Then
+				bReturnValue = (Shell("""" & strFileName & """ /unregserver", AppWinStyle.MinimizedFocus) <> 0)
+			Else
+				bReturnValue = (Shell(szWindowSystemPath & "\regsvr32.exe /u /s """ & strFileName & """", AppWinStyle.MinimizedFocus) <> 0)
+			End If
 		End If
 		
 		UnRegsvrLuncher = CInt(bReturnValue)
@@ -135,7 +138,7 @@ Friend Class IRegister
 		' This first call only learns the type and byte length. The data is read by a second call
 		' into a buffer of that length.
 		lResult = RegQueryValueEx(hKey, "SetupPath", 0, lDataTypeValue, 0, lValueLength)
-		If lResult = 0 Then
+		If lResult = 0 Or lResult = ERROR_MORE_DATA Then
 			' Only REG_SZ is read. Any other type, including REG_BINARY, returns Nothing.
 			If lDataTypeValue = REG_SZ Then
 				strBuf = New String(vbNullChar, lValueLength)
