@@ -525,6 +525,7 @@ Module basFunc
     If (r = NOERROR) Then
       path = Space(512)
       r = SHGetPathFromIDList(itemIDL.mkid.cb, path)
+      CoTaskMemFree(itemIDL.mkid.cb)
       ' The path ends at the first NUL written by SHGetPathFromIDList, and the rest of the
       ' 512-space buffer is cut off.
       GetSpecialfolder = Left(path, InStr(path, Chr(0)) - 1)

@@ -1,4 +1,4 @@
-/* Stand-in for the kernel32/shell32 calls on Start.exe's (003) path: special folders, full path names, Sleep. */
+/* Stand-in for the kernel32/shell32/ole32 calls on Start.exe's (003) path: special folders, full path names, Sleep. */
 #include <stdio.h>
 #include <stdlib.h>
 #include <string.h>
@@ -29,3 +29,5 @@ int GetFullPathNameA(const char *name, int len, char *buf, char *part)
 }
 
 void Sleep(int ms) { usleep(ms * 1000); }
+
+void CoTaskMemFree(int pidl) { (void)pidl; } /* the pidls above are CSIDL numbers: nothing to free */
