@@ -194,6 +194,7 @@ Friend Class frmTest
 
 
         For iCnt = 0 To strlist_file.Length - 1
+            If Trim(strlist_file(iCnt)) = "" Then Continue For
             t_bol = pFileDown.FileDownLoad(szServerBasicDownPath & "/", strlist_file(iCnt), True)
             If t_bol = False Then
                 Exit For
@@ -243,6 +244,7 @@ Friend Class frmTest
             GetSetupInfo = True
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information, "GetSetupInfo")
+            If iFile <> 0 Then FileClose(iFile)
         End Try
     End Function
 
@@ -262,17 +264,23 @@ Friend Class frmTest
             If m_VistaUserName = "" Then
                 strParam = "Software\Microsoft\Protected Storage System Provider"
                 HkeyCurrentUserKey = Registry.CurrentUser.OpenSubKey(strParam)
-                keys = HkeyCurrentUserKey.GetSubKeyNames()
-                m_VistaUserName = Trim(keys(0))
-                HkeyCurrentUserKey.Close()
+                If Not HkeyCurrentUserKey Is Nothing Then
+                    keys = HkeyCurrentUserKey.GetSubKeyNames()
+                    If keys.Length > 0 Then m_VistaUserName = Trim(keys(0))
+                    HkeyCurrentUserKey.Close()
+                End If
 
                 If m_VistaUserName = "" Then
                     strParam = "Software\Microsoft\Internet Explorer\InternetRegistry\REGISTRY\USER"
                     HkeyCurrentUserKey = Registry.CurrentUser.OpenSubKey(strParam)
-                    keys = HkeyCurrentUserKey.GetSubKeyNames()
-                    HkeyCurrentUserKey.Close()
-                    m_VistaUserName = Trim(keys(0))
-                    bol_HKK = True
+                    If Not HkeyCurrentUserKey Is Nothing Then
+                        keys = HkeyCurrentUserKey.GetSubKeyNames()
+                        HkeyCurrentUserKey.Close()
+                        If keys.Length > 0 Then
+                            m_VistaUserName = Trim(keys(0))
+                            bol_HKK = True
+                        End If
+                    End If
                 End If
             End If
 
@@ -545,6 +553,7 @@ Friend Class frmTest
             GetDownListInfo = True
         Catch ex As Exception
             MsgBox(Err.Description, MsgBoxStyle.Information, "GetDownListInfo")
+            If iFile <> 0 Then FileClose(iFile)
         End Try
     End Function
 
