@@ -8,7 +8,7 @@ Friend Module mPrjFunc
     Private Declare Function SHGetPathFromIDList Lib "shell32.dll" Alias "SHGetPathFromIDListA" (ByVal pidl As Integer, ByVal pszPath As String) As Integer
 
     Public Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpString As String, ByVal lpFileName As String) As Integer
-    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Long, ByVal lpFileName As String) As Long
+    Public Declare Function GetPrivateProfileString Lib "kernel32" Alias "GetPrivateProfileStringA" (ByVal lpApplicationName As String, ByVal lpKeyName As String, ByVal lpDefault As String, ByVal lpReturnedString As String, ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
     Const BIF_RETURNONLYFSDIRS As Integer = 1
     Const BIF_DONTGOBELOWDOMAIN As Integer = 2
@@ -57,6 +57,7 @@ Friend Module mPrjFunc
         '버퍼를 생성
         strPath = Space(512)
         nReturn = SHGetPathFromIDList(pIDL, strPath)
+        Marshal.FreeCoTaskMem(New IntPtr(pIDL))
 
         If nReturn Then
             ' The API writes a null-terminated path into the space-filled buffer, so the text is
