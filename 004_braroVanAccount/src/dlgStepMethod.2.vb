@@ -58,11 +58,13 @@ Partial Friend Class dlgStepMethod
         lueOrganName.Enabled = dlgAccountPart <> 10
         If lueOrganName.EditValue <> "" Then
             Dim strpart As String = lueOrganName.EditValue
+            Dim accountType As Object = cmbOffAccountPart.EditValue
             ' Blanking the value and then restoring it makes EditValueChanging fire again for the
             ' preselected institution. That reruns the account-type filter, the status check and
             ' ChangeOrganInfo. It depends on the handler ignoring the empty value in between.
             lueOrganName.EditValue = ""
             lueOrganName.EditValue = strpart
+            cmbOffAccountPart.EditValue = accountType
         End If
     End Sub
 
@@ -184,7 +186,7 @@ Partial Friend Class dlgStepMethod
             If m_OrgRefer.IsRequireCertID Then
                 txtCertID.Focus()
             ElseIf m_OrgRefer.IsRequireCertPWD Then
-                txtCertPWD.Focus()
+                txtCertIDPWD.Focus()
             Else
                 btNext.Focus()
             End If
@@ -194,7 +196,7 @@ Partial Friend Class dlgStepMethod
     Private Sub txtCertID_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCertID.KeyPress
         If e.KeyChar = vbCr Then
             If m_OrgRefer.IsRequireCertPWD Then
-                txtCertPWD.Focus()
+                txtCertIDPWD.Focus()
             Else
                 btNext.Focus()
             End If
@@ -363,12 +365,6 @@ Partial Friend Class dlgStepMethod
                     dlgCertPWD = txtCertPWD.Text.Trim
                 End If
 
-                dlgCertName = ucCert.ucSelSignName
-                dlgCertPublish = ucCert.ucSelSignpublish
-                dlgCertValid = ucCert.ucSelSignValid
-                dlgCertType = ucCert.ucSelSignType
-
-                dlgCertPWD = txtCertPWD.Text.Trim
                 dlgAccountName = txtSignAccName.Text.Trim
                 dlgSiteID = txtCertID.Text.Trim
                 dlgSitePWD = txtCertIDPWD.Text.Trim
@@ -390,6 +386,7 @@ Partial Friend Class dlgStepMethod
                     dlgCertValid = ucCert.ucSelSignValid
                     dlgCertType = ucCert.ucSelSignType
                     dlgCertPWD = txtCertPWD.Text.Trim
+                    dlgCertPath = ucCert.ucSelSignPath
                 End If
 
                 dlgAccountName = txtIDAccountName.Text.Trim
@@ -411,6 +408,7 @@ Partial Friend Class dlgStepMethod
                     dlgCertValid = ucCert.ucSelSignValid
                     dlgCertType = ucCert.ucSelSignType
                     dlgCertPWD = txtCertPWD.Text.Trim
+                    dlgCertPath = ucCert.ucSelSignPath
                 End If
 
                 dlgAccountNumber = txtSpeedAccountnumber.Text.Trim()
