@@ -243,7 +243,7 @@ Module mdAccount
         ' owtype 1 shows the first label and any other value shows the second. Columns.Item
         ' indexes below follow this SELECT order, so reordering the SELECT changes which column is
         ' hidden and captioned.
-        strSQL = "SELECT owidx,owname,owsid,IIF(owtype=1,'개인','사업자') AS [ownertype] FROM ownerinfo ORDER BY oiname "
+        strSQL = "SELECT owidx,owname,owsid,IIF(owtype=1,'개인','사업자') AS [ownertype] FROM ownerinfo ORDER BY owname "
 
         If (mdDB.OpenReadOnlyRecord(con, rs, strSQL) = True) Then
             ' The DataTable is filled from the ADODB recordset.
@@ -260,7 +260,7 @@ Module mdAccount
             lue.DisplayMember = "owname"
             lue.ValueMember = "owidx"
         End If
-        rs.Close()
+        If ((rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0) Then rs.Close()
         rs = Nothing
         da = Nothing
 
@@ -295,7 +295,7 @@ Module mdAccount
             lue.DisplayMember = "owname"
             lue.ValueMember = "owidx"
         End If
-        rs.Close()
+        If ((rs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0) Then rs.Close()
         rs = Nothing
         da = Nothing
 
