@@ -20,10 +20,12 @@ Module mdCommon
         Dim i As Integer
         Dim nr As DataRow = Nothing
 
-        ' Values are replaced in place. A DBNull in the column makes CStr throw.
+        ' Values are replaced in place. A DBNull in the column is left as it is.
         For i = 0 To tbl.Rows.Count - 1
             nr = tbl.Rows(i)
-            nr.Item(strFieldName) = getDecryptData(strKey, CStr(nr.Item(strFieldName)))
+            If Not IsDBNull(nr.Item(strFieldName)) Then
+                nr.Item(strFieldName) = getDecryptData(strKey, CStr(nr.Item(strFieldName)))
+            End If
         Next i
 
         Return (True)
