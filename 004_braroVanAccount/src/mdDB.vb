@@ -42,7 +42,7 @@ Module mdDB
     Friend Function FindFieldValue(ByRef con As ADODB.Connection, ByVal strQ As String, ByVal strFldName As String) As Object
         ' Returns 0 for no rows or a NULL field, and Nothing if the query or field read throws,
         ' after showing the error.
-        Dim rsetCommon As ADODB.Recordset
+        Dim rsetCommon As ADODB.Recordset = Nothing
         Dim objReturn As Object = Nothing
 
         Try
@@ -63,6 +63,8 @@ Module mdDB
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
+        Finally
+            If rsetCommon IsNot Nothing AndAlso rsetCommon.State = ADODB.ObjectStateEnum.adStateOpen Then rsetCommon.Close()
         End Try
 
         rsetCommon = Nothing

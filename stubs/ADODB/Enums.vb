@@ -11,6 +11,12 @@ End Enum
 Public Enum CursorLocationEnum
     adUseServer = 2 : adUseClient = 3
 End Enum
+Public Enum ObjectStateEnum
+    adStateClosed = 0 : adStateOpen = 1
+End Enum
+Public Enum EditModeEnum
+    adEditNone = 0 : adEditInProgress = 1 : adEditAdd = 2
+End Enum
 Public Enum CursorOptionEnum
     adAddNew = &H1000400 : adDelete = &H1000800 : adUpdate = &H1008000 : adIndex = &H100000 : adSeek = &H400000
 End Enum

@@ -70,6 +70,18 @@ Public Class Recordset
         If EOF OrElse BOF Then Throw New InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted. Requested operation requires a current record.")
     End Sub
 
+    Public ReadOnly Property State As ObjectStateEnum
+        Get
+            Return If(IsOpen, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+        End Get
+    End Property
+
+    Public ReadOnly Property EditMode As EditModeEnum
+        Get
+            Return If(Pending Is Nothing, EditModeEnum.adEditNone, If(Adding, EditModeEnum.adEditAdd, EditModeEnum.adEditInProgress))
+        End Get
+    End Property
+
     Public ReadOnly Property Fields As Fields
         Get
             Return _fields
