@@ -76,9 +76,11 @@ Module mdGrid
             End If
 
             ReDim tIDX(lSel.Count - 1)
+            Dim delRows(lSel.Count - 1) As DataRow
 
             For ii As Integer = 0 To lSel.Count - 1
                 dRow = pView.GetDataRow(lSel(ii))
+                delRows(ii) = dRow
                 strIDXKey = strIDXKey & ("," & dRow(strKeyField))
             Next
 
@@ -99,12 +101,12 @@ Module mdGrid
             ss = pCtl.DataSource
             ' Rows leave the bound table only after the database delete succeeds, so a failed
             ' query leaves the grid unchanged.
-            For mm As Integer = 0 To lSel.Count - 1
-                dRow = pView.GetDataRow(lSel(mm))
-                ss.Rows.Remove(dRow)
-            Next
-
             pView.DeleteSelectedRows()
+
+            For mm As Integer = 0 To lSel.Count - 1
+                dRow = delRows(mm)
+                If dRow.RowState <> System.Data.DataRowState.Detached Then ss.Rows.Remove(dRow)
+            Next
 
             DeleteGridData = True
         End If
