@@ -83,13 +83,13 @@ Module mdCommon
                     ' year if that month is later than now.
                     If InStr(1, strInput, ".") + InStr(1, strInput, "-") + InStr(1, strInput, "/") > 0 Then
                         If Val(Month(Now)) >= Val(Mid(strInput, 4, 2)) Then
-                            Return DateSerial(Year(Now), Val(Mid(strInput, 4, 2)), Val(Right(strInput, 2))).ToShortDateString
+                            Return New Date(Year(Now), CInt(Val(Mid(strInput, 4, 2))), CInt(Val(Right(strInput, 2)))).ToShortDateString
                         Else
-                            Return DateSerial(Year(Now) - 1, Val(Mid(strInput, 4, 2)), Val(Right(strInput, 2))).ToShortDateString
+                            Return New Date(Year(Now) - 1, CInt(Val(Mid(strInput, 4, 2))), CInt(Val(Right(strInput, 2)))).ToShortDateString
                         End If
                     Else
                         ' Without separators, the input is read as yyyyMMdd.
-                        Return DateSerial(Left(strInput, 4), Mid(strInput, 5, 2), Right(strInput, 2)).ToShortDateString
+                        Return New Date(CInt(Left(strInput, 4)), CInt(Mid(strInput, 5, 2)), CInt(Right(strInput, 2))).ToShortDateString
                     End If
                 Case 10
                     Return CDate(Replace(Replace(strInput, ".", "/"), " ", "/")).ToShortDateString
