@@ -180,6 +180,9 @@ Module mdDB
         Next
         Try
             rSet = aCmd.Execute
+            If rSet IsNot Nothing AndAlso (rSet.State And ObjectStateEnum.adStateOpen) = ObjectStateEnum.adStateOpen Then
+                rSet.Close()
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Command 레코드셋 오픈")
             aCmd = Nothing
