@@ -46,9 +46,9 @@ Module mdMig
 
     Private Function setDefaultValues_AutoKeyWord() As Boolean
         Dim strID As String = Replace(gFile.MBookID, "'", "''")
-        ' The & inside the SQL is concatenation done by the database. With no WHERE clause every
-        ' row is rewritten: ID u1 turns akwidx 12 into u1_12, and a second run would prefix again.
-        Dim strSQL As String = "UPDATE autokeyword SET akwidx='" & strID & "_' & akwidx,uid='" & strID & "',ilidx='" & strID & "_' & ilidx"
+        ' The & inside the SQL is concatenation done by the database. Only rows without an owner
+        ' are rewritten: ID u1 turns akwidx 12 into u1_12, and rows already owned stay as they are.
+        Dim strSQL As String = "UPDATE autokeyword SET akwidx='" & strID & "_' & akwidx,uid='" & strID & "',ilidx='" & strID & "_' & ilidx WHERE uid IS NULL OR uid=''"
 
         Return mdDB.ExecuteNonQuery(gFile.MBookCon, strSQL, "자동분류 기본값 설정")
     End Function
