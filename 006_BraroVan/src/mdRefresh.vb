@@ -62,7 +62,12 @@ Module mdRefresh
         dlgList.dlgMFile = gFile
         dlgList.dlgIsAutoRun = IsAutoRun
         dlgList.dlgRWorkLists = New Dictionary(Of String, REFRESHINFO)
-        If Not MakeLists(dlgList.dlgRWorkLists, pAccLists) Then Return False
+        If Not MakeLists(dlgList.dlgRWorkLists, pAccLists) Then
+            dlgList.Close()
+            dlgList.Dispose()
+            dlgList = Nothing
+            Return False
+        End If
         ' This may show an input dialog per account before the list dialog opens, and it marks
         ' unusable accounts with RefreshStatus -20.
         If Not CheckRefreshInfo(dlgList.dlgRWorkLists, pOwn) Then
@@ -110,6 +115,7 @@ Module mdRefresh
         Dim winfo As KeyValuePair(Of String, REFRESHINFO)
         Dim dlgInput As dlgInputData
         For Each winfo In pInfos
+            result = False
             ' The support and requirement flags of oser read below are used only after this call
             ' for this account's organ (Account5).
             If oser.GetOrganStatus(gFile.ServiceName, winfo.Value.riOwnerType, winfo.Value.riWorkList.Account5) Then
@@ -200,8 +206,8 @@ Module mdRefresh
 
     Private Function setAccountInfo(ByVal rinfo As REFRESHINFO) As Boolean
         Dim strSQL As String
-        strSQL = "UPDATE account SET ainumber='" & Replace(getEncryptData(gFile.MBookID, rinfo.riWorkList.Account1), "'", "''") & _
-                               "',aipwd='" & Replace(getEncryptData(gFile.MBookID, rinfo.riWorkList.Account2), "'", "''") & _
+        strSQL = "UPDATE account SET ainumber='" & Replace(getEncryptData(gFile.MBookID, IIf(rinfo.riWorkList.Account1 = "temp", "", rinfo.riWorkList.Account1)), "'", "''") & _
+                               "',aipwd='" & Replace(getEncryptData(gFile.MBookID, IIf(rinfo.riWorkList.Account2 = "temp", "", rinfo.riWorkList.Account2)), "'", "''") & _
                                "' WHERE aiidx='" & Replace(rinfo.riWorkList.InETC1, "'", "''") & "_" & rinfo.riWorkList.AccountIDX.ToString & "'"
         Return ExecuteNonQuery(gFile.MBookCon, strSQL, "계좌정보 저장")
     End Function
