@@ -249,6 +249,7 @@ Partial Public Class dlgCommImput
             End If
 
         Else
+            If bNew Then dlgDataRow("tiidx") = ""
             Return 1
         End If
     End Function
@@ -295,9 +296,12 @@ Partial Public Class dlgCommImput
             oRS.Fields("tidate1").Value = dRow("tidate1")
 
             oRS.Fields("timemo").Value = dRow("timemo")
-            ' The row column tiaddfile is written to the table field titagvalue.
-            oRS.Fields("titagvalue").Value = dRow("tiaddfile")
-            oRS.Fields("tiisaddfile").Value = dRow("tiisaddfile")
+            ' On add, the row column tiaddfile is written to the table field titagvalue. An edit
+            ' leaves the stored attachment as it is.
+            If IsAdd Then
+                oRS.Fields("titagvalue").Value = dRow("tiaddfile")
+                oRS.Fields("tiisaddfile").Value = dRow("tiisaddfile")
+            End If
 
 
             oRS.Update()
@@ -305,9 +309,9 @@ Partial Public Class dlgCommImput
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "닥터북")
 
-            ' A pending AddNew is dropped with Cancel and a pending edit with CancelUpdate, before
-            ' the recordset is closed.
-            If IsAdd Then oRS.Cancel() Else oRS.CancelUpdate()
+            ' A pending AddNew or a pending edit is dropped with CancelUpdate, before the recordset
+            ' is closed.
+            oRS.CancelUpdate()
 
             oRS.Close()
             oRS = Nothing
@@ -338,14 +342,17 @@ Partial Public Class dlgCommImput
 
         dRow("tiremark") = "" & txtRemark.EditValue
         dRow("ticardname") = "" & txtCardName.EditValue
+        dRow("ticardnumber") = "" & txtCardNumber.EditValue
         dRow("tibiznumber") = "" & txtBizNumber.EditValue
         dRow("titaxtype") = "" & txtTaxType.EditValue
         dRow("tibiztype") = "" & txtBizType.EditValue
         dRow("tibiztypename") = "" & txtBizTypeName.EditValue
         dRow("tideduct") = "" & txtDeduct.EditValue
         dRow("tidate1") = "" & txtDate1.EditValue
-        dRow("tiaddfile") = ""
-        dRow("tiisaddfile") = False
+        If "" & dRow("tiidx") = "" Then
+            dRow("tiaddfile") = ""
+            dRow("tiisaddfile") = False
+        End If
 
         dRow("tilmoney") = txtLMoney.EditValue
         dRow("tirmoney") = txtRMoney.EditValue
