@@ -53,6 +53,10 @@ Module mdDB
 
         Catch E As Exception
             MsgBox(E.Message, MsgBoxStyle.Critical, "Find field value")
+            Try
+                If RSet IsNot Nothing AndAlso RSet.State = ObjectStateEnum.adStateOpen Then RSet.Close()
+            Catch Ex As Exception
+            End Try
         End Try
         RSet = Nothing
 
@@ -89,6 +93,10 @@ Module mdDB
 
         Catch E As Exception
             MsgBox(E.Message, MsgBoxStyle.Critical, "Find field value")
+            Try
+                If RSet IsNot Nothing AndAlso RSet.State = ObjectStateEnum.adStateOpen Then RSet.Close()
+            Catch Ex As Exception
+            End Try
         End Try
         RSet = Nothing
 
