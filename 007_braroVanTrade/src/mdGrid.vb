@@ -503,7 +503,7 @@ Module mdGrid
         Dim tbl As New DataTable("disp")
         strQuery = "SELECT attype,attypename FROM accounttype ORDER By atidx ASC"
 
-        If GridDataBound(con, tbl, strQuery) > -1 Then
+        If GridDataBound(con, tbl, strQuery) > -1 AndAlso tbl.Columns.Count > 0 Then
             lue.DataSource = tbl
             lue.PopulateColumns()
             lue.Columns(0).Caption = "장부종류"
