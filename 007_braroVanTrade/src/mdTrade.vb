@@ -160,8 +160,8 @@ Module mdTrade
                 ' The first row is preselected so Down, Up and Enter have a starting point.
                 pList.SelectedIndex = 0
             End If
+            rs.Close()
         End If
-        rs.Close()
 
         Return bData
 
