@@ -114,6 +114,8 @@ Public Class ucAccountSelect
         strSQL = strSQL & "ORDER BY att.attype,org.oiname,att.atpart,acc.ainame"
 
         Call GridDataBound(pCon, tbl, strSQL)
+        ' A query that fails to open leaves the table without columns.
+        If tbl.Columns.Count = 0 Then Return False
         ' Account numbers are decrypted in the in-memory table before binding, so the grid shows
         ' plain text. This table is not written back here.
         Call FieldValueRenewal(strUID, tbl)
@@ -169,7 +171,7 @@ Public Class ucAccountSelect
         Dim strSQL As String = "SELECT attype,attypename FROM accounttype ORDER By atidx ASC"
         Dim tbl As New DataTable("disp")
 
-        If Not GridDataBound(con, tbl, strSQL) > -1 Then
+        If Not GridDataBound(con, tbl, strSQL) > -1 OrElse tbl.Columns.Count = 0 Then
             Return False
         End If
         lue.DataSource = tbl
