@@ -57,9 +57,9 @@ Module mdExport
   Friend Function DataImport(ByRef gc As DevExpress.XtraGrid.GridControl, _
                          ByVal strFilename As String) As Boolean
 
-    ' The name must contain a dot. The extension is kept with its dot and lowercased, so
-    ' "Data.XLSX" gives ".xlsx".
-    Dim type As String = strFilename.Substring(strFilename.LastIndexOf(".")).ToLower
+    ' A name with no dot is taken whole and matches no format. The extension is kept with its dot
+    ' and lowercased, so "Data.XLSX" gives ".xlsx".
+    Dim type As String = strFilename.Substring(Math.Max(0, strFilename.LastIndexOf("."))).ToLower
     If type = ".xls" Then
       Return LoadXLSFile(gc, strFilename)
     ElseIf type = ".xlsx" Then
@@ -155,11 +155,12 @@ Module mdExport
     Dim col_val() As String
     Dim dr As DataRow
     Dim dt As DataTable
+    Dim parser As FileIO.TextFieldParser = Nothing
 
     Try
       ' Encoding.Default is the system ANSI code page, so CSV files in another encoding may read
       ' garbled.
-      Dim parser As New FileIO.TextFieldParser(strFileName, System.Text.Encoding.Default)
+      parser = New FileIO.TextFieldParser(strFileName, System.Text.Encoding.Default)
       parser.TextFieldType = FileIO.FieldType.Delimited
       parser.SetDelimiters(",")
       col_val = Nothing
@@ -213,6 +214,7 @@ Module mdExport
       alist = Nothing
 
     Catch ex As System.Exception
+      If parser IsNot Nothing Then parser.Close()
       MsgBox(ex.Message, MsgBoxStyle.Critical, "mirezo")
       Return False
     End Try
@@ -229,9 +231,10 @@ Module mdExport
     Dim cols() As DataColumn
     Dim col_val() As String
     Dim dr As DataRow
+    Dim parser As FileIO.TextFieldParser = Nothing
 
     Try
-      Dim parser As New FileIO.TextFieldParser(strFileName, System.Text.Encoding.Default)
+      parser = New FileIO.TextFieldParser(strFileName, System.Text.Encoding.Default)
       parser.TextFieldType = FileIO.FieldType.Delimited
       parser.SetDelimiters(",")
       col_val = Nothing
@@ -275,6 +278,7 @@ Module mdExport
       alist = Nothing
 
     Catch ex As System.Exception
+      If parser IsNot Nothing Then parser.Close()
       MsgBox(ex.Message, MsgBoxStyle.Critical, "mirezo")
       Return False
     End Try
