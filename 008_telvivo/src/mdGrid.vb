@@ -24,9 +24,9 @@ Module mdGrid
         For i As Integer = 0 To tbl.Rows.Count - 1
             row = tbl.Rows(i)
             If row(strColName) <> strKey Then Continue For
-            Exit For
+            Return row
         Next
-        Return row
+        Return Nothing
     End Function
 
     '-----------------------------------------------------------------------
@@ -327,7 +327,7 @@ Module mdGrid
             lue.DisplayMember = "typename"
 
         End If
-        rst.Close()
+        If (rst.State And ObjectStateEnum.adStateOpen) <> 0 Then rst.Close()
         rst = Nothing
         dA = Nothing
         ' True only when the query opened and Fill ran, even if it filled no rows.
