@@ -26,14 +26,18 @@ Module mditem
         If mdDB.OpenReadOnlyRecord(con, rst, strQ) = False Then
             Return False
         Else
-            rst.MoveFirst()
-            Do While Not rst.EOF
-                ' Only the first field is used. A null becomes "" and surrounding spaces are
-                ' trimmed.
-                cmb.Add(Trim("" & rst.Fields(0).Value))
-                rst.MoveNext()
-            Loop
-            rst = Nothing
+            Try
+                rst.MoveFirst()
+                Do While Not rst.EOF
+                    ' Only the first field is used. A null becomes "" and surrounding spaces are
+                    ' trimmed.
+                    cmb.Add(Trim("" & rst.Fields(0).Value))
+                    rst.MoveNext()
+                Loop
+            Finally
+                rst.Close()
+                rst = Nothing
+            End Try
             Return True
         End If
 
