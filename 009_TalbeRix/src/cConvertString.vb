@@ -119,7 +119,7 @@ Public Class cConvertString
             LogStream = New System.IO.StreamReader(strFilename, System.Text.Encoding.Default)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Log Read Error")
-            Return False
+            Return Nothing
         End Try
 
         Dim LogBuffer(1024) As Byte
@@ -151,7 +151,7 @@ Public Class cConvertString
         For i As Integer = 0 To iTmp.Length - 1
             If iTmp(i) = "" Then Continue For
             Try
-                iOut = CInt("&H" & iTmp(i))
+                iOut = CByte("&H" & iTmp(i))
             Catch ex As Exception
                 Continue For
             End Try
