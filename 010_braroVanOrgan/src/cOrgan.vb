@@ -185,10 +185,14 @@ Public Class cOrgan
             rst.Update()
             Me.OrganIDX = rst.Fields("oiidx").Value
         Catch ex As Exception
-            If Me.OrganIDX = "" Then
-                rst.Cancel()
+            If rst.EditMode <> ADODB.EditModeEnum.adEditNone Then
+                rst.CancelUpdate()
             End If
             MsgBox(ex.Message & "(organidx=" & Me.OrganIDX & ")", MsgBoxStyle.Critical, "금융정보 저장")
+            rst.Close()
+            rst = Nothing
+            SaveOrganInfo = ""
+            Exit Function
         End Try
         rst.Close()
         rst = Nothing
