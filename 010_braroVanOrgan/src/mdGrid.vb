@@ -107,8 +107,8 @@ Module mdGrid
             lue.Columns(3).Caption = "유형"
             lue.DisplayMember = "ownername"
             lue.ValueMember = "owneridx"
+            rsPers.Close()
         End If
-        rsPers.Close()
 
         rsPers = Nothing
         adapter = Nothing
