@@ -20,7 +20,11 @@ Module mdSignLists
             ' Searched layout is root\any folder\User\any folder\SignCert.der.
             userPath = getUserPath(isVista)
 
-            pFolder = IO.Directory.GetDirectories(userPath & "\") 'end with "\"
+            If IO.Directory.Exists(userPath) Then
+                pFolder = IO.Directory.GetDirectories(userPath & "\") 'end with "\"
+            Else
+                pFolder = New String() {}
+            End If
 
             Dim idx As Long
             Dim i, j As Integer
