@@ -216,7 +216,7 @@ Public Class ucCertLists
             dt.Rows.Add(r)
             For i As Integer = 0 To strArr.Length - 1
                 resArr = Split(strArr(i), vbTab)  '탭단위로 분리
-                If resArr.Length < 4 Then Continue For '정보가 잘못된것은 무시한다.
+                If resArr.Length < 5 Then Continue For '정보가 잘못된것은 무시한다.
                 '만료일이 오늘보다 크면 보여준다.
                 If Format(CDate2(resArr(2)), "yyyy-MM-dd") < Format(Now(), "yyyy-MM-dd") Then Continue For
 
@@ -297,12 +297,12 @@ Public Class ucCertLists
             Case 8
                 'YY.MM.DD
                 If InStr(1, strInput, ".") + InStr(1, strInput, "-") + InStr(1, strInput, "/") > 0 Then
-                    ' Only month and day are used. In month 5, "xx.03.10" takes the current year
-                    ' and "xx.07.10" takes the previous year.
+                    ' The two-digit year is taken from the string and expanded by DateSerial's
+                    ' two-digit year rules.
                     If Val(Month(Now)) >= Val(Mid(strInput, 4, 2)) Then
-                        Return DateSerial(Year(Now), Val(Mid(strInput, 4, 2)), Val(Strings.Right(strInput, 2)))
+                        Return DateSerial(Val(Strings.Left(strInput, 2)), Val(Mid(strInput, 4, 2)), Val(Strings.Right(strInput, 2)))
                     Else
-                        Return DateSerial(Year(Now) - 1, Val(Mid(strInput, 4, 2)), Val(Strings.Right(strInput, 2)))
+                        Return DateSerial(Val(Strings.Left(strInput, 2)), Val(Mid(strInput, 4, 2)), Val(Strings.Right(strInput, 2)))
                     End If
                 Else 'yyyymmdd
                     Return DateSerial(Strings.Left(strInput, 4), Mid(strInput, 5, 2), Strings.Right(strInput, 2))
