@@ -493,7 +493,7 @@ Public Class cMBFile
             clsDB = Nothing
             Return False
         End Try
-        Me.UserFileCopy(MBookAppPath & "\resource\" & Me.MBookID & "." & ServiceExtName, Me.MBookMyDataPath & "\" & Me.MBookID & "." & ServiceExtName)
+        Dim bCopied As Boolean = Me.UserFileCopy(MBookAppPath & "\resource\" & Me.MBookID & "." & ServiceExtName, Me.MBookMyDataPath & "\" & Me.MBookID & "." & ServiceExtName)
         clsDB.Close()
         clsDB = Nothing
         If Not OpenDB(Me.MBookCon, Me.MBookMyDataPath & "\" & Me.MBookID & "." & ServiceExtName, ServiceName) Then
@@ -505,7 +505,7 @@ Public Class cMBFile
         Catch objErr As System.Exception
 
         End Try
-        Return True
+        Return bCopied
     End Function
     Public Function UserDataSave(ByVal strFileName As String) As Boolean
         If My.Computer.FileSystem.FileExists(strFileName) Then
@@ -532,6 +532,8 @@ Public Class cMBFile
                     CloseDB(Me.MBookCon)
                     If Me.UserFileCopy(MBookAppPath & "\resource\" & Me.MBookID & "." & ServiceExtName, Me.MBookMyDataPath & "\" & Me.MBookID & "." & ServiceExtName) Then
                         bReturn = OpenDB(Me.MBookCon, Me.MBookMyDataPath & "\" & Me.MBookID & "." & ServiceExtName, ServiceName)
+                    Else
+                        OpenDB(Me.MBookCon, Me.MBookMyDataPath & "\" & Me.MBookID & "." & ServiceExtName, ServiceName)
                     End If
                 Catch objerr As System.Exception
                     MsgBox(objerr.Message, MsgBoxStyle.Critical, "닥터북")
@@ -587,6 +589,10 @@ Public Class cMBFile
                     .Update()
                 Catch objerr As System.Exception
                     MsgBox(objerr.Message, MsgBoxStyle.Critical, "닥터북")
+                    If .EditMode <> ADODB.EditModeEnum.adEditNone Then .CancelUpdate()
+                    .Close()
+                    rsUserInfo = Nothing
+                    Return False
                 End Try
                 .Close()
                 bReturn = True
