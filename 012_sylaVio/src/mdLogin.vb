@@ -172,7 +172,7 @@ RETURNBLOCK:
             .conHost = "http://www.app-service.example"
             .conPath = "/brarovan/brarovan_app_member.php"
             .conMethod = "POST"
-            .conPostData = "uid=" & strID & "&uidtype=" & strType & "&utype=require" & "&servicecode=" & strService
+            .conPostData = "uid=" & mdWebCom.URLEncode(strID) & "&uidtype=" & strType & "&utype=require" & "&servicecode=" & strService
             .conHeader = "content-type" & SPLITTAB & "application/x-www-form-urlencoded" & vbCrLf
             .conIsAsync = False : .IsByteOut = True
             IsRet = .Connect
@@ -249,8 +249,8 @@ RETURNBLOCK:
             .conPath = "/1intax/insert.php"
             .conMethod = "GET"
             .conGetData = getPostData_Login(strServiceName, strInputID, strInputPwd) & _
-                "&user_name=" & strInputName & _
-                "&nick_name=" & strInputHName & _
+                "&user_name=" & mdWebCom.URLEncode(strInputName) & _
+                "&nick_name=" & mdWebCom.URLEncode(strInputHName) & _
                 "&tel_no=" & mdWebCom.URLEncode(strInputTel)
             .conIsAsync = False
             .IsByteOut = True
@@ -361,6 +361,7 @@ RETURNBLOCK:
 
     Private Function getPostData_Login(ByVal sn As String, ByVal inputID As String, ByVal inputPWD As String) As String
         Dim strRet As String = ""
+        inputID = mdWebCom.URLEncode(inputID)
         Select Case LCase(sn)
             Case "1intax"
                 strRet = "HASHNAME=" & inputID
