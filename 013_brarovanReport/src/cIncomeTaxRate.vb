@@ -17,7 +17,7 @@ Class cIncomeTaxRate
 
         ' Rate and deduction come from the bracket the whole amount falls into. For example,
         ' 50000000 in 2014 gives 0.24 * 50000000 - 5220000 = 6780000.
-        Return Me.inputMoney * Me.taxRate - Me.DeductMoney
+        Return Me.inputMoney * CDbl(CDec(Me.taxRate)) - Me.DeductMoney
     End Function
 
     Private Function getValue() As Boolean
