@@ -163,11 +163,15 @@ Public Class dlgCashSelect
     ''' Late-bound; any control added to these handlers needs a Tag and Appearance.Image.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 #End Region
 End Class
