@@ -984,11 +984,15 @@ Public Class dlgGraph1
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown, btSave.MouseDown, btPrint.MouseDown
         ' sender is late-bound, so every control wired here needs Appearance.Image and Tag.
+        Dim oldImage As Image = sender.Appearance.Image
         sender.Appearance.Image = Image.FromFile(dlgAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp, btSave.MouseUp, btPrint.MouseUp
+        Dim oldImage As Image = sender.Appearance.Image
         sender.Appearance.Image = Image.FromFile(dlgAppPath & "\images\pop\" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub btClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btClose.Click
