@@ -38,6 +38,10 @@ Module mdDB
             End Try
 
         Catch ex As Exception
+            Try
+                If rSet IsNot Nothing Then rSet.Close()
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
         End Try
 
@@ -72,6 +76,10 @@ Module mdDB
             End Try
 
         Catch ex As Exception
+            Try
+                If rSet IsNot Nothing Then rSet.Close()
+            Catch
+            End Try
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
         End Try
 
