@@ -94,7 +94,7 @@ Partial Class ucExpenseCheckLists
         Me.cmbMonth.Properties.Appearance.Options.UseFont = True
         Me.cmbMonth.Properties.Appearance.Options.UseForeColor = True
         Me.cmbMonth.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.cmbMonth.Properties.Items.AddRange(New Object() {" 1 월", " 2 월", " 3 월", " 4 월", " 5 월", " 6 월", " 7 월", " 8 월", " 9 월", "10 월", "11 월", "전체"})
+        Me.cmbMonth.Properties.Items.AddRange(New Object() {" 1 월", " 2 월", " 3 월", " 4 월", " 5 월", " 6 월", " 7 월", " 8 월", " 9 월", "10 월", "11 월", "12 월", "전체"})
         Me.cmbMonth.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
         Me.cmbMonth.Size = New System.Drawing.Size(108, 20)
         Me.cmbMonth.TabIndex = 68
