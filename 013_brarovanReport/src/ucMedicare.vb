@@ -185,6 +185,7 @@ Public Class ucMedicare
     Private Function SetGridRowStyle() As Boolean
         Dim gfc As DevExpress.XtraGrid.StyleFormatCondition
         Try
+            Me.gvMedi.FormatConditions.Clear()
             ' This highlights the grand-total row added by AddMediSum.
             gfc = New DevExpress.XtraGrid.StyleFormatCondition(DevExpress.XtraGrid.FormatConditionEnum.Equal, Me.gvMedi.Columns("saleidx"), Nothing, 4, Nothing, True)
             gfc.Appearance.BackColor = System.Drawing.Color.FromArgb(239, 243, 251)
@@ -212,6 +213,7 @@ Public Class ucMedicare
             gfc.Appearance.BackColor = System.Drawing.Color.FromArgb(245, 245, 245)
             Me.gvMedi.FormatConditions.Add(gfc)
 
+            RemoveHandler Me.gvMedi.CustomDrawRowPreview, AddressOf gvMedi_CustomDrawRowPreview
             AddHandler Me.gvMedi.CustomDrawRowPreview, AddressOf gvMedi_CustomDrawRowPreview
         Catch ex As Exception
 
