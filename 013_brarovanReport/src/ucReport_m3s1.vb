@@ -151,7 +151,7 @@ Public Class ucReport_m3s1
 
         sSQL &= "IIF(midate BETWEEN #" & strStartDate & "# AND #" & strEndDate & "#,mitreasurymoney,0) AS money1,"
         sSQL &= "(MONTH(NOW())-1) AS nowmonth,IIF(nowmonth=0,0,IIF(midate BETWEEN DATESERIAL(YEAR(NOW()),1,1) AND DATESERIAL(YEAR(NOW()),MONTH(NOW()),0),mitreasurymoney,0)) AS money2" & vbCrLf
-        sSQL &= "FROM medicareinfo WHERE uid='" & Replace(ucMFile.MBookID, "'", "''") & "' AND (midate BETWEEN #" & strStartDate & "# AND #" & strEndDate & "#) OR (midate BETWEEN DATESERIAL(YEAR(NOW()),1,1) AND DATESERIAL(YEAR(NOW()),MONTH(NOW()),0))" & vbCrLf
+        sSQL &= "FROM medicareinfo WHERE uid='" & Replace(ucMFile.MBookID, "'", "''") & "' AND ((midate BETWEEN #" & strStartDate & "# AND #" & strEndDate & "#) OR (midate BETWEEN DATESERIAL(YEAR(NOW()),1,1) AND DATESERIAL(YEAR(NOW()),MONTH(NOW()),0)))" & vbCrLf
         sSQL &= "UNION ALL SELECT ilidx,tidate AS tdate,IIF(tidate BETWEEN #" & strStartDate & "# AND #" & strEndDate & "#,titotalmoney,0) AS money1,"
         sSQL &= "(MONTH(NOW())-1) AS nowmonth,IIF(nowmonth=0,0,IIF(tidate BETWEEN DATESERIAL(YEAR(NOW()),1,1) AND DATESERIAL(YEAR(NOW()),MONTH(NOW()),0),titotalmoney,0)) AS money2" & vbCrLf
         sSQL &= "FROM tradeinfo WHERE uid='" & Replace(ucMFile.MBookID, "'", "''") & "' AND ilidx<>'' AND ((tidate BETWEEN #" & strStartDate & "# AND #" & strEndDate & "#) OR (tidate BETWEEN DATESERIAL(YEAR(NOW()),1,1) AND DATESERIAL(YEAR(NOW()),MONTH(NOW()),0))) ) " & " AS tradelists"
@@ -362,8 +362,10 @@ Public Class ucReport_m3s1
             ' Colours the row whose dsporder is 8, which is the total row added in ComputeRate.
             pFC = New DevExpress.XtraGrid.StyleFormatCondition(DevExpress.XtraGrid.FormatConditionEnum.Equal, gvSale.Columns("dsporder"), Nothing, 8, Nothing, True)
             pFC.Appearance.BackColor = Color.FromArgb(223, 232, 247)
+            gvSale.FormatConditions.Clear()
             gvSale.FormatConditions.Add(pFC)
 
+            RemoveHandler gvSale.CustomDrawRowPreview, AddressOf gvLists_CustomDrawRowPreview
             AddHandler gvSale.CustomDrawRowPreview, AddressOf gvLists_CustomDrawRowPreview
         Catch ex As Exception
 
