@@ -96,19 +96,23 @@ Public Class ScrapMon
     ''' </summary>
     Public Property ScrapLists As velraTra.ScrapSheets
 
-    Private WithEvents frmNavigate As New pelbeNo.Navigater
+    Private WithEvents frmNavigate As pelbeNo.Navigater
 #End Region
     Private m_IsWorking As Boolean = False
     Private m_IsWorkStop As Boolean = False
     ''' <summary>
     ''' A new Navigater is made on every start because WorkStart disposes the old one when it ends.
-    ''' Both flags are reset, so an AAStop call made before AAStart is ignored.
+    ''' The stop flag is reset, so an AAStop call made before AAStart is ignored.
+    ''' A call made while a run is still working is ignored.
     ''' </summary>
     Public Sub AAStart()
 
+        If m_IsWorking Then
+            Exit Sub
+        End If
         m_IsWorkStop = False
-        m_IsWorking = False
         frmNavigate = New pelbeNo.Navigater
+        m_IsWorking = True
         Try
             thrdWork = New System.Threading.Thread(AddressOf WorkStart)
             ' STA is needed because the navigator drives a browser and Windows Forms controls on
@@ -116,6 +120,7 @@ Public Class ScrapMon
             thrdWork.SetApartmentState(System.Threading.ApartmentState.STA)
             thrdWork.Start()
         Catch ex As Exception
+            m_IsWorking = False
             MsgBox(ex.Message, MsgBoxStyle.OkOnly, "ScrapMon.AAStart")
         End Try
 
@@ -137,7 +142,8 @@ Public Class ScrapMon
     Private Sub WorkStart()
 
         m_IsWorking = True
-        With frmNavigate
+        Dim nav As pelbeNo.Navigater = frmNavigate
+        With nav
             .IsAdmin = IsAdmin
             .IsDebug = IsDebug
 
@@ -162,16 +168,17 @@ Public Class ScrapMon
 
         Try
             ' Dispose errors are swallowed so they cannot block completion.
-            Call frmNavigate.Dispose()
+            Call nav.Dispose()
         Catch ex As Exception
 
         End Try
 
 
-        thrdWork.Abort()
-        thrdWork = Nothing
+        If thrdWork Is System.Threading.Thread.CurrentThread Then
+            thrdWork = Nothing
+        End If
     End Sub
-    Private Shared thrdWork As System.Threading.Thread
+    Private thrdWork As System.Threading.Thread
     ''' <summary>
     ''' ByRef lets the host's answer flow back to the navigator.
     ''' </summary>
