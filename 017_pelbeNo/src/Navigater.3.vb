@@ -31,9 +31,9 @@ Partial Public Class Navigater : Implements System.IDisposable
         aryStrBuff = Split(strFuncParam, ",")
         For i As Integer = 0 To aryStrBuff.Length - 1
             strSBuff = aryStrBuff(i)
-            For j As Integer = 0 To FLists.Count - 1
+            For j As Integer = FLists.Count - 1 To 0 Step -1
                 ' "smfuncN" placeholders inside an argument are replaced by the stored values,
-                ' trying keys smfunc0 up to smfunc(Count-1) in that order. Each FLists key must
+                ' trying keys smfunc(Count-1) down to smfunc0 in that order. Each FLists key must
                 ' follow this numbering.
                 If InStr(1, strSBuff, "smfunc" & j.ToString) > 0 Then
                     strSBuff = Replace(strSBuff, "smfunc" & j.ToString, FLists("smfunc" & j.ToString).FuncValue)
