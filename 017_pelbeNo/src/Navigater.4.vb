@@ -385,7 +385,7 @@ Partial Public Class Navigater
         ' The earlier instance is let go before a new one is made, so only one login runs at a
         ' time.
         If nSignALogin Is Nothing = False Then
-            nSignALogin = Nothing
+            tagAutoLoginRelease()
         End If
 
         nSignALogin = New norvevoSignALogin.cnSingALogin
@@ -493,13 +493,21 @@ Partial Public Class Navigater
 
         For i = ScrapLst.ApproveLists.Count To 2 Step -1
 
-            cTrade = ScrapLst.ApproveLists.Item("approve" & CStr(i))
+            cTrade = Nothing
+            Try
+                cTrade = ScrapLst.ApproveLists.Item("approve" & CStr(i))
+            Catch ex As Exception
+            End Try
+            If cTrade Is Nothing Then Continue For
 
             For j = i - 1 To 1 Step -1
 
-                If cTrade.TradeNumber = ScrapLst.ApproveLists.Item("approve" & CStr(j)).TradeNumber Then
-                    ScrapLst.ApproveLists.Remove("approve" & CStr(j))
-                End If
+                Try
+                    If cTrade.TradeNumber = ScrapLst.ApproveLists.Item("approve" & CStr(j)).TradeNumber Then
+                        ScrapLst.ApproveLists.Remove("approve" & CStr(j))
+                    End If
+                Catch ex As Exception
+                End Try
 
             Next
 
