@@ -258,7 +258,7 @@ Partial Public Class Navigater
         ' The sign is flipped, and Format "###" rounds to a whole number, e.g. "1234.6" becomes
         ' -1234.6, then "-1235", then -1235.
         dVal = (-1 * Val(sValue))
-        Me.ScrapLst.Account7 = CDbl(Format(dVal, "###"))
+        Me.ScrapLst.Account7 = Val(Format(dVal, "###"))
         tagSignChangeBalance = True
     End Function
 
@@ -622,7 +622,7 @@ L1:
         ' The first child's text, after script substitution, is the value to match against each
         ' case's condition attribute.
         xn = xNL.Item(0)
-        sPath = "case[@condition='" + TagInScriptValue(xn.InnerText) + "']"
+        sPath = "case[@condition=" + XPathLiteral(TagInScriptValue(xn.InnerText)) + "]"
         ' Line breaks and tabs are removed from the whole path, so a condition written over
         ' several lines still matches a single-line value.
         sPath = Replace(sPath, vbLf, "")
@@ -640,6 +640,12 @@ L1:
         End If
         xNL = Nothing : xn = Nothing
         tagSwitch = True
+    End Function
+
+    Private Function XPathLiteral(ByVal s As String) As String
+        If InStr(1, s, "'") = 0 Then Return "'" & s & "'"
+        If InStr(1, s, """") = 0 Then Return """" & s & """"
+        Return "concat('" & Replace(s, "'", "',""'"",'") & "')"
     End Function
 
     Private Function tagCase(ByRef pList As XmlNodeList) As Boolean
