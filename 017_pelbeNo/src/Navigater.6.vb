@@ -70,7 +70,6 @@ Partial Public Class Navigater : Implements IDisposable
                 objValue = ScrapLst.Account1
                 If Trim("" & objValue) = "" Then lngErrCode = -112
             Case "cardnumber_r3"
-                lngErrCode = -103
                 objValue = Right(ScrapLst.Account1, 3)
                 If Trim("" & objValue) = "" Then lngErrCode = -103
             Case "cardnumbers_r4"
@@ -81,13 +80,13 @@ Partial Public Class Navigater : Implements IDisposable
                            Right(ScrapLst.Account13, 4) & "," & Right(ScrapLst.Account14, 4) & "," & Right(ScrapLst.Account15, 4) & "," & _
                            Right(ScrapLst.Account16, 4) & "," & Right(ScrapLst.Account17, 4) & "," & Right(ScrapLst.Account18, 4) & "," & _
                            Right(ScrapLst.Account19, 4) & "," & Right(ScrapLst.Account20, 4)
-                If Trim("" & objValue) = "" Then lngErrCode = -103
+                If Trim(Replace("" & objValue, ",", "")) = "" Then lngErrCode = -103
             Case "cardnumbers_r3"
                 objValue = Right(ScrapLst.Account1, 3) & "," & Right(ScrapLst.Account11, 3) & "," & Right(ScrapLst.Account12, 3) & "," & _
                            Right(ScrapLst.Account13, 3) & "," & Right(ScrapLst.Account14, 3) & "," & Right(ScrapLst.Account15, 3) & "," & _
                            Right(ScrapLst.Account16, 3) & "," & Right(ScrapLst.Account17, 3) & "," & Right(ScrapLst.Account18, 3) & "," & _
                            Right(ScrapLst.Account19, 3) & "," & Right(ScrapLst.Account20, 3)
-                If Trim("" & objValue) = "" Then lngErrCode = -103
+                If Trim(Replace("" & objValue, ",", "")) = "" Then lngErrCode = -103
             Case "cardpwd"
                 objValue = ScrapLst.Account2
                 If Trim("" & objValue) = "" Then lngErrCode = -115
