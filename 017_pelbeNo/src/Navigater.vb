@@ -311,8 +311,9 @@ ModuleError:
         Dim xNode As XmlNode
         Dim i As Integer
         xNodeList = m_Dom.SelectNodes("//endscrap")
-        If xNodeList.Count < 0 Then
+        If xNodeList.Count = 0 Then
             OnErrorHandle(100, "", "")
+            Return False
         End If
         ' Only the first endscrap element is run, child by child in document order.
         xNodeList = xNodeList.Item(0).ChildNodes
