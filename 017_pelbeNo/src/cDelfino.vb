@@ -78,11 +78,14 @@ Public Class cDelfino
         m_Value = strValue
         MsgBox(m_Val.ToString)
         ' The sign runs on a new STA thread because the dialog and the COM plugin need a
-        ' single-threaded apartment. Join blocks the caller until the dialog closes.
+        ' single-threaded apartment. The caller waits, still handling messages, until the
+        ' dialog closes.
         Dim Run As Thread = New Thread(AddressOf DelpinoSign)
         Run.SetApartmentState(ApartmentState.STA)
         Run.Start()
-        Run.Join()
+        Do While Not Run.Join(10)
+            Application.DoEvents()
+        Loop
         ' Results come back through m_Value and m_Result because a thread start routine cannot
         ' return values. They are read only after Join, so they hold the worker's output.
         strValue = m_Value
@@ -260,6 +263,7 @@ Public Class cDelfino
         ' The split key is replaced by the dialog's value after every sign through this
         ' overload.
         DpSplitKey = frmDel.dlgSplitKey
+        frmDel.Dispose()
         frmDel = Nothing
 
         DelpinoSign = DpSignValue
