@@ -87,7 +87,8 @@ Public Class cINI50
         strReply = m_Ini50.Decrypt(cipher, strString)
         '20030818추가 끝
 
-        DecryptALL = CBool(strReply)
+        If strReply <> "" Then strSource = strReply
+        DecryptALL = (strReply <> "")
 
     End Function
 
