@@ -333,11 +333,12 @@ Public Class cINI60
 
         strScript = oPar.GetParamTypeValue(strSource, "Idecrypt", 0, "'", "')")
 
-        ' The loop runs until the case-sensitive text "Idecrypt" no longer appears, so each pass
-        ' has to replace the call it parsed.
+        ' The loop runs until the case-sensitive text "Idecrypt" no longer appears, or until the
+        ' rebuilt call is not found in the source.
         Do While InStr(1, strSource, "Idecrypt", CompareMethod.Binary) > 0
 
             strStr3 = "Idecrypt('" & strScript & "')"
+            If InStr(1, strSource, strStr3, CompareMethod.Binary) <= 0 Then Exit Do
 
             ' Uses the text after the first comma of the argument, trimmed and with quotes
             ' removed. With no comma, the whole argument is used.
@@ -373,6 +374,7 @@ Public Class cINI60
         Do While InStr(1, strSource, "Idecrypt", CompareMethod.Binary) > 0
 
             strStr1 = "Idecrypt('" & strScript & "')"
+            If InStr(1, strSource, strStr1, CompareMethod.Binary) <= 0 Then Exit Do
 
             strStr2 = INIDecrypt(Replace(strScript, "\n", vbCrLf), iEncModNumber)
 
