@@ -297,8 +297,7 @@ Public Class cINIEx
         Dim strTmp, strEnc, strDec, strONETMP As String
         oParser.Source = strSource
         strONETMP = oParser.GetParamTypeValue(strSource, "Idecrypt", 0, "'", "')")
-        ' The loop ends only when no "Idecrypt" text remains, so every pass has to replace the
-        ' call it found.
+        ' The loop ends when no "Idecrypt" text remains or when a pass finds no call to replace.
         Do While InStr(1, strSource, "Idecrypt") > 0
             strTmp = "Idecrypt(" & Chr(39) & strONETMP & Chr(39) & ")"
             ' The ciphertext is the text after the first comma, trimmed and unquoted. For example,
@@ -306,7 +305,9 @@ Public Class cINIEx
             strEnc = Replace(Trim(Mid(strONETMP, InStr(1, strONETMP, ",") + 1)), Chr(34), "")
 
             strDec = INIDecrypt(Replace(strEnc, "\n", vbCrLf), iEncModNumber)
+            Dim strPrev As String = strSource
             strSource = Replace(strSource, strTmp, strDec)
+            If strSource = strPrev Then Exit Do
             oParser.Source = strSource
             strONETMP = oParser.GetParamTypeValue(strSource, "Idecrypt", 0, "'", "')")
         Loop
@@ -328,7 +329,9 @@ Public Class cINIEx
 
             ' The plain text is wrapped in single quotes again so it stays a script string
             ' literal.
+            Dim strPrev As String = strSource
             strSource = Replace(strSource, strTmp, Chr(39) & strDec & Chr(39))
+            If strSource = strPrev Then Exit Do
             oParser.Source = strSource
             strONETMP = oParser.GetScriptValue("Idecrypt", 0, "'")
         Loop
