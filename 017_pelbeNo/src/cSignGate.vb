@@ -43,8 +43,11 @@ Public Class cSignGate
     Protected Overridable Sub Dispose(disposing As Boolean)
         If Not Me.disposedValue Then
             If disposing Then
-                ' Reached for its ClearSymmetricKey step. Any errors are swallowed inside.
-                sgGenCipherSymKey()
+                ' Clears the symmetric key. Any errors are swallowed.
+                Try
+                    m_SG.ClearSymmetricKey()
+                Catch ex As Exception
+                End Try
             End If
 
             m_SG = Nothing
