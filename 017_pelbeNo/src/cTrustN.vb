@@ -63,6 +63,8 @@ Public Class cTrustN
     End Sub
 
     Friend Function IsTrustNInstalled(strType As String) As Boolean
+        m_Trust = Nothing
+        m_TrustCert = Nothing
         Try
             ' Type names are matched case-sensitively. Any unlisted value, including an empty
             ' string, falls back to the default component.
@@ -79,8 +81,8 @@ Public Class cTrustN
             End Select
         Catch e As Exception
         End Try
-        ' Only the main session object is checked. A failed CreateObject leaves m_Trust as it was,
-        ' so an earlier successful call can still make this return True.
+        ' Both objects are cleared first, so only objects created by this call count.
+        If strType = "unetdratatia" Then Return Not m_Trust Is Nothing AndAlso Not m_TrustCert Is Nothing
         Return Not m_Trust Is Nothing
     End Function
 
