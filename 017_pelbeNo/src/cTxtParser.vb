@@ -185,7 +185,7 @@ Friend Class cTxtParser
         ' Both keys are excluded. In "x[abc]y" with "[" and "]", iStart is 2 and iEnd 6, so Mid(3,
         ' 3) gives "abc". With no end key, the rest of the source is returned.
         If strEndKey <> "" Then
-            iEnd = InStr(iStart, m_Source, strEndKey, CompareMethod.Binary)
+            iEnd = InStr(iStart + Len(strStartKey), m_Source, strEndKey, CompareMethod.Binary)
             ' if iEnd is not positive, the key is not found - return empty
             If iEnd <= 0 Then Return ""
             Return Mid(m_Source, iStart + Len(strStartKey), iEnd - iStart - Len(strStartKey))
@@ -284,9 +284,9 @@ Friend Class cTxtParser
         Dim iStart, iEnd As Integer
         iStart = TextPosition(strText, strParamName, 0, iSkip)
         If iStart <= 0 Then Return ""
-        ' The marker search begins at the second character after the name. The value runs to the
+        ' The marker search begins right after the name. The value runs to the
         ' next strEndPar, or to the end of strText when there is none.
-        iStart = iStart + Len(strParamName) + 1
+        iStart = iStart + Len(strParamName)
         iStart = InStr(iStart, strText, strStartPar, CompareMethod.Binary)
         If iStart <= 0 Then Return ""
         iEnd = InStr(iStart + 1, strText, strEndPar, CompareMethod.Binary)
@@ -442,7 +442,7 @@ Friend Class cTxtParser
 
         ' get source position
         iStart = iStart + 1
-        iLastPos = InStr(iStart + 1, m_Source, strQuotationMark, CompareMethod.Binary)
+        iLastPos = InStr(iStart, m_Source, strQuotationMark, CompareMethod.Binary)
         If iLastPos <= 0 Then Return ""
 
         iStartPos = iLastPos
@@ -477,7 +477,7 @@ Friend Class cTxtParser
 
         ' The same range rule as GetStringKeyRange, applied to strSource.
         If strEndKey <> "" Then
-            iEnd = InStr(iStart, strSource, strEndKey, CompareMethod.Binary)
+            iEnd = InStr(iStart + Len(strStartKey), strSource, strEndKey, CompareMethod.Binary)
             If iEnd <= 0 Then Return ""
 
             Return Mid(strSource, iStart + Len(strStartKey), iEnd - iStart - Len(strStartKey))
@@ -537,7 +537,7 @@ Friend Class cTxtParser
         iEnd = InStr(iStart + 1, m_Source, strLineKey, CompareMethod.Binary)
         If iEnd <= 0 Then Return ""
 
-        GetLineValue = Mid(m_Source, iStart + 1, iEnd - iStart - 1)
+        GetLineValue = Mid(m_Source, iStart + Len(strLineKey), iEnd - iStart - Len(strLineKey))
     End Function
 
     ' Return the input count of tag
@@ -678,7 +678,7 @@ Friend Class cTxtParser
 
         iEnd = InStr(iStart, m_Source, ">", CompareMethod.Binary)
         If iEnd <= 0 Then Return ""
-        strName = Mid(m_Source, iStart - 1, iEnd - iStart)
+        strName = Mid(m_Source, iStart, iEnd - iStart + 1)
 
         ' EqualChange runs first so that "id = 'x'" is matched by "id=".
         strName = EqualChange(strName)
@@ -742,15 +742,16 @@ Friend Class cTxtParser
         If iPosValue = 0 Then Return ""
 
         ' Single quotes are tried first over the rest of the tag, then double quotes, then '='.
-        ' The value ends at the next single quote, double quote or space, so value='x' and
+        ' The value ends at the next single quote, double quote, space or '>', so value='x' and
         ' value="x" both yield x.
         iStart = InStr(iPosValue, strInput, "'", CompareMethod.Binary)
         If iStart = 0 Then iStart = InStr(iPosValue, strInput, """", CompareMethod.Binary)
-        If iStart = 0 Then iStart = InStr(iPosValue + 6, strInput, "=", CompareMethod.Binary)
+        If iStart = 0 Then iStart = InStr(iPosValue + 5, strInput, "=", CompareMethod.Binary)
 
         iEnd = InStr(iStart + 1, strInput, "'", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, """", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, " ", CompareMethod.Binary)
+        If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, ">", CompareMethod.Binary)
         Return Mid(strInput, iStart + 1, iEnd - iStart - 1)
     End Function
 
@@ -770,11 +771,12 @@ Friend Class cTxtParser
         ' calcuate of name = value
         iStart = InStr(iValueStart, strInput, "'", CompareMethod.Binary)
         If iStart = 0 Then iStart = InStr(iValueStart, strInput, """", CompareMethod.Binary)
-        If iStart = 0 Then iStart = InStr(iValueStart + 6, strInput, "=", CompareMethod.Binary)
+        If iStart = 0 Then iStart = InStr(iValueStart + 5, strInput, "=", CompareMethod.Binary)
 
         iEnd = InStr(iStart + 1, strInput, "'", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, """", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, " ", CompareMethod.Binary)
+        If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, ">", CompareMethod.Binary)
         Return Mid(strInput, iStart + 1, iEnd - iStart - 1)
     End Function
 
@@ -808,11 +810,12 @@ Friend Class cTxtParser
 
         iStart = InStr(iValueStart, strInput, "'", CompareMethod.Binary)
         If iStart = 0 Then iStart = InStr(iValueStart, strInput, """", CompareMethod.Binary)
-        If iStart = 0 Then iStart = InStr(iValueStart + 6, strInput, "=", CompareMethod.Binary)
+        If iStart = 0 Then iStart = InStr(iValueStart + 5, strInput, "=", CompareMethod.Binary)
 
         iEnd = InStr(iStart + 1, strInput, "'", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, """", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, " ", CompareMethod.Binary)
+        If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, ">", CompareMethod.Binary)
         Return Mid(strInput, iStart + 1, iEnd - iStart - 1)
     End Function
 
@@ -841,11 +844,12 @@ Friend Class cTxtParser
 
         iStart = InStr(iPosValue, strInput, "'", CompareMethod.Binary)
         If iStart = 0 Then iStart = InStr(iPosValue, strInput, """", CompareMethod.Binary)
-        If iStart = 0 Then iStart = InStr(iPosValue + 6, strInput, "=", CompareMethod.Binary)
+        If iStart = 0 Then iStart = InStr(iPosValue + 5, strInput, "=", CompareMethod.Binary)
 
         iEnd = InStr(iStart + 1, strInput, "'", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, """", CompareMethod.Binary)
         If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, " ", CompareMethod.Binary)
+        If iEnd = 0 Then iEnd = InStr(iStart + 1, strInput, ">", CompareMethod.Binary)
         Return Mid(strInput, iStart + 1, iEnd - iStart - 1)
     End Function
 #End Region
@@ -1033,7 +1037,7 @@ Friend Class cTxtParser
         iEnd = InStr(iStart, strSource, "</" & strTagName, CompareMethod.Binary)
 
         ' skip when it is child tag
-        Do While InnerTextTagCheck(strSource, strTagName, iStart, iEnd + Len("</" & strTagName))
+        Do While iEnd > 0 AndAlso InnerTextTagCheck(strSource, strTagName, iStart, iEnd + Len("</" & strTagName))
             iEnd = InStr(iEnd + 1, strSource, "</" & strTagName, CompareMethod.Binary)
         Loop
         If iEnd <= 0 Then Return ""
@@ -1215,7 +1219,7 @@ Friend Class cTxtParser
         ' Reading stops after the second quote character. Single and double quotes count together,
         ' so 'a"b' yields "a". Every other character, including spaces and '>', is kept. For
         ' id="ab" with iStart at the opening quote, the result is "ab".
-        Do While Not bEnd
+        Do While Not bEnd AndAlso iStart <= Len(strInput)
             iAsc = Asc(Mid(strInput, iStart, 1))
             If iAsc >= 0 AndAlso iAsc <= 9 Then
                 strValue = strValue & Mid(strInput, iStart, 1)
