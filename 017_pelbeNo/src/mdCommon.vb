@@ -25,7 +25,7 @@ Friend Module mdCommon
             If iStart = 0 Then Exit Do
 
             iStart = iStart + Len(strStart)
-            iEnd = InStr(iStart + 1, strSrc, strEnd)
+            iEnd = InStr(iStart, strSrc, strEnd)
             If iEnd = 0 Then Exit Do
 
             strFind = Mid(strSrc, iStart, iEnd - iStart)
@@ -81,7 +81,7 @@ Friend Module mdCommon
             Case "\u" : isOK = HexUniCode2Char(strText)
             Case "&#" : isOK = LongUniCode2Char(strText)
             Case "hex2bin"
-                strXML = Replace(strText, "u8d(h2b(", "hex2bin(")
+                strText = Replace(strText, "u8d(h2b(", "hex2bin(")
                 isOK = ChangeHex2Bin(strText)
             Case "_as_" : isOK = ChangeHex2String(pCVT, strText)
             Case Else : isOK = False
@@ -159,14 +159,24 @@ Friend Module mdCommon
         Dim start As Integer = 0
         Dim uni As String
         Dim data As String
+        Dim iSemi As Integer
         Do
             start = InStr(start + 1, strText, "&#")
             If start <= 0 Then Exit Do
-            uni = Mid(strText, start, 8)
-            ' Takes 8 chars from "&#", drops ";", and reads the last 4 as hex. "&#xAC00;" becomes
-            ' "AC00", which is U+AC00. There is no Try here, so digits that are not hex raise to
-            ' the caller.
-            data = ChrW(Int("&h" & Right(Replace(uni, ";", ""), 4)))
+            iSemi = InStr(start, strText, ";")
+            If iSemi <= 0 Then Exit Do
+            uni = Mid(strText, start, iSemi - start + 1)
+            ' Takes the text from "&#" to ";". "&#xAC00;" is read as hex and "&#44032;" as decimal,
+            ' both giving U+AC00. A reference that cannot be read is left as it is.
+            Try
+                If LCase(Mid(uni, 3, 1)) = "x" Then
+                    data = ChrW(Int("&h" & Mid(uni, 4, Len(uni) - 4)))
+                Else
+                    data = ChrW(Int(Mid(uni, 3, Len(uni) - 3)))
+                End If
+            Catch ex As Exception
+                data = ""
+            End Try
             If data <> "" Then
                 ' Replace swaps every copy of the same entity in one pass.
                 strText = Replace(strText, uni, data)
@@ -413,6 +423,7 @@ Friend Module mdCommon
         Dim iPos As Integer
         iStart = IIf(Left(LCase(strURL), 5) = "https", 9, IIf(Left(LCase(strURL), 5) = "http:", 8, 1))
         iPos = InStr(iStart, strURL, "/")
+        If iPos = 0 Then iPos = Len(strURL) + 1
         If iPos > 1 Then
             Return Left(strURL, iPos - 1)
         End If
