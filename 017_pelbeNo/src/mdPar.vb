@@ -56,7 +56,7 @@ Module mdPar
                 ConvertCharKey = vbLf
 
             Case "vbnull"
-                ConvertCharKey = vbNull
+                ConvertCharKey = vbNullChar
 
             Case "vbnullchar"
                 ConvertCharKey = vbNullChar
