@@ -235,6 +235,9 @@ ErrorHandle:
             Case Else
                 SetSignModule = Nothing
         End Select
+        If iReturn <> 0 Then
+            SetSignModule = Nothing
+        End If
     End Function '// end Function SetSignModule
 
     '델피노 초기화
@@ -416,9 +419,9 @@ ErrorHandle:
             Case "baseurl"
                 pSign.BaseURL = strValue
             Case "encalgorism"
-                pSign.Algorizm = CInt(IIf(strValue = "", 0, CInt(strValue)))
+                pSign.Algorizm = CInt(If(strValue = "", 0, CInt(strValue)))
             Case "gncerttype"
-                pSign.GNCertType = CInt(IIf(strValue = "", 0, CInt(strValue)))
+                pSign.GNCertType = CInt(If(strValue = "", 0, CInt(strValue)))
             Case "init"
                 ' Split of an empty string gives one element, and so does a value with no comma.
                 ' UBound 0 therefore means one field, and init is called with nine empty strings.
@@ -441,13 +444,13 @@ ErrorHandle:
                     Exit Function
                 End If
             Case "keystroketype"
-                pSign.KeyStrokeType = CInt(IIf(strValue = "", 0, CInt(strValue)))
+                pSign.KeyStrokeType = CInt(If(strValue = "", 0, CInt(strValue)))
             Case "logourl"
                 pSign.LogoURL = strValue
             Case "phonecertopt"
-                pSign.PhoneCertOpt = CInt(IIf(strValue = "", 0, CInt(strValue)))
+                pSign.PhoneCertOpt = CInt(If(strValue = "", 0, CInt(strValue)))
             Case "readcerttype"
-                pSign.ReadCertType = CInt(IIf(strValue = "", 0, CInt(strValue)))
+                pSign.ReadCertType = CInt(If(strValue = "", 0, CInt(strValue)))
             Case "scert"
                 ' Appends. A literal "\n" becomes CR+LF.
                 pSign.ServerCert = pSign.ServerCert & Replace(strValue, "\n", vbCrLf)
