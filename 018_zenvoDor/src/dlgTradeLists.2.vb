@@ -136,6 +136,9 @@ Partial Public Class dlgTradeLists
             frmProg.ProgMethod = 5
             frmProg.dlgAppPath = Me.dlgMFile.MBookImagePath
             frmProg.ShowDialog()
+            frmProg.Close()
+            frmProg.Dispose()
+            frmProg = Nothing
         Catch ex As Exception
             frmProg.Close()
             frmProg.Dispose()
@@ -153,6 +156,7 @@ Partial Public Class dlgTradeLists
         ' status.
         If AddNewTradeON() = False Then
             frmProg.Hide()
+            Exit Sub
         End If
 
         If MoveTradeLists(frmProg) = False Then
