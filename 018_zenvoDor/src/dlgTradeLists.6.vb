@@ -149,7 +149,8 @@ Partial Public Class dlgTradeLists
                 .ColumnEdit = ritxtCurMoney
                 ColumnSize(col, "", 60, 80, False)
             End With
-            ColumnSize(.Columns("status"), "", 40, 50, False)
+            col = .Columns("status")
+            ColumnSize(col, "", 40, 50, False)
             col.MinWidth = 50
             col.MaxWidth = 60
 
