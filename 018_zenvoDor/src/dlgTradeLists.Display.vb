@@ -301,6 +301,11 @@ Partial Public Class dlgTradeLists
 			
 		Next
 		
+		rsz.Close()
+		rsz = Nothing
+		rsv.Close()
+		rsv = Nothing
+		
 		' 2016.03.16 추가
 		Return AddOpponentTrades(arLists)
 		
