@@ -120,7 +120,7 @@ Module mdCommon
                 getAccountTypeName = "사업자용"
 
             Case Else
-                getAccountTypeName = ""
+                getAccountTypeName = -1
         End Select
     End Function
 
