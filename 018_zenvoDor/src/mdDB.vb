@@ -37,7 +37,7 @@ Module mdDB
     ''' NULL, and Nothing when the query or the read fails.
     ''' </summary>
     Friend Function FindFieldValue(ByRef con As ADODB.Connection, ByVal strQ As String, ByVal strFldName As String) As Object
-        Dim rec As ADODB.Recordset
+        Dim rec As ADODB.Recordset = Nothing
         FindFieldValue = Nothing
         Try
             rec = con.Execute(strQ)
@@ -50,9 +50,10 @@ Module mdDB
                     FindFieldValue = rec.Fields.Item(strFldName).Value
                 End If
             End If
-            rec.Close()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
+        Finally
+            If rec IsNot Nothing AndAlso rec.State = ObjectStateEnum.adStateOpen Then rec.Close()
         End Try
         rec = Nothing
     End Function
