@@ -198,7 +198,7 @@ Module mdGrid
 
         tbl = New DataTable("accounttype")
         strQ = "SELECT * FROM accounttype WHERE attype=" & iAccType.ToString & " ORDER BY atidx"
-        If GridDataBound(con, tbl, strQ) = -1 Then Exit Sub
+        If GridDataBound(con, tbl, strQ) = 0 AndAlso tbl.Columns.Count = 0 Then Exit Sub
         lue.DataSource = tbl
         lue.PopulateColumns()
         lue.Columns.Item("atidx").Visible = False
