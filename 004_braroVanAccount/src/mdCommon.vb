@@ -86,16 +86,10 @@ Module mdCommon
     Friend Function CDate2(ByVal strInput As String) As Date
         Select Case Len(strInput)
             Case 8
-                ' An 8-character string with a separator has its month at positions 4-5 and day at
-                ' the end, and its year part is ignored. The year is the current one if that month
-                ' is not after the current month, otherwise the previous one. Read in month 3,
-                ' month 11 lands in last year.
+                ' An 8-character string with a separator is YY.MM.DD: the two-digit year is expanded
+                ' by DateSerial's two-digit year rules.
                 If InStr(1, strInput, ".") + InStr(1, strInput, "-") + InStr(1, strInput, "/") > 0 Then
-                    If Val(DateAndTime.Month(Now)) >= Val(Mid(strInput, 4, 2)) Then
-                        CDate2 = DateSerial(Year(Now), Val(Mid(strInput, 4, 2)), Val(Right(strInput, 2)))
-                    Else
-                        CDate2 = DateSerial(Year(Now) - 1, Val(Mid(strInput, 4, 2)), Val(Right(strInput, 2)))
-                    End If
+                    CDate2 = DateSerial(Val(Left(strInput, 2)), Val(Mid(strInput, 4, 2)), Val(Right(strInput, 2)))
                 Else
                     ' Eight digits with no separator are read as yyyyMMdd.
                     CDate2 = DateSerial(CInt(Left(strInput, 4)), CInt(Mid(strInput, 5, 2)), CInt(Right(strInput, 2)))
