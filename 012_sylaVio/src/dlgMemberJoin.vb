@@ -80,7 +80,7 @@ Public Class dlgMemberJoin
             MsgBox("사용할 아이디 입력후 [중복확인]합니다.", MsgBoxStyle.Information, "닥터북")
             Exit Sub
         End If
-        vSend = "uid=" & txtUID.Text.Trim & "&" & _
+        vSend = "uid=" & mdWebCom.URLEncode(txtUID.Text.Trim) & "&" & _
                 "uidtype=u&utype=require&servercode=brarovan"
         ' Tag starts as the string "false" in the designer and then holds the Boolean result, so
         ' CBool handles both. For uidtype=u, True means the login is free.
@@ -119,7 +119,7 @@ Public Class dlgMemberJoin
             txtPWD.Focus()
             Exit Sub
         End If
-        vSend = "uid=" & txtMID.Text.Trim & "&" & _
+        vSend = "uid=" & mdWebCom.URLEncode(txtMID.Text.Trim) & "&" & _
                 "uidtype=m&utype=require&servercode=brarovan"
         ' For uidtype=m the sense is reversed from the login check: True means the main ID is
         ' registered, and vRecv then carries the practice name.
@@ -151,8 +151,8 @@ Public Class dlgMemberJoin
         vSend = ""
         vRecv = ""
         mdWebCom.AddParams(vSend, "username", txtName.Text.Trim)
-        mdWebCom.AddParams(vSend, "uid", txtUID.Text.Trim)
-        mdWebCom.AddParams(vSend, "mid", txtMID.Text.Trim)
+        mdWebCom.AddParams(vSend, "uid", mdWebCom.URLEncode(txtUID.Text.Trim))
+        mdWebCom.AddParams(vSend, "mid", mdWebCom.URLEncode(txtMID.Text.Trim))
         mdWebCom.AddParams(vSend, "upass", mdWebCom.EncryptPassword(txtPWD.Text.Trim))
         mdWebCom.AddParams(vSend, "bizname", txtHospitalName.Text.Trim)
         mdWebCom.AddParams(vSend, "mphone", txtPhone.Text.Trim)
