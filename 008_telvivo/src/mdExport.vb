@@ -78,7 +78,7 @@ Module mdExport
   ''' </summary>
   Friend Function DataImport(ByRef tbl As DataTable, ByVal strFilename As String) As Boolean
 
-    Dim type As String = strFilename.Substring(strFilename.LastIndexOf(".")).ToLower
+    Dim type As String = strFilename.Substring(Math.Max(0, strFilename.LastIndexOf("."))).ToLower
     If type = ".xls" Then
       Return LoadXLSFile(tbl, strFilename)
     ElseIf type = ".xlsx" Then
