@@ -129,9 +129,9 @@ Module mdGrid
       lue.Columns(1).Caption = "명칭"
       lue.ValueMember = "dispkey"
       lue.DisplayMember = "typename"
+      rs.Close()
     End If
 
-    rs.Close()
     rs = Nothing
     adap = Nothing
     ' True only when the procedure opened and Fill ran; Fill never returns -1.
