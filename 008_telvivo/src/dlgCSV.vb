@@ -217,7 +217,7 @@ Friend Class dlgCSV
     ''' <remarks></remarks>
     Private Function DisplayCSVFile(ByVal strFileName As String) As Boolean
 
-        Dim csv As FileIO.TextFieldParser
+        Dim csv As FileIO.TextFieldParser = Nothing
         Dim lines() As String = Nothing ' nothing 초기값 설정
         Dim arList As ArrayList
 
@@ -284,6 +284,7 @@ Friend Class dlgCSV
             arList = Nothing
 
         Catch ex As Exception
+            If csv IsNot Nothing Then csv.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "boounge")
             Return False
         End Try
