@@ -121,8 +121,8 @@ Partial Public Class dlgTradeLists
 
         End Select
 
-        ' A negative result means the query failed. The grid then stays empty.
-        If GridDataBound(dlgMFile.MBookCon, pTable, sSQL) < 0 Then
+        ' A table left without columns means the query failed. The grid then stays empty.
+        If GridDataBound(dlgMFile.MBookCon, pTable, sSQL) = 0 AndAlso pTable.Columns.Count = 0 Then
             Return False
         End If
 
