@@ -117,7 +117,7 @@ Module mdCommon
                     getAccountTypeName = -1
                 End If
             Case 10
-                getAccountTypeName = "사업자용"
+                getAccountTypeName = -1
 
             Case Else
                 getAccountTypeName = -1
