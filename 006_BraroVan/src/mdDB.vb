@@ -37,6 +37,7 @@ Module mdDB
             aRec.Close()
 
         Catch ex As Exception
+            If aRec IsNot Nothing AndAlso aRec.State = ADODB.ObjectStateEnum.adStateOpen Then aRec.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
         End Try
 

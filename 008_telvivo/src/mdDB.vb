@@ -83,6 +83,7 @@ Module mdDB
 
             End Try
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
         End Try
 
@@ -108,6 +109,7 @@ Module mdDB
 
             End Try
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
         End Try
 

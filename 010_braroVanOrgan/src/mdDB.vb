@@ -48,6 +48,7 @@ Module mdDB
             End If
             rSet.Close()
         Catch ex As Exception
+            If rSet IsNot Nothing AndAlso rSet.State = ADODB.ObjectStateEnum.adStateOpen Then rSet.Close()
             MsgBox(ex.Message, vbCritical, "Find field value")
         End Try
 

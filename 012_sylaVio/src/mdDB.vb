@@ -75,6 +75,7 @@ Module mdDB
 
             rs.Close()
         Catch ex As Exception
+            If rs IsNot Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then rs.Close()
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Find field value")
         End Try
 

@@ -89,6 +89,7 @@ Module mdDB
             recordSet.Close()
 
         Catch errN
+            If recordSet IsNot Nothing AndAlso recordSet.State = ADODB.ObjectStateEnum.adStateOpen Then recordSet.Close()
             Call MsgBox(errN.Message, 16, "Find field value")
         End Try
 
