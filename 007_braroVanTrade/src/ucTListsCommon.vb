@@ -408,7 +408,7 @@ Public Class ucTListsCommon
                 orgRs.Fields("tiisaddfile").Value = dRows(i)("tiisaddfile")
                 orgRs.Update()
             Catch ex As Exception
-                orgRs.Cancel()
+                orgRs.CancelUpdate()
                 orgRs.Close()
                 orgRs = Nothing
                 MsgBox(ex.Message, MsgBoxStyle.Information, "닥터북")
