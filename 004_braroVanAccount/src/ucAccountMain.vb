@@ -1109,7 +1109,7 @@ nextStep:
                 ' shifts every later field into the wrong grid column.
                 ldRow(ii) = rs.Fields(ii).Value
             Next
-            ldRow.Item("ainumber") = getDecryptData(ucMFile.MBookID, ldRow.Item("ainumber"))
+            ldRow.Item("ainumber") = getDecryptData(ucMFile.MBookID, "" & ldRow.Item("ainumber"))
 
             ' 2014.05.09 계좌 조회기간 변경
             If ldRow.Item("airefreshmethod") <> 0 Then
@@ -1266,7 +1266,7 @@ nextStep:
         Try
             For ii = 0 To tbl.Rows.Count - 1
                 dRow = tbl.Rows(ii)
-                dRow.Item("ainumber") = getDecryptData(ucMFile.MBookID, dRow.Item("ainumber"))
+                dRow.Item("ainumber") = getDecryptData(ucMFile.MBookID, "" & dRow.Item("ainumber"))
                 If dRow.Item("airefreshmethod") <> 0 Then
                     Call RefeshDateCompute(dRow.Item("airefreshterm"), dRow.Item("refreshdate"), dRow.Item("refreshdate1"), dRow.Item("refreshdate2"))
                 End If

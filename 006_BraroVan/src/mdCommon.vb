@@ -37,7 +37,7 @@ Module mdCommon
         Dim row As DataRow
         For i As Integer = 0 To tbl.Rows.Count - 1
             row = tbl.Rows.Item(i)
-            row(strFieldName) = getDecryptData(strKey, row(strFieldName))
+            If Not IsDBNull(row(strFieldName)) Then row(strFieldName) = getDecryptData(strKey, row(strFieldName))
         Next
 
         Return True

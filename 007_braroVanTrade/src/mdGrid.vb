@@ -526,7 +526,7 @@ Module mdGrid
             row = tbl.Rows(i)
             ' Overwrites ainumber in place for strID; running this twice on the same table
             ' converts values that were already converted.
-            row("ainumber") = getDecryptData(strID, row("ainumber"))
+            row("ainumber") = getDecryptData(strID, "" & row("ainumber"))
         Next
         Return True
     End Function

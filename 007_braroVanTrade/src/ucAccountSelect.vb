@@ -188,7 +188,7 @@ Public Class ucAccountSelect
         Dim i As Integer = 0
         For i = 0 To tbl.Rows.Count - 1
             Dim dr As DataRow = tbl.Rows(i)
-            dr("ainumber") = getDecryptData(strID, CStr(dr("ainumber")))
+            dr("ainumber") = getDecryptData(strID, "" & dr("ainumber"))
         Next
 
         Return True

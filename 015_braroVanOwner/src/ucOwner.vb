@@ -302,7 +302,7 @@ Public Partial Class ucOwner
             rw = tbl.Rows(i)
             ' Both columns are built from the one decrypted value. Only the flag passed to
             ' MakeSIDString differs.
-            sid = getDecryptData(ucMFile.MBookID, rw("owsid"))
+            sid = getDecryptData(ucMFile.MBookID, "" & rw("owsid"))
             rw("owsid") = MakeSIDString(sid, False)
             rw("dispsid") = MakeSIDString(sid, True)
         Next
