@@ -38,14 +38,10 @@ Friend Module mdReg
     Private Const KEY_NOTIFY As Integer = &H10
     Private Const KEY_QUERY_VALUE As Integer = &H1
     Private Const KEY_SET_VALUE As Integer = &H2
-    Private Const KEY_READ As Boolean = True
-    Private Const KEY_WRITE As Boolean = True
-    Private Const KEY_EXECUTE As Boolean = True
-    ''' <summary>
-    ''' These access constants are Boolean True. With Option Strict Off, True converts to -1
-    ''' wherever an Integer is expected, such as samDesired.
-    ''' </summary>
-    Private Const KEY_ALL_ACCESS As Boolean = True
+    Private Const KEY_READ As Integer = ((STANDARD_RIGHTS_READ Or KEY_QUERY_VALUE Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY) And (Not SYNCHRONIZE))
+    Private Const KEY_WRITE As Integer = ((STANDARD_RIGHTS_WRITE Or KEY_SET_VALUE Or KEY_CREATE_SUB_KEY) And (Not SYNCHRONIZE))
+    Private Const KEY_EXECUTE As Integer = KEY_READ
+    Private Const KEY_ALL_ACCESS As Integer = ((STANDARD_RIGHTS_ALL Or KEY_QUERY_VALUE Or KEY_SET_VALUE Or KEY_CREATE_SUB_KEY Or KEY_ENUMERATE_SUB_KEYS Or KEY_NOTIFY Or KEY_CREATE_LINK) And (Not SYNCHRONIZE))
 
     Private Const LOCALE_SSHORTDATE As Integer = &H1F
     Public Const SC_CLOSE As Integer = &HF060
