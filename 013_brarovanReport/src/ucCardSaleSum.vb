@@ -297,7 +297,9 @@ Public Class ucCardSaleSum
             ' Shades every fee row, including the fee total row, by matching the label text.
             sfc = New DevExpress.XtraGrid.StyleFormatCondition(DevExpress.XtraGrid.FormatConditionEnum.Equal, Me.gvCard.Columns("itemname"), Nothing, "수수료", Nothing, True)
             sfc.Appearance.BackColor = Color.FromArgb(245, 245, 245)
+            Me.gvCard.FormatConditions.Clear()
             Me.gvCard.FormatConditions.Add(sfc)
+            RemoveHandler Me.gvCard.CustomDrawRowPreview, AddressOf gvCard_CustomDrawRowPreview
             AddHandler Me.gvCard.CustomDrawRowPreview, AddressOf gvCard_CustomDrawRowPreview
         Catch ex As Exception
 
