@@ -353,11 +353,15 @@ Public Class dlgAccountEdit
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
         ' The button's Tag holds the file stem. "_dn" is used while pressed and "_up" once
         ' released.
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub NextFocus(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lueOrganLists.KeyPress, lueAccountPart.KeyPress, lueOwnerLists.KeyPress, txtName.KeyPress, txtNumber.KeyPress, txtPwd.KeyPress, txtSiteID.KeyPress, txtSitePwd.KeyPress, glueSignLists.KeyPress, txtSignPwd.KeyPress, txtExceptLists.KeyPress

@@ -499,19 +499,27 @@ GOTO_Skip:
     ''' MouseLeave restore the _up image.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseIn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseEnter, btClose.MouseEnter
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_in.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseOut(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseLeave, btClose.MouseLeave
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 End Class

@@ -23,12 +23,16 @@ Public Class dlgSetAccount
         btClose.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & btClose.Tag & "_up.png")
     End Sub
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown, btSave.MouseDown
+        Dim oldImage As Image = sender.Appearance.Image
         sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp, btSave.MouseUp
+        Dim oldImage As Image = sender.Appearance.Image
         sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub btClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btClose.Click

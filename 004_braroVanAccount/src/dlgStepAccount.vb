@@ -160,10 +160,14 @@ Friend Class dlgStepAccount
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btNext.MouseDown, btPrev.MouseDown
         ' sender is an Object, so this relies on late binding. The pressed image is the Tag plus
         ' "_dn.png", and mouse up restores "_up.png".
+        Dim oldImage As Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btNext.MouseUp, btPrev.MouseUp
+        Dim oldImage As Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = Drawing.Image.FromFile(Me.dlgAppImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 End Class

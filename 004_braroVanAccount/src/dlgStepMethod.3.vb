@@ -235,13 +235,17 @@ Partial Friend Class dlgStepMethod
     ''' </summary>
     Private Sub bt_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btPrev.MouseDown
         With Me
+            Dim oldImage As Image = sender.BackgroundImage
             sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End With
     End Sub
 
     Private Sub bt_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btPrev.MouseUp
         With Me
+            Dim oldImage As Image = sender.BackgroundImage
             sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End With
     End Sub
 
@@ -250,9 +254,13 @@ Partial Friend Class dlgStepMethod
             ' Manual registration shows the finish image on Next instead of the button's own
             ' image.
             If .rgMethod.EditValue = 0 Then
+                Dim oldImage As Image = sender.BackgroundImage
                 sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/bt_finish_pop_dn.png")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             Else
+                Dim oldImage As Image = sender.BackgroundImage
                 sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             End If
         End With
     End Sub
@@ -260,9 +268,13 @@ Partial Friend Class dlgStepMethod
     Private Sub btNext_MouseUp(sender As Object, e As MouseEventArgs) Handles btNext.MouseUp
         With Me
             If .rgMethod.EditValue = 0 Then
+                Dim oldImage As Image = sender.BackgroundImage
                 sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/bt_finish_pop_up.png")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
             Else
+                Dim oldImage As Image = sender.BackgroundImage
                 sender.BackgroundImage = Image.FromFile(.dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
             End If
         End With

@@ -164,7 +164,9 @@ Friend Class dlgStepOwner
     ''' <remarks></remarks>
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btNext.MouseDown, btPrev.MouseDown
         ' sender is an Object, so BackgroundImage and tag are resolved by late binding.
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     ''' <summary>
@@ -174,7 +176,9 @@ Friend Class dlgStepOwner
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btNext.MouseUp, btPrev.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 End Class

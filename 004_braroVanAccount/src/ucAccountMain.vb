@@ -1419,7 +1419,9 @@ nextStep:
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRefreshAll.MouseDown, btEdit.MouseDown, btDel.MouseDown, btAdd.MouseDown
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     ''' <summary>
@@ -1429,7 +1431,9 @@ nextStep:
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRefreshAll.MouseUp, btEdit.MouseUp, btDel.MouseUp, btAdd.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     ''' <summary>

@@ -490,11 +490,15 @@ Public Class BraroVanMain
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btFindTrade.MouseDown, btFileSave.MouseDown, btPrint.MouseDown, btGuide.MouseDown
         ' The sender is used late-bound, so this works only for controls with BackgroundImage and
         ' Tag properties, such as these PictureBoxes.
+        Dim oldImage As Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/gnb/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btFindTrade.MouseUp, btFileSave.MouseUp, btPrint.MouseUp, btGuide.MouseUp
+        Dim oldImage As Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/gnb/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub btGuide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGuide.Click
         ' Opens the help address of the current page, as set in lblTitle.Tag by the sub menu

@@ -101,12 +101,16 @@ Public Class dlgInputData
                                                                                                  btSave.MouseDown, btClose.MouseDown
         ' sender is late-bound. The tag selects the file, e.g. "bt_save_pop" loads
         ' bt_save_pop_dn.png.
+        Dim oldImage As Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
                                                                                              btSave.MouseUp, btClose.MouseUp
+        Dim oldImage As Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = Drawing.Image.FromFile(gFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Function DisplayData() As Boolean

@@ -20,10 +20,14 @@ Friend Class dlgIntro1
     ''' image, and sender is used late-bound.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btNext.MouseDown
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btNext.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(gFile.MBookImagePath & "/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub btNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.Click
         ' The first click starts the slide and hides the button until the slide ends. A later

@@ -340,10 +340,14 @@ Public Class dlgBatchEdit
     ''' images.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Function InitItems() As Boolean
         '-----------------------------------------

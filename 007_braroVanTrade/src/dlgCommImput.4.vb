@@ -65,10 +65,14 @@ Partial Public Class dlgCommImput
     ''' sender is late-bound, so any handled control needs a BackgroundImage and a Tag.
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAddFile.MouseDown, btSave.MouseDown, btClose.MouseDown
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAddFile.MouseUp, btSave.MouseUp, btClose.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 End Class

@@ -1436,11 +1436,15 @@ Public Class ucTListsCommon
     ''' file name.
     ''' </summary>
     Private Sub bt_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btEdit.MouseDown, btDel.MouseDown, btCopy.MouseDown, btPaste.MouseDown
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btEdit.MouseUp, btDel.MouseUp, btCopy.MouseUp, btPaste.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(ucMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Function SetGridRowStyle() As Boolean

@@ -195,11 +195,15 @@ Public Class dlgAutoLists
 
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btImport.MouseDown, btEdit.MouseDown, btDel.MouseDown, btExport.MouseDown, btClose.MouseDown, btGuide.MouseDown
         ' Each button's Tag is the base file name, and _dn or _up is added to it.
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btImport.MouseUp, btEdit.MouseUp, btDel.MouseUp, btExport.MouseUp, btClose.MouseUp, btGuide.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/btn" & "/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     '______________________________________________________________________________
     'Document를 보여주기 위해 HTML 문서를 열어준다.

@@ -579,11 +579,15 @@ Friend Class dlgCSV
 #Region "Set Button Image"
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
         ' sender is late bound, so this handler works for any control with Appearance and Tag.
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "/images/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 #End Region
 

@@ -247,11 +247,15 @@ Public Class dlgItemLists
 
 #Region "버튼이미지처리"
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseDown, btGuide.MouseDown, btEdit.MouseDown, btDel.MouseDown, btAdd.MouseDown, btDown.MouseDown, btUP.MouseDown
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btClose.MouseUp, btGuide.MouseUp, btEdit.MouseUp, btDel.MouseUp, btAdd.MouseUp, btDown.MouseUp, btUP.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 #End Region
 

@@ -217,13 +217,17 @@ Public Class dlgTagLists
     '------------------------------------------------------------------------------------------
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseDown, btClose.MouseDown, btDel.MouseDown, btEdit.MouseDown, btGuide.MouseDown
         '----------------------------------------------------------------------------------
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         '----------------------------------------------------------------------------------
     End Sub
     '------------------------------------------------------------------------------------------
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btAdd.MouseUp, btClose.MouseUp, btDel.MouseUp, btEdit.MouseUp, btGuide.MouseUp
         '----------------------------------------------------------------------------------
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgMFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         '----------------------------------------------------------------------------------
     End Sub
     '------------------------------------------------------------------------------------------

@@ -38,11 +38,15 @@ Public Class dlgFail
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRetry.MouseDown, btCancel.MouseDown, picGoHome.MouseDown
         ' The image name is Tag plus "_dn" or "_up", e.g. "bt_retry_login_dn.png". sender is
         ' late-bound, so hooked controls need a Tag and BackgroundImage.
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btRetry.MouseUp, btCancel.MouseUp, picGoHome.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(dlgAppPath & "/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub picGoHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picGoHome.Click

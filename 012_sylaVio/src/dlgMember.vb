@@ -247,11 +247,15 @@ Public Class dlgMember
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown, btSave.MouseDown
 
         ' The button tag plus "_dn" or "_up" selects the pressed or released image.
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp, btSave.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/pop/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 #End Region

@@ -272,13 +272,17 @@ Public Class dlgMemberJoin
                     btMCheck.MouseDown, btUCheck.MouseDown
         ' sender is Object, so BackgroundImage and tag are resolved by late binding at run time.
         ' Each press reads the image from disk again.
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) _
             Handles btCancel.MouseUp, btJoin.MouseUp, picPower.MouseUp, _
                     btMCheck.MouseUp, btUCheck.MouseUp
+        Dim oldImage As Image = sender.BackgroundImage
         sender.BackgroundImage = Image.FromFile(Me.dlgAppPath & "/pop" & "/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub txtID_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) _

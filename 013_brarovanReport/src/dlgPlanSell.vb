@@ -249,11 +249,15 @@ Public Class dlgPlanSell
     ''' </summary>
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown
         '누름
+        Dim oldImage As Image = sender.Appearance.Image
         sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath + "\images\pop\" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp
         '누름해제
+        Dim oldImage As Image = sender.Appearance.Image
         sender.Appearance.Image = Image.FromFile(dlgMFile.MBookAppPath + "\images\pop\" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 End Class

@@ -283,10 +283,14 @@ Friend Class dlgProfitInput
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown, btFormat.MouseDown
         ' Tag holds the base image name. The "_dn" and "_up" suffixes choose the pressed or
         ' released image.
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp, btFormat.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookAppPath & "\images\pop\" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 #End Region
 

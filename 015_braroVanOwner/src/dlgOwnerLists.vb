@@ -108,11 +108,15 @@ Public Class dlgOwnerLists
 
     Private Sub bt_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btPrev.MouseDown, btNext.MouseDown, btCancel.MouseDown, btClose.MouseDown, btGuide.MouseDown
         ' Late-bound: each handled control's Tag must match a "_dn.png"/"_up.png" pair under btn.
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btPrev.MouseUp, btNext.MouseUp, btCancel.MouseUp, btClose.MouseUp, btGuide.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.BackgroundImage
         sender.BackgroundImage = System.Drawing.Image.FromFile(Me.dlgFile.MBookImagePath & "/btn/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub btGuide_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btGuide.Click

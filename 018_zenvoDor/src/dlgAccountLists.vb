@@ -505,10 +505,14 @@ Partial Public Class dlgAccountLists
     Private Sub imgButtonDN(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.MouseDown, btCancel.MouseDown
         ' Images are loaded from dlgImagePath\refresh\<Tag>_dn.png or _up.png, using the Tag set
         ' in the designer.
+        Dim oldImage As System.Drawing.Image = sender.Appearance.image
         sender.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "/refresh/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub imgButtonUP(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btNext.MouseUp, btCancel.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.Appearance.image
         sender.Appearance.image = System.Drawing.Image.FromFile(dlgImagePath & "/refresh/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub FormImage()
         Icon = New System.Drawing.Icon(dlgImagePath & "/service.ico")

@@ -199,11 +199,15 @@ Friend Class dlgProg
 
 #Region "버튼 마우스 이벤트"
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseDown
+        Dim oldImage As Image = sender.Appearance.image
         sender.Appearance.image = Image.FromFile(Me.dlgAppPath & "/refresh/" & sender.Tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btCancel.MouseUp
+        Dim oldImage As Image = sender.Appearance.image
         sender.Appearance.image = Image.FromFile(Me.dlgAppPath & "/refresh/" & sender.Tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 #End Region

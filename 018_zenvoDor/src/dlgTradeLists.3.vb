@@ -391,16 +391,24 @@ Partial Public Class dlgTradeLists
     Private Sub bt_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseDown, btClose.MouseDown, btRefresh.MouseDown
         ' sender is late-bound, so every handled control needs Appearance.Image and a Tag. The Tag
         ' holds the image base name, and the suffix picks the state image.
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_dn.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles btSave.MouseUp, btClose.MouseUp, btRefresh.MouseUp
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseIn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseEnter, btClose.MouseEnter, btRefresh.MouseEnter
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_in.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
     Private Sub bt_MouseOut(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btSave.MouseLeave, btClose.MouseLeave, btRefresh.MouseLeave
+        Dim oldImage As System.Drawing.Image = sender.Appearance.Image
         sender.Appearance.Image = System.Drawing.Image.FromFile(dlgMFile.MBookImagePath & "/refresh/" & sender.tag & "_up.png")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Function CreateListTable() As Boolean
