@@ -120,6 +120,8 @@ Public Class FetchTests
         Assert.Equal(want, saved())
         Assert.Equal(3495500.0, CDbl(DataFile.Scalar(f, "SELECT SUM(tilmoney-tirmoney) FROM tradeinfo WHERE aiidx='j8_1'")))
         Assert.Equal(0L, CLng(DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfotmp")))
+        ' The ledger had no account password: none is saved for it.
+        Assert.Equal("", BraroVan.mdCommon.getDecryptData("j8", Query(f, "SELECT aipwd FROM account WHERE aiidx='j8_1'")))
         ' The same period again adds nothing; the credentials are kept now.
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one(Today.AddDays(-30)), Nothing, False), act)
         Assert.Equal({"성공", "0", "1"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount")), CStr(asked)})

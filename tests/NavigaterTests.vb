@@ -118,6 +118,25 @@ Public Class NavigaterTests
         Assert.Equal({"512", "False", "0"}, {CStr(s.OnErrorNumber), CStr(s.IsSuccess), CStr(s.TradeLists.Count)})
     End Sub
 
+    ' A card sheet's last three digits and a zero balance are read, and a repeated approval number keeps the later approval.
+    <Fact>
+    Public Sub CardDigitsZeroBalanceAndRepeatedApprovals()
+        Assert.Equal("456", Remarks(Run(Row("{v:cardnumber_r3}"), sheet:=New ScrapSheet With {.Account1 = "1234-5678-9012-3456"})))
+        Assert.Equal("0", Remarks(Run("<signchangebalance>0</signchangebalance>" & Row("{v:accountbalance}"))))
+        Dim a = Function(n As String) "<addapprovelists><tradenumber>" & n & "</tradenumber></addapprovelists>"
+        Dim s = Run(a("A") & a("B") & a("A") & "<duplicatecheck>approvenumber</duplicatecheck>")
+        Assert.True(s.IsSuccess, s.OnErrorNumber & " " & s.OnStatusMessage)
+        Assert.Equal("B|A", String.Join("|", s.ApproveLists.Values.Select(Function(x) x.TradeNumber)))
+    End Sub
+
+    ' An unquoted input value ends at the tag's end, and a line is cut at a two-character line key.
+    <Fact>
+    Public Sub ParserReadsUnquotedValuesAndCrlfLines()
+        Dim s = Run("<setstring><![CDATA[<input type=hidden name=session value=k1>]]></setstring>" & Row("{p:getinputvalue(session)}") &
+                    "<setstring>l1&#13;&#10;key line&#13;&#10;l3</setstring>" & Row("[{p:getlinevalue(key,vbcrlf)}]"))
+        Assert.Equal("k1|[key line]", Remarks(s))
+    End Sub
+
     ' One real request through smConnector to the web server stand-in (http_proxy), checked by its page checks.
     <Fact>
     Public Sub NavigateReadsThePageAndChecksIt()

@@ -46,6 +46,7 @@ Public Class StartupTests
         For Each n In tbls : DataFile.Sql(f, "DELETE FROM " & n & " WHERE uid=?", "s6") : Next
         Assert.True(Global.BraroVan.mdMig.setDefaultValues())
         Assert.Equal(counts, count())
+        Assert.Equal("s6_13", Scalar(f, "SELECT ilidx FROM autokeyword WHERE akwkeyword=?", "한국전력"))
         Dim o As New braroVanOwner.cOwner With {.mbFile = f}
         Assert.False(o.IsOwnerExists())
         f.MBookCon.Close()

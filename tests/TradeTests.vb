@@ -86,9 +86,10 @@ Public Class TradeTests
         Dim d As New dlgCommImput With {.dlgMFile = f, .dlgAccountIDX = "u1_3", .dlgAccountType = 2, .dlgAccountPart = 1, .dlgDataRow = t.NewRow()}
         d.dlgDataRow("tiidx") = ""
         d.Show() : [Call](d, "DisplayData")
-        d.txtRemark.EditValue = "문구점" : d.txtRMoney.EditValue = 45000
+        d.txtRemark.EditValue = "문구점" : d.txtRMoney.EditValue = 45000 : d.txtCardNumber.EditValue = "9410-1234"
         Assert.Equal(-1, [Call](d, "SaveData"))
         Assert.Equal(45000.0, DataFile.Scalar(f, "SELECT titotalmoney FROM tradeinfo WHERE tiremark='문구점'"))
+        Assert.Equal("9410-1234", "" & DataFile.Scalar(f, "SELECT ticardnumber FROM tradeinfo WHERE tiremark='문구점'"))
         ' The two edited trades move to the end of the date-sorted list, their order flipped by tiorder (3/3's made 10), and stay the selected, focused rows in display order.
         Dim edited = Rows(uc).Take(2).ToArray()
         uc.gvLists.ClearSelection() : uc.gvLists.FocusedRowHandle = 0 : uc.gvLists.SelectRow(0) : uc.gvLists.SelectRow(1)
