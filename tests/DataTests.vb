@@ -1,6 +1,6 @@
 Imports Xunit
 
-''' <summary>First run (issue 4) and the ledger and trade lists' given SQL on DataFile.AddSampleRows' rows.</summary>
+''' <summary>First run and the ledger and trade lists' given SQL on DataFile.AddSampleRows' rows.</summary>
 
 Public Class DataTests
     <Fact>

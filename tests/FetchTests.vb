@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports braroVanAccount
 Imports Xunit
 
-''' <summary>J7 find accounts and J8 fetch against the test bank of the web server stand-in, from behind the expiry check:
+''' <summary>Finding accounts and fetching trades against the test bank of the web server stand-in, from behind the expiry check:
 ''' the code that btAdd / gvLists_Click guard is called, and a timer acts in the dialogs as the user would.</summary>
 Public Class FetchTests
     ' Runs work() while a timer offers every open form to act (it returns True once it has acted on it).

@@ -1,7 +1,7 @@
 Imports braroVanAccount
 Imports Xunit
 
-''' <summary>Ledgers (004 ucAccountMain, menu m2s1, issue 8), hosted as 006 account.vb hosts it; owner u1_o 홍길동, and the
+''' <summary>Ledgers (004 ucAccountMain, menu m2s1), hosted as 006 account.vb hosts it; owner u1_o 홍길동, and the
 ''' institution 테스트은행 from the web stand-in's list. Add is tried behind the expiry check, by the code it guards.</summary>
 Public Class LedgerTests
     ''' <summary>The list in 006's account form, or alone where account.vb would hand the request on to 018 and the fetch.</summary>

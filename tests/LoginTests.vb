@@ -144,7 +144,7 @@ Public Class LoginTests
         Assert.InRange((Date.Parse(s) - Now).TotalMinutes, -2, 2)
     End Sub
 
-    ' J2 through dlgLogin: the homepage link, then a good login.
+    ' Login through dlgLogin: the homepage link, then a good login.
     <Fact>
     Public Sub LoginWindowOpensTheHomepageAndLogsIn()
         Dim id = NewID(), f As New cMBFile With {.ServiceName = "brarovan"}
@@ -168,7 +168,7 @@ Public Class LoginTests
         Assert.Contains("IExplore.exe http://www.vendor-home.example", HostLog())
     End Sub
 
-    ' J3: member join from the login window, with the code's messages for an empty field and a taken ID.
+    ' Member join from the login window, with the code's messages for an empty field and a taken ID.
     <Fact>
     Public Sub MemberJoinFromTheLoginWindow()
         Dim main = NewID(), id = NewID(), f As New cMBFile With {.ServiceName = "brarovan"}

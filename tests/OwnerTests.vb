@@ -1,7 +1,7 @@
 Imports braroVanOwner
 Imports Xunit
 
-''' <summary>Owners (015, menu m7s1, issue 8) through cOwner.ShowOwnerLits, as BraroVanMain.ShowOwnerLists opens it.</summary>
+''' <summary>Owners (015, menu m7s1) through cOwner.ShowOwnerLits, as BraroVanMain.ShowOwnerLists opens it.</summary>
 Public Class OwnerTests
     Private Shared Function Lists(act As Action(Of dlgOwnerLists)) As Func(Of Form, Action)
         Return OnForm("dlgOwnerLists", Sub(x) act(x), Function(x) Not DirectCast(x, dlgOwnerLists).tmrStart.Enabled)

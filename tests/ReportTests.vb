@@ -1,7 +1,7 @@
 Imports brarovanReport
 Imports Xunit
 
-''' <summary>The three reports of menu m3 (issue 10) on DataFile.AddSampleRows' rows (March and April of this year), driven by their period selectors.</summary>
+''' <summary>The three reports of menu m3 on DataFile.AddSampleRows' rows (March and April of this year), driven by their period selectors.</summary>
 Public Class ReportTests
     Private Shared Function NewSampleFile() As sylaVio.cMBFile
         Dim f = DataFile.NewFile() : DataFile.AddSampleRows(f) : Return f

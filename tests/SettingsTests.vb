@@ -1,7 +1,7 @@
 Imports telvivo
 Imports Xunit
 
-''' <summary>Settings (menus m7s3, m7s4, m7s5, issue 9): account subjects, tags and auto-classification rules with CSV.</summary>
+''' <summary>Settings (menus m7s3, m7s4, m7s5): account subjects, tags and auto-classification rules with CSV.</summary>
 Public Class SettingsTests
     Private Shared Function NewFile() As sylaVio.cMBFile
         Dim f = DataFile.NewFile()

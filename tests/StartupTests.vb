@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports Xunit
 
-''' <summary>Start-up (issue 6): the menu tabs' layout and hit-testing (MakeUp), and 006's first-run steps.</summary>
+''' <summary>Start-up: the menu tabs' layout and hit-testing (MakeUp), and 006's first-run steps.</summary>
 Public Class StartupTests
     Private Class Tabs
         Inherits Global.BraroVan.ucMBookTabs

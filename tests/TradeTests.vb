@@ -1,7 +1,7 @@
 Imports braroVanTrade
 Imports Xunit
 
-''' <summary>Trades (menu m2s2, issue 9) on DataFile.AddSampleRows' bank ledger u1_3: +500000 (3/3), -70000 (4/4), +40000 (4/5).</summary>
+''' <summary>Trades (menu m2s2) on DataFile.AddSampleRows' bank ledger u1_3: +500000 (3/3), -70000 (4/4), +40000 (4/5).</summary>
 Public Class TradeTests
     Friend Shared Function [Call](o As Object, name As String, ParamArray a() As Object) As Object
         Return o.GetType().GetMethod(name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o, a)
