@@ -19,7 +19,7 @@ Public Class smConnector
     Public Event ShowCertWin(ByVal IsShow As Boolean)
 #End Region
 #Region "속성 정의"
-    Public Property pelbeZo() As pelbeZo
+    Public Property HttpInfo() As HttpInfo
     Public Property ResponseString() As String = ""
     Public Property ResponseByte() As Byte()
     Public Property ResponseHeaders() As String = ""
@@ -81,7 +81,7 @@ Public Class smConnector
 #Region "연결확인"
     ''' <summary>
     ''' Result fields are reset first, but ResponseByte is not, so it keeps the earlier bytes unless
-    ''' the chosen path assigns it. Any exception, including a Nothing pelbeZo, gives False.
+    ''' the chosen path assigns it. Any exception, including a Nothing HttpInfo, gives False.
     ''' </summary>
     Public Function Connect() As Boolean
         Me.ResponseHeaders = ""
@@ -89,16 +89,16 @@ Public Class smConnector
         Me.ErrorNumber = 0
         Me.ErrorString = ""
         Try
-            Select Case Me.pelbeZo().connectType
-                Case pelbeZo.enmConnectType.IMGBYTE
+            Select Case Me.HttpInfo().connectType
+                Case HttpInfo.enmConnectType.IMGBYTE
                     Return Me.ConnectBYTE()
-                Case pelbeZo.enmConnectType.HTTP
+                Case HttpInfo.enmConnectType.HTTP
                     Return Me.ConnectHTTP()
-                Case pelbeZo.enmConnectType.WININET
+                Case HttpInfo.enmConnectType.WININET
                     Return Me.ConnectWiniNet()
-                Case pelbeZo.enmConnectType.IMGBYTEWININET
+                Case HttpInfo.enmConnectType.IMGBYTEWININET
                     Return Me.ConnectWiniNet()
-                Case pelbeZo.enmConnectType.IMGBYTEHTTP
+                Case HttpInfo.enmConnectType.IMGBYTEHTTP
                     Return Me.ConnectHTTP(True)
                 Case Else
                     Return Me.ConnectXML
@@ -196,20 +196,20 @@ Public Class smConnector
         Try
             ' Convert before defaulting: the defaults below are already in "name:value" form, and
             ' EditWininetHeaders would throw on them because they lack ":=:".
-            Dim strOrgHeaders As String = Me.pelbeZo.headers
-            Call EditWininetHeaders(Me.pelbeZo.headers)
-            Call WinInetHeaderCheck(Me.pelbeZo.headers)
-            Me.m_WiniNet.HttpInfo = pelbeZo
-            Dim strSentHeaders As String = Me.pelbeZo.headers
+            Dim strOrgHeaders As String = Me.HttpInfo.headers
+            Call EditWininetHeaders(Me.HttpInfo.headers)
+            Call WinInetHeaderCheck(Me.HttpInfo.headers)
+            Me.m_WiniNet.HttpInfo = HttpInfo
+            Dim strSentHeaders As String = Me.HttpInfo.headers
             Try
                 isSuccess = Me.m_WiniNet.GetHtml
             Finally
-                Me.pelbeZo.headers = strOrgHeaders
+                Me.HttpInfo.headers = strOrgHeaders
             End Try
             If isSuccess = True Then
                 Me.ResponseString = Me.m_WiniNet.HTMLSource
                 Me.ResponseByte = m_WiniNet.HTMLByte
-                Me.DecodeString(Me.ResponseString, Me.pelbeZo.ResponseDataKOREncType)
+                Me.DecodeString(Me.ResponseString, Me.HttpInfo.ResponseDataKOREncType)
                 ' ResponseHeaders gets the request header text built above, not headers read from
                 ' the reply.
                 Me.ResponseHeaders = strSentHeaders
@@ -221,8 +221,8 @@ Public Class smConnector
             End If
             ' The certificate wait runs whether or not the request succeeded, and can turn a
             ' success into False.
-            If Me.pelbeZo.WindowName <> "" Then
-                If Not Me.IsCertWindows(Me.pelbeZo.WindowName) Then
+            If Me.HttpInfo.WindowName <> "" Then
+                If Not Me.IsCertWindows(Me.HttpInfo.WindowName) Then
                     Return False
                 End If
             End If
@@ -236,17 +236,17 @@ Public Class smConnector
 #End Region
 #Region "XML전송"
     Private Function ConnectXML() As Boolean
-        Dim strUrl As String = Me.MakeURL(Me.pelbeZo)
+        Dim strUrl As String = Me.MakeURL(Me.HttpInfo)
         Try
             With Me.m_XmL
-                .open(Me.pelbeZo().method, strUrl, Me.pelbeZo().isAsynch)
+                .open(Me.HttpInfo().method, strUrl, Me.HttpInfo().isAsynch)
                 ' XMLHTTP accepts request headers only between open and send. A header line
                 ' without ":=:" throws and makes ConnectXML return False.
-                Me.AddRequestHeaderXML(Me.m_XmL, Me.pelbeZo().headers)
+                Me.AddRequestHeaderXML(Me.m_XmL, Me.HttpInfo().headers)
                 ' XMLHTTP takes its cookies from the WinINet cookie store, so they are written
                 ' there for the host rather than to the request object.
-                Me.SetXMLCookies(Me.pelbeZo.host, Me.pelbeZo.cookies)
-                .send(Me.pelbeZo.postData)
+                Me.SetXMLCookies(Me.HttpInfo.host, Me.HttpInfo.cookies)
+                .send(Me.HttpInfo.postData)
             End With
         Catch ex As Exception
             Me.ErrorString = Err.Description
@@ -258,12 +258,12 @@ Public Class smConnector
         Do Until m_XmL.readyState = 4
             Application.DoEvents()
         Loop
-        If Me.pelbeZo.WindowName <> "" Then
-            If Not Me.IsCertWindows(Me.pelbeZo.WindowName) Then
+        If Me.HttpInfo.WindowName <> "" Then
+            If Not Me.IsCertWindows(Me.HttpInfo.WindowName) Then
                 Return False
             End If
         End If
-        Me.ReadResponseResult(Me.m_XmL, Me.pelbeZo.isByteOut, Me.pelbeZo.ResponseDataKOREncType)
+        Me.ReadResponseResult(Me.m_XmL, Me.HttpInfo.isByteOut, Me.HttpInfo.ResponseDataKOREncType)
         Return True
     End Function
 
@@ -274,13 +274,13 @@ Public Class smConnector
     ''' and no certificate window is awaited.
     ''' </summary>
     Private Function ConnectBYTE() As Boolean
-        Dim strUrl As String = Me.MakeURL(Me.pelbeZo)
+        Dim strUrl As String = Me.MakeURL(Me.HttpInfo)
         Try
             With Me.m_XmL
-                .open(Me.pelbeZo().method, strUrl, Me.pelbeZo().isAsynch)
-                Me.AddRequestHeaderXML(Me.m_XmL, Me.pelbeZo().headers)
-                Me.SetXMLCookies(Me.pelbeZo.host, Me.pelbeZo.cookies)
-                .send(Me.pelbeZo.postData)
+                .open(Me.HttpInfo().method, strUrl, Me.HttpInfo().isAsynch)
+                Me.AddRequestHeaderXML(Me.m_XmL, Me.HttpInfo().headers)
+                Me.SetXMLCookies(Me.HttpInfo.host, Me.HttpInfo.cookies)
+                .send(Me.HttpInfo.postData)
             End With
         Catch ex As Exception
             Me.ErrorString = Err.Description
@@ -303,11 +303,11 @@ Public Class smConnector
         Try
 
 
-            strUrl = Me.MakeURL(Me.pelbeZo)
+            strUrl = Me.MakeURL(Me.HttpInfo)
             m_Request = DirectCast(WebRequest.Create(strUrl), HttpWebRequest)
             m_Request.AllowAutoRedirect = True
 
-            If InStr(1, Me.pelbeZo.host, "127.0.0.1") >= 1 Then
+            If InStr(1, Me.HttpInfo.host, "127.0.0.1") >= 1 Then
 
             Else
 
@@ -322,19 +322,19 @@ Public Class smConnector
 
             ' Must follow the CookieContainer assignment, because SetHttpCookies adds to
             ' pReq.CookieContainer.
-            Me.SetHttpCookies(Me.m_Request, Me.pelbeZo.cookies)
+            Me.SetHttpCookies(Me.m_Request, Me.HttpInfo.cookies)
 
             '    'http 헤더 설정
             '헤더파일 적용
             '현재 기능에서는 헤더 세팅없이 호출하기 때문에 강제로 넣는다.
-            Me.AddReQuestHeaderHTTP(Me.m_Request, Me.pelbeZo.headers)
+            Me.AddReQuestHeaderHTTP(Me.m_Request, Me.HttpInfo.headers)
 
             ' Any method other than "get" (any case) is sent as POST.
-            If LCase(Me.pelbeZo.method) = "get" Then
+            If LCase(Me.HttpInfo.method) = "get" Then
                 Me.m_Request.Method = "GET"
 
             Else
-                passData = Me.MakePostDataHTTP(pelbeZo.postDataType, Me.pelbeZo.postData)
+                passData = Me.MakePostDataHTTP(HttpInfo.postDataType, Me.HttpInfo.postData)
 
                 ' ContentLength has to be set before GetRequestStream, and the stream is closed
                 ' before GetResponse.
@@ -359,15 +359,15 @@ Public Class smConnector
                 Me.ResponseByte = StreamToByte(m_Response.GetResponseStream)
             Else
                 If m_Response.ResponseUri.Host <> m_Request.RequestUri.Host Then
-                    Me.pelbeZo.IsHostChanged = True
-                    Me.pelbeZo.NewHost = m_Response.ResponseUri.Scheme & "://" & m_Response.ResponseUri.Host
+                    Me.HttpInfo.IsHostChanged = True
+                    Me.HttpInfo.NewHost = m_Response.ResponseUri.Scheme & "://" & m_Response.ResponseUri.Host
                 End If
-                If Me.pelbeZo.WindowName <> "" Then
-                    If Not Me.IsCertWindows(Me.pelbeZo.WindowName) Then
+                If Me.HttpInfo.WindowName <> "" Then
+                    If Not Me.IsCertWindows(Me.HttpInfo.WindowName) Then
                         Return False
                     End If
                 End If
-                Me.ReadResponseResult(Me.m_Response, Me.pelbeZo.isByteOut, Me.pelbeZo.ResponseDataKOREncType)
+                Me.ReadResponseResult(Me.m_Response, Me.HttpInfo.isByteOut, Me.HttpInfo.ResponseDataKOREncType)
 
             End If
 
@@ -446,9 +446,9 @@ Public Class smConnector
             strTemp = Split(strLine(iPos), ":=:")
             If strTemp.Length = 2 Then
                 Try
-                    ' pelbeZo.host must be an absolute URI. Each failing cookie shows its own
+                    ' HttpInfo.host must be an absolute URI. Each failing cookie shows its own
                     ' blocking message box.
-                    pReq.CookieContainer.Add(New Uri(Me.pelbeZo.host), New Cookie(strTemp(0), strTemp(1)))
+                    pReq.CookieContainer.Add(New Uri(Me.HttpInfo.host), New Cookie(strTemp(0), strTemp(1)))
                 Catch Cex As Exception
                     MsgBox(Cex.Message & vbCrLf & "[" & strTemp(0) & "]=[" & strTemp(1) & "]", MsgBoxStyle.Information, "쿠키설정")
                 End Try
@@ -509,7 +509,7 @@ Public Class smConnector
     End Function
 #End Region
 #Region "URL 만들기"
-    Private Function MakeURL(ByRef pInfo As pelbeZo) As String
+    Private Function MakeURL(ByRef pInfo As HttpInfo) As String
         '    '호스트 웹 주소 + 동적데이터
         Dim strURL As String = pInfo.host & pInfo.path
         If pInfo.getData <> "" Then
@@ -519,7 +519,7 @@ Public Class smConnector
     End Function
 #End Region
 #Region "XML 응답문"
-    Private Function ReadResponseResult(ByRef pXML As Object, ByVal bByte As Boolean, ByVal encType As pelbeZo.enmEncType) As Boolean
+    Private Function ReadResponseResult(ByRef pXML As Object, ByVal bByte As Boolean, ByVal encType As HttpInfo.enmEncType) As Boolean
         If bByte = True Then
 
             Dim bytValue() As Byte
@@ -548,7 +548,7 @@ Public Class smConnector
     ''' bByte is not consulted here: the body is always decoded as text, and reading it consumes the
     ''' response stream.
     ''' </summary>
-    Private Function ReadResponseResult(ByRef res As System.Net.HttpWebResponse, ByVal bByte As Boolean, ByVal encType As pelbeZo.enmEncType) As Boolean
+    Private Function ReadResponseResult(ByRef res As System.Net.HttpWebResponse, ByVal bByte As Boolean, ByVal encType As HttpInfo.enmEncType) As Boolean
         Dim enc As System.Text.Encoding
 
         ' Missing, unknown and "iso-8859-1" charsets are all read as UTF-8. euc-kr uses the system
@@ -593,22 +593,22 @@ Public Class smConnector
     End Function
 #End Region
 #Region "응답 문자열 디코딩"
-    Private Function DecodeString(ByRef strValue As String, ByVal iEncType As pelbeZo.enmEncType) As Boolean
+    Private Function DecodeString(ByRef strValue As String, ByVal iEncType As HttpInfo.enmEncType) As Boolean
         Dim oConvert As New TalbeRix.cConvertString
         Dim encType As String = "urlencode"
 
         ' UTF_8 selects "encodeuricomponent", DefEnc and NoEnc leave the text unchanged, and every
         ' other value, including UTF_32, uses "urlencode".
         Select Case iEncType
-            Case pelbeZo.enmEncType.UTF_8
+            Case HttpInfo.enmEncType.UTF_8
                 encType = "encodeuricomponent"
-            Case pelbeZo.enmEncType.JSON
+            Case HttpInfo.enmEncType.JSON
                 encType = "urlencode"
-            Case pelbeZo.enmEncType.DefEnc
+            Case HttpInfo.enmEncType.DefEnc
                 Return True
-            Case pelbeZo.enmEncType.NoEnc
+            Case HttpInfo.enmEncType.NoEnc
                 Return True
-            Case pelbeZo.enmEncType.EucKR
+            Case HttpInfo.enmEncType.EucKR
                 encType = "urlencode"
         End Select
         strValue = oConvert.DecodingString(strValue, encType)
@@ -618,20 +618,20 @@ Public Class smConnector
 
 #End Region
 #Region "HTTP Request POST Length"
-    Private Function MakePostDataHTTP(ByVal encType As pelbeZo.enmEncType, ByVal strPData As String) As Byte()
+    Private Function MakePostDataHTTP(ByVal encType As HttpInfo.enmEncType, ByVal strPData As String) As Byte()
 
         Select Case encType
-            Case pelbeZo.enmEncType.NoEnc
+            Case HttpInfo.enmEncType.NoEnc
                 ' ASCII turns every non-ASCII character into "?".
                 Return System.Text.Encoding.ASCII.GetBytes(strPData)
-            Case pelbeZo.enmEncType.EucKR
+            Case HttpInfo.enmEncType.EucKR
                 ' EucKR sends EUC-KR bytes. ContentLength follows this byte count.
                 Return System.Text.Encoding.GetEncoding("euc-kr").GetBytes(strPData)
-            Case pelbeZo.enmEncType.JSON
+            Case HttpInfo.enmEncType.JSON
                 Return System.Text.Encoding.UTF8.GetBytes(strPData)
-            Case pelbeZo.enmEncType.UTF_8
+            Case HttpInfo.enmEncType.UTF_8
                 Return System.Text.Encoding.UTF8.GetBytes(strPData)
-            Case pelbeZo.enmEncType.UTF_32
+            Case HttpInfo.enmEncType.UTF_32
                 Return System.Text.Encoding.UTF32.GetBytes(strPData)
             Case Else
                 Return System.Text.Encoding.ASCII.GetBytes(strPData)

@@ -222,16 +222,16 @@ Partial Public Class Navigater : Implements IDisposable
         ' SignDecrypt instead, and m_ConInfo keeps whatever charset an earlier navigation set.
         If isEncrypt = False Then
             Select Case strEncType
-                Case Is = "utf-8" : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.UTF_8
-                Case Is = "euc-kr" : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.EucKR
-                Case Else : m_ConInfo.ResponseDataKOREncType = pelbeZo.enmEncType.NoEnc
+                Case Is = "utf-8" : m_ConInfo.ResponseDataKOREncType = HttpInfo.enmEncType.UTF_8
+                Case Is = "euc-kr" : m_ConInfo.ResponseDataKOREncType = HttpInfo.enmEncType.EucKR
+                Case Else : m_ConInfo.ResponseDataKOREncType = HttpInfo.enmEncType.NoEnc
             End Select
         End If
         With m_Connect
             ' A stop is checked on both sides of Connect, so a stop raised during the request is
             ' honoured before the response is touched.
             If IsWorkStop Then OnErrorHandle(900, "", "")
-            .pelbeZo = m_ConInfo
+            .HttpInfo = m_ConInfo
             RetValue = .Connect()
             If IsWorkStop Then OnErrorHandle(900, "", "")
             If RetValue = True Then

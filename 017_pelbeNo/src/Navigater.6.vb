@@ -91,7 +91,7 @@ Partial Public Class Navigater : Implements IDisposable
                 objValue = ScrapLst.Account2
                 If Trim("" & objValue) = "" Then lngErrCode = -115
             Case "changeddomain"
-                objValue = m_Connect.pelbeZo.NewHost
+                objValue = m_Connect.HttpInfo.NewHost
             Case "cvcno"
                 objValue = ScrapLst.Account4
                 If Trim("" & objValue) = "" Then lngErrCode = -114
@@ -142,9 +142,9 @@ Partial Public Class Navigater : Implements IDisposable
             Case "family10"
                 objValue = ScrapLst.Account20
             Case "getdata"
-                objValue = m_Connect.pelbeZo.getData
+                objValue = m_Connect.HttpInfo.getData
             Case "host"
-                objValue = m_Connect.pelbeZo.host
+                objValue = m_Connect.HttpInfo.host
             Case "ini60servertime"
                 objValue = mdSign.IniReadServerTime(m_fSign)
             Case "ini60randomtime"
@@ -156,7 +156,7 @@ Partial Public Class Navigater : Implements IDisposable
             Case "initimeurl"
                 objValue = mdSign.getSignAttrValue(m_fSign, m_EncModuleName, "timeurl")
             Case "isdomainchanged"
-                objValue = m_Connect.pelbeZo.IsHostChanged
+                objValue = m_Connect.HttpInfo.IsHostChanged
             Case "lastyear"
                 objValue = Format(Year(Now) - 1, "")
             Case "now"
@@ -165,9 +165,9 @@ Partial Public Class Navigater : Implements IDisposable
             Case "organname"
                 objValue = ScrapLst.Account5
             Case "path"
-                objValue = m_Connect.pelbeZo.path
+                objValue = m_Connect.HttpInfo.path
             Case "postdata"
-                objValue = m_Connect.pelbeZo.postData
+                objValue = m_Connect.HttpInfo.postData
             Case "refreshdays"
                 objValue = MakeRefreshDate()
             Case "startdate"

@@ -9,7 +9,7 @@ Partial Public Class Navigater : Implements IDisposable
     Private Sub WorkInit()
         m_Dom = New XmlDocument
         m_CVT = New cConvertString : m_Par = New cTxtParser : m_PC = New cNetInfo
-        m_Connect = New smConnector : m_ConInfo = New pelbeZo
+        m_Connect = New smConnector : m_ConInfo = New HttpInfo
         m_VarLists = New Dictionary(Of String, mdCommon.VARLIST)
         FLists = New Dictionary(Of String, FuncList)
         m_KBDArrays = New Dictionary(Of String, KEYPADPACK)

@@ -30,7 +30,7 @@ Partial Public Class Navigater
     '-------------------------------------------------------
     Private m_ResultSet As smDataSet
     Private m_Dom As System.Xml.XmlDocument
-    Private m_NavigateType As pelbeZo.enmConnectType
+    Private m_NavigateType As HttpInfo.enmConnectType
     Private m_fSign As Object
     Private m_sSign As Object
     Private m_EncModuleName As String
@@ -46,7 +46,7 @@ Partial Public Class Navigater
     Private m_IsExitLoop As Boolean = False
     Private m_IsExitModule As Boolean = False
     Private WithEvents m_Connect As tordaBex.smConnector
-    Private m_ConInfo As tordaBex.pelbeZo
+    Private m_ConInfo As tordaBex.HttpInfo
     Private m_smDataSet As smDataSet
     Private m_IsLogined As Boolean = False
     Private WithEvents nSignALogin As norvevoSignALogin.cnSingALogin
@@ -170,13 +170,13 @@ Partial Public Class Navigater
                 mValue = ReadNodeTypedValue(xNode, "navigate_type")
                 Select Case LCase(mValue)
                     Case "http"
-                        m_NavigateType = pelbeZo.enmConnectType.HTTP
+                        m_NavigateType = HttpInfo.enmConnectType.HTTP
                     Case "wininet"
-                        m_NavigateType = pelbeZo.enmConnectType.WININET
+                        m_NavigateType = HttpInfo.enmConnectType.WININET
                     Case "xml"
-                        m_NavigateType = pelbeZo.enmConnectType.XML
+                        m_NavigateType = HttpInfo.enmConnectType.XML
                     Case Else
-                        m_NavigateType = pelbeZo.enmConnectType.XML
+                        m_NavigateType = HttpInfo.enmConnectType.XML
                 End Select
 
                 '----------------------------------------------------
@@ -194,11 +194,11 @@ Partial Public Class Navigater
                 '----------------------------------------------------
                 ' LOAD XML DOC IS DYNAMIC PAGE
                 '----------------------------------------------------
-                m_NavigateType = pelbeZo.enmConnectType.XML
+                m_NavigateType = HttpInfo.enmConnectType.XML
                 ScrapLst.IsDynamic = False
             End If
         Catch ex As Exception
-            m_NavigateType = pelbeZo.enmConnectType.XML
+            m_NavigateType = HttpInfo.enmConnectType.XML
             ScrapLst.IsDynamic = False
         End Try
         ' Always returns True; problems here only fall back to defaults.

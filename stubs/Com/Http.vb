@@ -94,7 +94,7 @@ Public Class priviLio
     Public HttpInfo As Object
     Public HTMLSource As String = "", HTMLByte As Byte() = {}
     Public ErrorNumber As Integer, ErrorMessage As String = ""
-    ' Sends the request that HttpInfo (tordaBex.pelbeZo) describes; headers are "name:value" lines.
+    ' Sends the request that tordaBex.HttpInfo describes; headers are "name:value" lines.
     Public Function GetHtml() As Boolean
         ErrorNumber = 0 : ErrorMessage = "" : HTMLSource = ""
         Try

@@ -1,4 +1,4 @@
-Public Class pelbeZo
+Public Class HttpInfo
     ''' <summary>
     ''' Each string field starts as an empty string, not Nothing.
     ''' </summary>
