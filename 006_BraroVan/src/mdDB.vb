@@ -107,7 +107,7 @@ Module mdDB
         '매개변수 추가
         For ii As Integer = 0 To aParams.Count - 1
             ' Every parameter is input only and is created with size 0.
-            aParams(ii) = aCmd.CreateParameter(Params(ii).ParamName, Params(ii).ParamType, ParameterDirectionEnum.adParamInput, 0, CType(Params(ii).ParamValue, Object))
+            aParams(ii) = aCmd.CreateParameter(Params(ii).ParamName, Params(ii).ParamType, ParameterDirectionEnum.adParamInput, 0, Params(ii).ParamValue)
             aCmd.Parameters.Append(aParams(ii))
         Next
 
@@ -138,7 +138,7 @@ Module mdDB
 
         '매개변수 추가
         For ii As Integer = 0 To aParams.Count - 1
-            aParams(ii) = aCmd.CreateParameter(Params(ii).ParamName, Params(ii).ParamType, ParameterDirectionEnum.adParamInput, 0, CType(Params(ii).ParamValue, Object))
+            aParams(ii) = aCmd.CreateParameter(Params(ii).ParamName, Params(ii).ParamType, ParameterDirectionEnum.adParamInput, 0, Params(ii).ParamValue)
             aCmd.Parameters.Append(aParams(ii))
         Next
 
@@ -176,7 +176,7 @@ Module mdDB
 
         '매개변수 추가
         For ii As Integer = 0 To aParams.Count - 1
-            aParams(ii) = aCmd.CreateParameter(Params(ii).ParamName, Params(ii).ParamType, ParameterDirectionEnum.adParamInput, 0, CType(Params(ii).ParamValue, Object))
+            aParams(ii) = aCmd.CreateParameter(Params(ii).ParamName, Params(ii).ParamType, ParameterDirectionEnum.adParamInput, 0, Params(ii).ParamValue)
             aCmd.Parameters.Append(aParams(ii))
         Next
         Try

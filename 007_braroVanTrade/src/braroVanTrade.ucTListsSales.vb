@@ -113,7 +113,7 @@ Public Class ucTListsSales
         Dim strField As String = e.Column.FieldName ' 현재 칼럼 설정
         Select Case strField
             Case "ticustom"
-                mdGrid.DrawFooterCellText(CType(e, DevExpress.XtraGrid.Views.Grid.FooterCellCustomDrawEventArgs), TryCast(sender, GridView))
+                mdGrid.DrawFooterCellText(e, TryCast(sender, GridView))
                 e.Handled = True
 
         End Select

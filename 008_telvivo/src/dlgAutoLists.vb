@@ -24,7 +24,7 @@ Public Class dlgAutoLists
 
     Private Sub btEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btEdit.Click
         If gvLists.RowCount = 0 Then Exit Sub
-        Dim drData As DataRow = CType(gvLists.GetFocusedDataRow, DataRow)
+        Dim drData As DataRow = gvLists.GetFocusedDataRow
         If drData Is Nothing Then Exit Sub
 
         ShowInputForm(drData)
@@ -108,7 +108,7 @@ Public Class dlgAutoLists
         Else
             ' Edit writes straight into the focused row, which is the row ShowInputForm was opened
             ' from while the modal dialog was up.
-            newRow = CType(gvLists.GetFocusedDataRow, DataRow)
+            newRow = gvLists.GetFocusedDataRow
         End If
         newRow("akwkeyword") = pInData.akName
         newRow("ilidx") = pInData.ilIDX
