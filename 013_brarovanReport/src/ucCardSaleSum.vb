@@ -164,9 +164,7 @@ Public Class ucCardSaleSum
         gvBand.MinWidth = 100 * 1
         gvBand.Width = 100 * 1
 
-        Dim bResult As Boolean
-        bResult = SetGridRowStyle()
-        Return bResult
+        Return SetGridRowStyle()
 
     End Function
 

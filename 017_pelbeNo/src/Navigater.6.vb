@@ -31,8 +31,7 @@ Partial Public Class Navigater : Implements IDisposable
     Private Function tagWriteLog(ByVal pnode As XmlNode) As Boolean
         Dim strName As String = CStr(ReadNodeAttrNameValue(pnode, "name", VariantType.String))
         Dim strValue As String = TagInScriptValue(pnode.InnerText)
-        Dim blnResult As Boolean = m_CVT.WriteLog("c:\pblog", strName & ".log", strValue)
-        Return blnResult
+        Return m_CVT.WriteLog("c:\pblog", strName & ".log", strValue)
     End Function
 
     ''' <summary>

@@ -192,8 +192,7 @@ Public Class cUpXec
     ''' Xecure 2.x
     ''' </summary>
     Private Function upXecBlockDec2(ByVal str1 As String, ByVal str2 As String) As String
-        Dim sRet As String = ""
-        Return sRet
+        Return ""
     End Function
     ''' <summary>
     ''' 사이트 모두를 암호화 한 경우에 사이트 전체를 복호화
