@@ -87,7 +87,7 @@ Module mdRefresh
             ' The key is built from the IDX of the first pAccLists value and must match the "rkey"
             ' & AccountIDX key used in MakeLists.
             winfo = dlgList.dlgRWorkLists("rkey" & accIdxs.ElementAtOrDefault(0).IDX.ToString)
-            If winfo.riWorkList.RefreshStatus = -20 Then
+            If winfo.riWorkList.RefreshStatus = enmStatus.enm_NoAvailable Then
                 MsgBox(winfo.riWorkList.OnStatusMessage, MsgBoxStyle.Information, "조회 불가")
                 dlgList.Close()
                 dlgList.Dispose()
@@ -131,7 +131,7 @@ Module mdRefresh
                             Else
                                 ' -20 marks the account as not fetchable; OnStatusMessage carries
                                 ' the reason shown to the user.
-                                .riWorkList.RefreshStatus = -20
+                                .riWorkList.RefreshStatus = enmStatus.enm_NoAvailable
                                 .riWorkList.OnStatusMessage = oser.MsgSupportCert
                             End If
                             '자동로그인 여부
@@ -144,7 +144,7 @@ Module mdRefresh
                                          (oser.IsRequireIDPWD And winfo.Value.riWorkList.Owner3.Trim = "temp") Or _
                                          (oser.IsRequireIDAccPWD And winfo.Value.riWorkList.Account2.Trim = "temp")
                             Else
-                                .riWorkList.RefreshStatus = -20
+                                .riWorkList.RefreshStatus = enmStatus.enm_NoAvailable
                                 .riWorkList.OnStatusMessage = oser.MsgSupportID
                             End If
                             '스크립트 명
@@ -158,7 +158,7 @@ Module mdRefresh
                                          (oser.IsRequireQuickAccPWD And winfo.Value.riWorkList.Account2.Trim = "temp") Or _
                                          (oser.IsRequireQuickAccNumber And winfo.Value.riWorkList.Account1.Trim = "temp")
                             Else
-                                .riWorkList.RefreshStatus = -20
+                                .riWorkList.RefreshStatus = enmStatus.enm_NoAvailable
                                 .riWorkList.OnStatusMessage = oser.MsgSupportQuick
                             End If
                             '스크립트 명
@@ -169,7 +169,7 @@ Module mdRefresh
             Else
                 'not service status
                 With winfo.Value
-                    .riWorkList.RefreshStatus = -20
+                    .riWorkList.RefreshStatus = enmStatus.enm_NoAvailable
                     .riWorkList.OnStatusMessage = oser.MsgError
                 End With
             End If
@@ -181,7 +181,7 @@ Module mdRefresh
                 dlgInput.dlgAccountName = winfo.Value.riAccountName
                 dlgInput.ShowDialog(pOwn)
                 If dlgInput.dlgStep = 0 Then       ' if Cancel Button Pressing
-                    winfo.Value.riWorkList.RefreshStatus = -20
+                    winfo.Value.riWorkList.RefreshStatus = enmStatus.enm_NoAvailable
                     winfo.Value.riWorkList.OnStatusMessage = "조회에 필요한 정보가 부족합니다. 계정 편집을 통해 입력하세요."
                 Else
                     ' The account number and password are saved only when the organ credentials
@@ -319,7 +319,7 @@ Module mdRefresh
                     ' Account7 starts equal to Account6, the computed sum.
                     .Account7 = .Account6
                     .RefreshDate = Trim("" & mRS.Fields("refreshdate").Value)
-                    .RefreshStatus = 0
+                    .RefreshStatus = enmStatus.enm_Ready
                     .ScriptName = ""
                     .InETC1 = gFile.MBookID
                     .Owner2 = getDecryptData(gFile.MBookID, Trim("" & mRS.Fields("oiid").Value))

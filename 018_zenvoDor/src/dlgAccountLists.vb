@@ -41,9 +41,9 @@ Partial Public Class dlgAccountLists
 
         ' Only one message panel shows: 2 bank, 3 card, 4 stock, 6 other. Any other type shows
         ' none.
-        pnBankMSG.Visible = dlgAccountType = 2
-        pnCardMSG.Visible = dlgAccountType = 3
-        pnStockMSG.Visible = dlgAccountType = 4
+        pnBankMSG.Visible = dlgAccountType = enmAccountType.ecBank
+        pnCardMSG.Visible = dlgAccountType = enmAccountType.ecCard
+        pnStockMSG.Visible = dlgAccountType = enmAccountType.ecSecurities
         pnEtcMsg.Visible = dlgAccountType = 6
 
         ' This must run before the first tick. DisplayFormData reads m_Lists and
@@ -87,7 +87,7 @@ Partial Public Class dlgAccountLists
         Else
             btNext.Enabled = True
 
-            If dlgAccountType = 3 Then
+            If dlgAccountType = enmAccountType.ecCard Then
                 Call DisplayData_Card()
             Else
                 Call DisplayData_Bank()
@@ -159,7 +159,7 @@ Partial Public Class dlgAccountLists
 
         If InvalidDuplicate() = False Then Exit Sub
 
-        If dlgAccountType = 3 Then
+        If dlgAccountType = enmAccountType.ecCard Then
             m_AccLists = GetData_Card()
         Else
             m_AccLists = GetData_Bank()
@@ -223,7 +223,7 @@ Partial Public Class dlgAccountLists
 
         ' Card mode keeps exactly one main card, whose row is held in m_CurRow. Clicking the
         ' current main card does nothing, so it cannot be unchecked.
-        If dlgAccountType = 3 Then
+        If dlgAccountType = enmAccountType.ecCard Then
             If iRow = m_CurRow Then
                 Return False
             End If
@@ -232,7 +232,7 @@ Partial Public Class dlgAccountLists
         ' Only 0 and 1 reach this point, so (0+1) Mod 2 = 1 and (1+1) Mod 2 = 0.
         dr.Item("isselect") = (dr.Item("isselect") + 1) Mod 2
 
-        If dlgAccountType = 3 Then
+        If dlgAccountType = enmAccountType.ecCard Then
             ' A newly chosen main card has its exclusion cleared, because IsExcepted refuses to
             ' exclude a selected card.
             dr.Item("accexcept") = 0
@@ -242,7 +242,7 @@ Partial Public Class dlgAccountLists
 
         ' The first pick only records the row. Later picks uncheck the previous main card and move
         ' m_CurRow.
-        If dlgAccountType = 3 Then
+        If dlgAccountType = enmAccountType.ecCard Then
             If m_CurRow < 0 Then
                 m_CurRow = iRow
                 Return True

@@ -78,7 +78,7 @@ Module mdDB
     Friend Function OpenTableRecord(ByRef pCon As ADODB.Connection, ByRef rSet As ADODB.Recordset, ByVal tblName As String, ByVal tblIndex As String) As Boolean
         Try
             rSet.CursorLocation = CursorLocationEnum.adUseServer
-            rSet.Open(tblName, pCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, 512)
+            rSet.Open(tblName, pCon, CursorTypeEnum.adOpenKeyset, LockTypeEnum.adLockPessimistic, CommandTypeEnum.adCmdTableDirect)
             ' The index is set only when the provider supports index, seek and add-new. Otherwise
             ' the table still opens unindexed and True is returned. `And` evaluates all three
             ' Supports calls.
