@@ -75,14 +75,14 @@ Public Class FetchTests
 
     <Fact>
     Public Sub FindAccountsListsTheBankAccountsAndRegistersThem()
-        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("j7", uc, frm), rows As DataTable = Nothing
+        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("find", uc, frm), rows As DataTable = Nothing
         Using frm
         Dim sel = Function(fm As Form) Pick(fm, rows)
         ' A wrong bank password: one row with the script's error.
         Assert.Equal("", AddByID(uc, "nope", sel))
         Assert.Equal({"220", "아이디/패스워드를 확인하세요."}, rows.Rows(0).ItemArray.Select(Function(x) CStr(x)).ToArray())
         Dim keys = AddByID(uc, "bank1234", sel)
-        Assert.Equal("'j7_1','j7_2'", keys)
+        Assert.Equal("'find_1','find_2'", keys)
         Assert.Equal({"110-123-456789|3495500|1", "110-555-000111|5000000|1"}, rows.Rows.Cast(Of DataRow).Select(Function(r) r("accnumber") & "|" & r("accmoney") & "|" & r("isselect")))
         Assert.Equal("테스트보통예금-1|3|2,테스트정기예금-2|5|2", Query(f, "SELECT ainame,atidx,airefreshmethod FROM account ORDER BY aiidx"))
         ' Found again: both numbers are in use (-1, not selectable), nothing is registered; a name in use is refused.
@@ -95,7 +95,7 @@ Public Class FetchTests
 
     <Fact>
     Public Sub FetchSavesNewTradesClassifiesAndBalancesOnce()
-        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("j8", uc, frm), list As DataTable = Nothing, trades As DataTable = Nothing, asked = 0
+        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("fetch", uc, frm), list As DataTable = Nothing, trades As DataTable = Nothing, asked = 0
         Using frm
         AddByID(uc, "bank1234", Function(fm) Pick(fm, Nothing))
         DataFile.Sql(f, "UPDATE organinfo SET oiid='',oipwd=''")   ' dlgInputData has to ask for them
@@ -107,21 +107,21 @@ Public Class FetchTests
                       Return Reviewed(fm, list, trades)
                   End Function
         Dim one = Function(from As Date) New Dictionary(Of String, ucAccountMain.ACCOUNTREFRESHIDXS) From {{"refresh1",
-            New ucAccountMain.ACCOUNTREFRESHIDXS With {.IDX = 1, .AccountIDX = "j8_1", .Date1 = from.ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
+            New ucAccountMain.ACCOUNTREFRESHIDXS With {.IDX = 1, .AccountIDX = "fetch_1", .Date1 = from.ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
         Dim ok As Boolean
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one(Today.AddDays(-30)), Nothing, False), act)
         Assert.True(ok)
         Assert.Equal(1, asked)
         Assert.Equal({"성공", "5", "3495500"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount")), CStr(list.Rows(0)("currentmoney"))})
         Assert.Equal(5, trades.Rows.Count)
-        Dim saved = Function() Query(f, "SELECT tiremark,tilmoney,tirmoney,ilidx,tistatus,timemo FROM tradeinfo WHERE aiidx='j8_1' ORDER BY tidate,tiorder")
+        Dim saved = Function() Query(f, "SELECT tiremark,tilmoney,tirmoney,ilidx,tistatus,timemo FROM tradeinfo WHERE aiidx='fetch_1' ORDER BY tidate,tiorder")
         ' Five trades of the period, 한국전력 classified by its rule, and the balance entry for what came before the period.
-        Const want = "|1000000|0||0|수입잔액맞추기,급여|2500000|0||1|정기급여,카드대금|0|350000||1|국민카드,임대료|0|800000||1|사무실임대료,진료비입금|1230000|0||1|카드매출,한국전력|0|84500|j8_13|2|전기요금"
+        Const want = "|1000000|0||0|수입잔액맞추기,급여|2500000|0||1|정기급여,카드대금|0|350000||1|국민카드,임대료|0|800000||1|사무실임대료,진료비입금|1230000|0||1|카드매출,한국전력|0|84500|fetch_13|2|전기요금"
         Assert.Equal(want, saved())
-        Assert.Equal(3495500.0, CDbl(DataFile.Scalar(f, "SELECT SUM(tilmoney-tirmoney) FROM tradeinfo WHERE aiidx='j8_1'")))
+        Assert.Equal(3495500.0, CDbl(DataFile.Scalar(f, "SELECT SUM(tilmoney-tirmoney) FROM tradeinfo WHERE aiidx='fetch_1'")))
         Assert.Equal(0L, CLng(DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfotmp")))
         ' The ledger had no account password: none is saved for it.
-        Assert.Equal("", BraroVan.mdCommon.getDecryptData("j8", Query(f, "SELECT aipwd FROM account WHERE aiidx='j8_1'")))
+        Assert.Equal("", BraroVan.mdCommon.getDecryptData("fetch", Query(f, "SELECT aipwd FROM account WHERE aiidx='fetch_1'")))
         ' The same period again adds nothing; the credentials are kept now.
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one(Today.AddDays(-30)), Nothing, False), act)
         Assert.Equal({"성공", "0", "1"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount")), CStr(asked)})
@@ -142,14 +142,14 @@ Public Class FetchTests
 
     <Fact>
     Public Sub CardFetchFindsTheCardAndSavesItsApprovalsOnce()
-        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("j8c", uc, frm), rows As DataTable = Nothing, list As DataTable = Nothing, trades As DataTable = Nothing
+        Dim uc As ucAccountMain = Nothing, frm As Form = Nothing, f = Prepare("card", uc, frm), rows As DataTable = Nothing, list As DataTable = Nothing, trades As DataTable = Nothing
         Using frm
-        Assert.Equal("'j8c_1'", AddByID(uc, "card1234", Function(fm) Pick(fm, rows), True))
+        Assert.Equal("'card_1'", AddByID(uc, "card1234", Function(fm) Pick(fm, rows), True))
         Assert.Equal("1|9410-1234-5678-9012|테스트비즈카드-1", String.Join(",", rows.Rows.Cast(Of DataRow).Select(Function(r) r("isselect") & "|" & r("accnumber") & "|" & r("accname"))))
         Assert.Equal("테스트비즈카드-1|10|2", Query(f, "SELECT ainame,atidx,airefreshmethod FROM account"))
         Dim one As New Dictionary(Of String, ucAccountMain.ACCOUNTREFRESHIDXS) From {{"refresh1", New ucAccountMain.ACCOUNTREFRESHIDXS With {
-            .IDX = 1, .AccountIDX = "j8c_1", .Date1 = Today.AddDays(-30).ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
-        Dim ok As Boolean, saved = Function() Query(f, "SELECT tiremark,titime,tilmoney,tirmoney,ticardname,ticardnumber,tibiznumber,timemo FROM tradeinfo WHERE aiidx='j8c_1' ORDER BY tidate")
+            .IDX = 1, .AccountIDX = "card_1", .Date1 = Today.AddDays(-30).ToString("yyyy-MM-dd"), .Date2 = Today.ToString("yyyy-MM-dd")}}}
+        Dim ok As Boolean, saved = Function() Query(f, "SELECT tiremark,titime,tilmoney,tirmoney,ticardname,ticardnumber,tibiznumber,timemo FROM tradeinfo WHERE aiidx='card_1' ORDER BY tidate")
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one, Nothing, False), Function(fm) Reviewed(fm, list, trades))
         Assert.True(ok)
         Assert.Equal({"성공", "3"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount"))})

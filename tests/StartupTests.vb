@@ -35,18 +35,18 @@ Public Class StartupTests
 
     <Fact>
     Public Sub FirstRunSeedsOnceThenAsksForAnOwner()
-        Dim f = DataFile.NewFile("s6")
+        Dim f = DataFile.NewFile("first")
         Dim tbls = {"itemupper", "itemlower", "tagmain", "tagsub"}
-        Dim count = Function() tbls.Select(Function(n) CInt(Scalar(f, "SELECT COUNT(*) FROM " & n & " WHERE uid=?", "s6"))).ToArray()
+        Dim count = Function() tbls.Select(Function(n) CInt(Scalar(f, "SELECT COUNT(*) FROM " & n & " WHERE uid=?", "first"))).ToArray()
         Dim counts = count()
-        Assert.True(IO.File.Exists(IO.Path.Combine(f.MBookMyDataPath, "s6.dtb")))
+        Assert.True(IO.File.Exists(IO.Path.Combine(f.MBookMyDataPath, "first.dtb")))
         Global.BraroVan.mdmain.gFile = f
         Assert.True(Global.BraroVan.mdMig.setDefaultValues())
         Assert.Equal(counts, count())
-        For Each n In tbls : DataFile.Sql(f, "DELETE FROM " & n & " WHERE uid=?", "s6") : Next
+        For Each n In tbls : DataFile.Sql(f, "DELETE FROM " & n & " WHERE uid=?", "first") : Next
         Assert.True(Global.BraroVan.mdMig.setDefaultValues())
         Assert.Equal(counts, count())
-        Assert.Equal("s6_13", Scalar(f, "SELECT ilidx FROM autokeyword WHERE akwkeyword=?", "한국전력"))
+        Assert.Equal("first_13", Scalar(f, "SELECT ilidx FROM autokeyword WHERE akwkeyword=?", "한국전력"))
         Dim o As New braroVanOwner.cOwner With {.mbFile = f}
         Assert.False(o.IsOwnerExists())
         f.MBookCon.Close()
