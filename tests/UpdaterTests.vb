@@ -44,4 +44,23 @@ Public Class UpdaterTests
         End Using
         Directory.Delete(dir, True)
     End Sub
+
+    ' default.lst as a server writes it, ending in a line break: every file named is fetched and the step succeeds.
+    <Fact>
+    Public Sub DefaultListEndingInALineBreakIsFetched()
+        Dim dir = Path.Combine(Path.GetTempPath(), "upd" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "default.lst"), "upgrade.txt" & vbCrLf)
+        Dim func = Start.GetType("prjAutoUpdate.basFunc")
+        func.GetField("szTargetTempPath").SetValue(Nothing, dir)
+        func.GetField("szServerBasicDownPath").SetValue(Nothing, "/brarovan")
+        Using frm As Form = Activator.CreateInstance(Start.GetType("prjAutoUpdate.frmTest"))
+            Dim down As Object = Activator.CreateInstance(frm.GetType().GetField("pFileDown", Priv).FieldType)
+            down.ServerAddr = "http://www.update.example" : down.DownLoadPath = dir
+            frm.GetType().GetField("pFileDown", Priv).SetValue(frm, down)
+            Assert.True(frm.GetType().GetMethod("GetDefaultFileDown", Priv).Invoke(frm, Nothing))
+        End Using
+        Assert.True(File.Exists(Path.Combine(dir, "upgrade.txt")))
+        Directory.Delete(dir, True)
+    End Sub
 End Class
