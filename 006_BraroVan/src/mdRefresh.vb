@@ -62,15 +62,9 @@ Module mdRefresh
         dlgList.dlgMFile = gFile
         dlgList.dlgIsAutoRun = IsAutoRun
         dlgList.dlgRWorkLists = New Dictionary(Of String, REFRESHINFO)
-        If Not MakeLists(dlgList.dlgRWorkLists, pAccLists) Then
-            dlgList.Close()
-            dlgList.Dispose()
-            dlgList = Nothing
-            Return False
-        End If
-        ' This may show an input dialog per account before the list dialog opens, and it marks
-        ' unusable accounts with RefreshStatus -20.
-        If Not CheckRefreshInfo(dlgList.dlgRWorkLists, pOwn) Then
+        ' CheckRefreshInfo may show an input dialog per account before the list dialog opens, and it
+        ' marks unusable accounts with RefreshStatus -20.
+        If Not MakeLists(dlgList.dlgRWorkLists, pAccLists) OrElse Not CheckRefreshInfo(dlgList.dlgRWorkLists, pOwn) Then
             dlgList.Close()
             dlgList.Dispose()
             dlgList = Nothing
