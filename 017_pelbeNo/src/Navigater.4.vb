@@ -493,21 +493,14 @@ Partial Public Class Navigater
 
         For i = ScrapLst.ApproveLists.Count To 2 Step -1
 
-            cTrade = Nothing
-            Try
-                cTrade = ScrapLst.ApproveLists.Item("approve" & CStr(i))
-            Catch ex As Exception
-            End Try
-            If cTrade Is Nothing Then Continue For
+            ' An entry already removed as a duplicate of a later one is skipped.
+            If Not ScrapLst.ApproveLists.TryGetValue("approve" & CStr(i), cTrade) Then Continue For
 
             For j = i - 1 To 1 Step -1
 
-                Try
-                    If cTrade.TradeNumber = ScrapLst.ApproveLists.Item("approve" & CStr(j)).TradeNumber Then
-                        ScrapLst.ApproveLists.Remove("approve" & CStr(j))
-                    End If
-                Catch ex As Exception
-                End Try
+                If ScrapLst.ApproveLists.ContainsKey("approve" & CStr(j)) AndAlso cTrade.TradeNumber = ScrapLst.ApproveLists.Item("approve" & CStr(j)).TradeNumber Then
+                    ScrapLst.ApproveLists.Remove("approve" & CStr(j))
+                End If
 
             Next
 
