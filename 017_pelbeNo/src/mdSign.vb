@@ -419,9 +419,9 @@ ErrorHandle:
             Case "baseurl"
                 pSign.BaseURL = strValue
             Case "encalgorism"
-                pSign.Algorizm = CInt(If(strValue = "", 0, CInt(strValue)))
+                pSign.Algorizm = If(strValue = "", 0, CInt(strValue))
             Case "gncerttype"
-                pSign.GNCertType = CInt(If(strValue = "", 0, CInt(strValue)))
+                pSign.GNCertType = If(strValue = "", 0, CInt(strValue))
             Case "init"
                 ' Split of an empty string gives one element, and so does a value with no comma.
                 ' UBound 0 therefore means one field, and init is called with nine empty strings.
@@ -444,13 +444,13 @@ ErrorHandle:
                     Exit Function
                 End If
             Case "keystroketype"
-                pSign.KeyStrokeType = CInt(If(strValue = "", 0, CInt(strValue)))
+                pSign.KeyStrokeType = If(strValue = "", 0, CInt(strValue))
             Case "logourl"
                 pSign.LogoURL = strValue
             Case "phonecertopt"
-                pSign.PhoneCertOpt = CInt(If(strValue = "", 0, CInt(strValue)))
+                pSign.PhoneCertOpt = If(strValue = "", 0, CInt(strValue))
             Case "readcerttype"
-                pSign.ReadCertType = CInt(If(strValue = "", 0, CInt(strValue)))
+                pSign.ReadCertType = If(strValue = "", 0, CInt(strValue))
             Case "scert"
                 ' Appends. A literal "\n" becomes CR+LF.
                 pSign.ServerCert = pSign.ServerCert & Replace(strValue, "\n", vbCrLf)
