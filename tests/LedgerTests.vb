@@ -86,6 +86,14 @@ Public Class LedgerTests
         Assert.False(mdAccount.IsDuplicateName(f.MBookCon, "u1_1", "생활비", "u1"))
         Assert.True(mdAccount.IsDuplicateNumber(f.MBookCon, "u1", "", "110.123 456789"))
         Assert.False(mdAccount.IsDuplicateNumber(f.MBookCon, "u1", "", "110-123-456788"))
+        ' The login stored for 테스트은행 fills the boxes; switched to an institution without one, none of it stays.
+        Dim kept As String() = Nothing
+        Wizard(uc, Sub(m)
+                       m.lueOrganName.EditValue = "국민은행"
+                       kept = {m.txtID.Text, m.txtCertID.Text, m.txtSpeedID.Text, m.txtSpeedPWD.Text, m.txtCertPWD.Text}
+                       m.rgMethod.EditValue = 0 : m.txtOffAccountName.Text = "국민" : m.txtOffAccountNumber.Text = "1"
+                   End Sub)
+        Assert.Equal({"", "", "", "", ""}, kept)
     End Sub
 
     <Fact>

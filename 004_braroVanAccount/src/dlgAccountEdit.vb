@@ -249,11 +249,11 @@ Public Class dlgAccountEdit
 
 
         DRV1 = lueOrganLists.GetSelectedDataRow
-        If DRV1 Is Nothing Then Return -1
+        If DRV1 Is Nothing Then Return ""
         DR1 = DRV1.Row
 
         DRV1 = glueSignLists.GetSelectedDataRow
-        If DRV1 Is Nothing Then Return -1
+        If DRV1 Is Nothing Then Return ""
         DR2 = DRV1.Row
 
         With cOrgan

@@ -378,12 +378,12 @@ GOTO_Skip:
             Next
         End If
         ' Needs group 1 to have filled m_OrgEtc first. l_Base is its last index. With 4 entries
-        ' (l_Base 3) and Count 5, the new upper bound is 4 + 5 - 2 = 7, and indices 4 to 7 take
-        ' items 1 to 4.
+        ' (l_Base 3) and Count 5, the new upper bound is 4 + 5 - 1 = 8, and indices 4 to 8 take
+        ' items 1 to 5.
         If m_OrgRefer.GetOrganLists(dlgFile.MBookID, 10) Then
             l_Base = m_OrgEtc.Length - 1
-            ReDim Preserve m_OrgEtc(m_OrgEtc.Length + m_OrgRefer.ORLists.Count - 2)
-            For m = 1 To m_OrgRefer.ORLists.Count - 1
+            ReDim Preserve m_OrgEtc(m_OrgEtc.Length + m_OrgRefer.ORLists.Count - 1)
+            For m = 1 To m_OrgRefer.ORLists.Count
                 m_OrgEtc(l_Base + m) = New DevExpress.XtraEditors.CheckEdit
                 Me.tabETC.Controls.Add(m_OrgEtc(l_Base + m))
                 m_OrgEtc(l_Base + m).Text = m_OrgRefer.ORLists(m).orName

@@ -153,6 +153,9 @@ Partial Friend Class dlgStepMethod
                 .txtIDPWD.Text = ""
                 .txtCertID.Text = ""
                 .txtCertIDPWD.Text = ""
+                .txtCertPWD.Text = ""
+                .txtSpeedID.Text = ""
+                .txtSpeedPWD.Text = ""
             End If
 
             ' The default book name is the institution name plus the next account number. For

@@ -585,8 +585,9 @@ Public Class ucAccountMain
 
         ' Grid View & Grid Control 의 데이터 바인딩 Data Table에서 삭제
         Dim tbl As DataTable = gcLists.DataSource
+        ' Rows are found by key, since the view's handles shift after each removal.
         For ii As Integer = 0 To selRows.Count - 1
-            ldRow = gvLists.GetDataRow(selRows(ii))
+            ldRow = tbl.Select("aiidx='" & SqlText(strAIIDX(ii)) & "'")(0)
             tbl.Rows.Remove(ldRow)
         Next
         gvLists.UpdateCurrentRow()
@@ -1632,7 +1633,7 @@ nextStep:
         While Not rs.EOF
             nRowHandle = FindRowNumberByView(gvLists, "aiidx", rs.Fields("aiidx").Value)
             ldRow = gvLists.GetDataRow(nRowHandle)
-            If ldRow Is Nothing Then Continue While
+            If ldRow Is Nothing Then rs.MoveNext() : Continue While
 
             ' Only fetch-related fields and the balance are refreshed. Name, owner and
             ' organisation keep their grid values.
