@@ -126,8 +126,9 @@ Public Class FetchTests
         Drive(Sub() ok = BraroVan.mdRefresh.GetTradeLists(one(Today.AddDays(-30)), Nothing, False), act)
         Assert.Equal({"성공", "0", "1"}, {CStr(list.Rows(0)("status")), CStr(list.Rows(0)("newcount")), CStr(asked)})
         Assert.Equal(want, saved())
-        ' A wrong bank password: the ledger fails with the script's error and nothing is saved.
-        DataFile.Sql(f, "UPDATE organinfo SET oipwd=''")
+        ' A wrong bank password: the ledger fails with the script's error and nothing is saved. The stored ID, which
+        ' holds "temp", is shown and kept as it is.
+        DataFile.Sql(f, "UPDATE organinfo SET oiid=?,oipwd=''", BraroVan.mdCommon.getEncryptData("fetch", "tempbank"))
         Dim bad = Function(fm As Form)
                       Dim inp = TryCast(fm, BraroVan.dlgInputData)
                       If inp Is Nothing Then Return act(fm)
@@ -137,6 +138,7 @@ Public Class FetchTests
         Assert.False(ok)
         Assert.Equal({"실패", "220", "아이디/패스워드를 확인하세요."}, {CStr(list.Rows(0)("status")), CStr(trades.Rows(0)(0)), CStr(trades.Rows(0)(1))})
         Assert.Equal(want, saved())
+        Assert.Equal("tempbank", BraroVan.mdCommon.getDecryptData("fetch", Query(f, "SELECT oiid FROM organinfo")))
         End Using
     End Sub
 

@@ -122,12 +122,12 @@ Public Class dlgInputData
 
         txtAccountName.Text = "  " & dlgAccountName
 
-        ' Replace removes every "temp" in the value, not only a whole placeholder: "mytemp1" shows
-        ' as "my1".
-        txtSiteID.Text = dlgList.Owner2.Replace("temp", "")
-        txtSitePWD.Text = dlgList.Owner3.Replace("temp", "")
-        txtAccountNumber.Text = dlgList.Account1.Replace("temp", "")
-        txtAccountPWD.Text = dlgList.Account2.Replace("temp", "")
+        ' Only the whole placeholder "temp" (an empty credential, set in mdRefresh.MakeLists) shows
+        ' as empty: "mytemp1" stays "mytemp1".
+        txtSiteID.Text = IIf(dlgList.Owner2 = "temp", "", dlgList.Owner2)
+        txtSitePWD.Text = IIf(dlgList.Owner3 = "temp", "", dlgList.Owner3)
+        txtAccountNumber.Text = IIf(dlgList.Account1 = "temp", "", dlgList.Account1)
+        txtAccountPWD.Text = IIf(dlgList.Account2 = "temp", "", dlgList.Account2)
 
         Return True
     End Function
