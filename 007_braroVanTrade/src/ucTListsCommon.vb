@@ -1252,7 +1252,7 @@ Public Class ucTListsCommon
 
         rs.MoveFirst()
         While Not rs.EOF
-            If Not CreateNavBarGroupItem(nbItem, "upper_" + Trim("" & rs.Fields("iuidx").Value), Trim("" & rs.Fields("iuname").Value), -1, NavBarDragDrop.AllowOuterDrop) Then Continue While
+            If Not CreateNavBarGroupItem(nbItem, "upper_" + Trim("" & rs.Fields("iuidx").Value), Trim("" & rs.Fields("iuname").Value), -1, NavBarDragDrop.AllowOuterDrop) Then rs.MoveNext() : Continue While
             nbItem.Groups(nbItem.Groups.Count - 1).Expanded = True
             rs.MoveNext()
         End While
