@@ -21,6 +21,22 @@ Public Class SettingsTests
         Assert.True(TradeTests.Call(t, "SaveData"))
         Assert.Equal("메모", DataFile.Scalar(f, "SELECT tmmemo FROM tagmain WHERE tmname='택배'"))
         d.Close() : t.Close()
+        ' Through the menus' lists: the first tag of a book without tags, and an item on a tab without items, show in the grid.
+        DataFile.Sql(f, "DELETE FROM tagmain") : DataFile.Sql(f, "DELETE FROM itemlower WHERE iuidx='u1_2'")
+        Dim shown As New List(Of String)
+        Dim add = Function(input As String, box As String, text As String) OnForm(input, Sub(x)
+                                                                                              C(x, box).Text = text
+                                                                                              Try : Click(x, "btSave") : Finally : Click(x, "btClose") : End Try
+                                                                                          End Sub)
+        Dim grid = Function(lists As String, col As String) OnForm(lists, Sub(x)
+                                                                              Dim rows = TryCast(DirectCast(C(x, "gcLists"), DevExpress.XtraGrid.GridControl).DataSource, DataTable)
+                                                                              If rows IsNot Nothing Then shown.AddRange(rows.Select().Select(Function(r) CStr(r(col))))
+                                                                              Click(x, "btClose")
+                                                                          End Sub)
+        Play(Sub() Call (New dlgTagLists With {.dlgMFile = f}).ShowDialog(), OnForm("dlgTagLists", Sub(x) Click(x, "btAdd")), add("dlgTagInput", "txtTagName", "첫태그"), grid("dlgTagLists", "tmname"))
+        Play(Sub() Call (New dlgItemLists With {.dlgMFile = f}).ShowDialog(), OnForm("dlgItemLists", Sub(x) Click(x, "btAdd")), add("dlgItemInput", "txtItemName", "첫과목"), grid("dlgItemLists", "ilname"))
+        Assert.Equal({"첫태그", "첫과목"}, shown.ToArray())
+        Assert.Empty(Msgs)
     End Sub
 
     <Fact>
@@ -45,5 +61,13 @@ Public Class SettingsTests
         Assert.True(TradeTests.Call(z, "SaveKeyWord"))
         Assert.Equal("SKT:통신비:u1:u1_12:u1_202", DataFile.Scalar(f, "SELECT group_concat(akwkeyword||':'||akwlowername||':'||uid||':'||ilidx||':'||akwidx) FROM autokeyword WHERE akwkeyword IN ('SKT','LGU')"))
         a.Close()
+        ' Rules entered one after another: after a save, the all-books box still sets the books' rows.
+        DataFile.Sql(f, "INSERT INTO account (uid,aiidx,atidx,ainame) VALUES ('u1','u1_1',3,'생활비')")
+        Dim b As New dlgAutoInput With {.dlgMFile = f, .dlgInputData = New dlgAutoInput.AUTOINPUTDATA With {.InputType = 2, .akIDX = "", .ilIDX = "u1_12", .oppIDX = "", .AccountCount = "모두"}}
+        b.Show() : DataTests.WaitFor(Function() Not b.tmrStart.Enabled)
+        b.txtKeyWord.Text = "우체국" : Press(b.btSave)
+        b.chkALL.EditValue = False
+        Assert.Equal({"우체국", "0"}, {DataFile.Scalar(f, "SELECT akwkeyword FROM autokeyword WHERE akwkeyword='우체국'"), DirectCast(b.gcLists.DataSource, DataTable).Rows(0)("isselect").ToString()})
+        b.Close()
     End Sub
 End Class

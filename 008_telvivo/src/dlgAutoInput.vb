@@ -102,7 +102,7 @@ Public Class dlgAutoInput
                         glueItem.EditValue = ""
                         m_NotDraw = False
                         chkALL.EditValue = True
-                        m_NotDraw = True
+                        m_NotDraw = False
                         glueOpponent.EditValue = "00"
                         txtKeyWord.Focus()
                     End If
@@ -224,6 +224,7 @@ Public Class dlgAutoInput
         If strKeyIDX = "모두" Then
             m_NotDraw = True
             chkALL.Checked = True
+            m_NotDraw = False
             setAccountSelect(1)
             Exit Sub
         End If

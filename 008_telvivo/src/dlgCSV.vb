@@ -409,6 +409,8 @@ Friend Class dlgCSV
                             rs.Update()
                             dlgMFile.UpdateUserKeyData(sylaVio.cMBFile.enumKEYUPDATETYPE.enum_KEY_AUTOKEY)
 
+                            lblProg.Tag += 1
+                            lblProg.Text = "[" & lblProg.Tag.ToString & "]" & "개의 자동분류 데이터를 저장했습니다."
                         Catch ex As Exception
                             '저장실패시 해당 행 제외
                             tbl.Rows.Remove(row)
@@ -416,10 +418,6 @@ Friend Class dlgCSV
                             ' clean record.
                             rs.CancelUpdate()
                         End Try
-
-
-                        lblProg.Tag += 1
-                        lblProg.Text = "[" & lblProg.Tag.ToString & "]" & "개의 자동분류 데이터를 저장했습니다."
                     End If
                 End If
             End If

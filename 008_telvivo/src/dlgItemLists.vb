@@ -203,8 +203,9 @@ Public Class dlgItemLists
 
         strQuery += "ORDER BY il.ilorder"
 
-        ' With no rows the grid stays unbound and without columns.
-        If GridDataBound(dlgMFile.MBookCon, dtLists, strQuery) = 0 Then Exit Sub
+        ' Only a failed query, which leaves the table without columns, keeps the grid unbound; an
+        ' empty tab is bound, so an item can be added to it.
+        If GridDataBound(dlgMFile.MBookCon, dtLists, strQuery) = 0 AndAlso dtLists.Columns.Count = 0 Then Exit Sub
 
 
         gcLists.DataSource = dtLists

@@ -123,7 +123,7 @@ Public Class dlgTagLists
         '----------------------------------------------------------------------------------
         Dim ocRow As DataRow
 
-        ' The grid has no data source when the last load found no rows.
+        ' The grid is bound even when the last load found no rows.
         Dim oDTable As DataTable = gcLists.DataSource
         If IsAdd = True Then
             ocRow = oDTable.NewRow()
@@ -164,8 +164,9 @@ Public Class dlgTagLists
         ' "& """ turns a Nothing MBookID into an empty string before Replace. Tags are listed in
         ' tmname order.
         sSQL &= "FROM tagmain WHERE uid='" & Replace(dlgMFile.MBookID & "", "'", "''") & "' ORDER BY tmname" & vbCrLf
-        ' With zero rows the grid is left with no data source and no columns.
-        If mdGrid.GridDataBound(dlgMFile.MBookCon, ocDTable, sSQL) = 0 Then Exit Sub
+        ' Only a failed query, which leaves the table without columns, keeps the grid without a data
+        ' source; a book with no tags is bound, so the first tag can be added.
+        If mdGrid.GridDataBound(dlgMFile.MBookCon, ocDTable, sSQL) = 0 AndAlso ocDTable.Columns.Count = 0 Then Exit Sub
         gcLists.DataSource = ocDTable
         ' The columns take the SELECT field names. setColumnHeader looks them up by those names,
         ' so both must change together.
