@@ -189,8 +189,14 @@ Public Class LoginTests
             OnForm("dlgMemberJoin", Sub(x)
                                         C(x, "txtUID").Text = id : Click(x, "btUCheck")
                                     End Sub), Msg(),
+            OnForm("dlgMemberJoin", Sub(x) C(x, "txtUID").Text = id & "b"), fill, Msg(), Msg(),
+            OnForm("dlgMemberJoin", Sub(x)
+                                        C(x, "txtUID").Text = id : Click(x, "btUCheck")
+                                    End Sub), Msg(),
             fill, Msg(), Msg(DialogResult.No), OnForm("dlgLogin", Sub(x) Click(x, "picPower"))))
+        ' An ID edited after its check is checked again before the join.
         Assert.Equal({"사용아이디는 필수 입력입니다.", "[" & main & "]는(은) 이미 사용중입니다. 다른 아이디를 입력하세요.", "사용가능한 아이디입니다..",
+                      "주 아이디를 확인했습니다..", "사용 아이디 중복 확인을 해야 합니다.", "사용가능한 아이디입니다..",
                       "주 아이디를 확인했습니다..", "[" & id & "] 회원가입 되었습니다." & vbCrLf & "보조 사용자 가입을 계속하시겠습니까?"}, Msgs.ToArray())
         Dim said = ""
         Assert.Equal(1, Login(id, "pw2", "", said))

@@ -292,6 +292,11 @@ Public Class dlgMemberJoin
                         txtPhone.GotFocus, txtEMail.GotFocus
         sender.SelectAll()
     End Sub
+    Private Sub txtID_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) _
+                Handles txtUID.TextChanged, txtMID.TextChanged
+        ' An ID edited after its check has to be checked again.
+        sender.Tag = False
+    End Sub
     Private Sub txtID_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) _
                 Handles txtName.KeyPress, txtUID.KeyPress, _
                         txtPWD.KeyPress, txtPWD2.KeyPress, _

@@ -247,8 +247,9 @@ RETURNBLOCK:
         With xmlReq
             .conHost = mdWebCom.getHost(strServiceName)
             .conPath = "/1intax/insert.php"
-            .conMethod = "GET"
-            .conGetData = getPostData_Login(strServiceName, strInputID, strInputPwd) & _
+            .conMethod = "POST"
+            .conHeader = "content-type" & SPLITTAB & "application/x-www-form-urlencoded" & vbCrLf
+            .conPostData = getPostData_Login(strServiceName, strInputID, strInputPwd) & _
                 "&user_name=" & mdWebCom.URLEncode(strInputName) & _
                 "&nick_name=" & mdWebCom.URLEncode(strInputHName) & _
                 "&tel_no=" & mdWebCom.URLEncode(strInputTel)
