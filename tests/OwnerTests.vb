@@ -51,4 +51,27 @@ Public Class OwnerTests
         Assert.Equal(1L, DataFile.Scalar(f, "SELECT COUNT(*) FROM ownerinfo"))
         Assert.Equal("a2:ta2", DataFile.Scalar(f, "SELECT group_concat(a.aiidx||':'||t.tiidx) FROM account a, tradeinfo t")) ' the owner's ledgers and their trades went with it
     End Sub
+
+    ' The ledger wizard's owner step (004 dlgStepOwner) checks one owner: the last one clicked, also after a click
+    ' outside the rows.
+    <Fact>
+    Public Sub SelectModeChecksOneOwner()
+        Dim f = DataFile.NewFile()
+        For Each o In {"u1_a:갑", "u1_b:을"}
+            DataFile.Sql(f, "INSERT INTO ownerinfo (uid,owidx,owname,owsid,owtype,owmemo) VALUES ('u1',?,?,'',1,'')", o.Split(":"c)(0), o.Split(":"c)(1))
+        Next
+        Dim uc As New ucOwner With {.ucMFile = f, .ucIsSelectMode = True}, frm As New Form With {.Width = 800, .Height = 600}
+        frm.Controls.Add(uc) : uc.Dock = DockStyle.Fill : frm.Show() : uc.ucLoadOwner() : Application.DoEvents()
+        Dim g = uc.gcLists.Controls.OfType(Of DataGridView)().First(), v = uc.gvLists
+        Dim click = Sub(h As Integer)
+                        Dim r = If(h < 0, New Rectangle(5, g.Height - 10, 1, 1), g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.HeaderText = "선택").Index, h, False))
+                        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)})
+                        Next
+                    End Sub
+        click(1) : click(-1) : click(0)
+        Assert.Equal({1, 0}, {0, 1}.Select(Function(h) CInt(v.GetRowCellValue(h, "isselect"))).ToArray())
+        Assert.Equal(CStr(v.GetRowCellValue(0, "owidx")), uc.ucGetSelectOwner())
+        frm.Close()
+    End Sub
 End Class

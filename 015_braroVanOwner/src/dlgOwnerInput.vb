@@ -177,7 +177,7 @@ Public Class dlgOwnerInput
                 If dlgIDX = "" Then rs.Cancel()
             End Try
         End If
-        Return True
+        Return SaveData
     End Function
 
 #End Region

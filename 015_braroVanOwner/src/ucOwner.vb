@@ -132,8 +132,8 @@ Public Partial Class ucOwner
         Dim cRow As Integer = GetClickRowHandle(gvLists, e)
         Dim StrField As String
 
+        ' A click outside the rows keeps the checked row.
         If cRow < 0 Then
-            m_SelRow = -1
             Exit Sub
         End If
 
