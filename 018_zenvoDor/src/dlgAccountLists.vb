@@ -547,7 +547,7 @@ Partial Public Class dlgAccountLists
         For j As Integer = 0 To lines.Length - 1
             lineinfo = Split(lines(j), ",")
 
-            If lineinfo.Length < 18 Then Continue For
+            If lineinfo.Length < 19 Then Continue For
 
             ' bDup is passed ByRef to the handlers. With no handler attached it stays False.
             RaiseEvent DuplicateNumber(lineinfo(1), bDup)
