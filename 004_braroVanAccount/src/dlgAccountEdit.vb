@@ -248,12 +248,14 @@ Public Class dlgAccountEdit
         Dim DR2 As System.Data.DataRow
 
 
+        ' With no organ or certificate row selected (a disabled list, or a name the list lacks), the
+        ' account keeps the organ it has.
         DRV1 = lueOrganLists.GetSelectedDataRow
-        If DRV1 Is Nothing Then Return ""
+        If DRV1 Is Nothing Then Return Trim("" & m_Rst.Fields("oiidx").Value)
         DR1 = DRV1.Row
 
         DRV1 = glueSignLists.GetSelectedDataRow
-        If DRV1 Is Nothing Then Return ""
+        If DRV1 Is Nothing Then Return Trim("" & m_Rst.Fields("oiidx").Value)
         DR2 = DRV1.Row
 
         With cOrgan
