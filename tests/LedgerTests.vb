@@ -122,6 +122,17 @@ Public Class LedgerTests
         Assert.StartsWith("[주거래] 장부를 삭제합니다.", Msgs(0))
         Assert.Equal(0, uc.gvLists.DataRowCount)
         Assert.Equal({0L, 0L}, {CLng(DataFile.Scalar(f, "SELECT COUNT(*) FROM account")), CLng(DataFile.Scalar(f, "SELECT COUNT(*) FROM tradeinfo"))})
+        ' A cash ledger (its organ list disabled) whose organ the list lacks keeps that organ when it is renamed.
+        DataFile.Sql(f, "INSERT INTO organinfo (uid,oiidx,owidx,oiname,oiid,oipwd,sgnidx) VALUES ('u1','u1_w','u1_o','지갑','','','')")
+        DataFile.Sql(f, "INSERT INTO account (uid,aiidx,atidx,owidx,oiidx,ainame,ainumber,aipwd,aiexceptnumber,aimemo,airefreshdate,airefreshmethod,airefreshterm,aibalancepos,aidisplayterm,aiisactive) " &
+                     "VALUES ('u1','u1_2',1,'u1_o','u1_w','현금','','','','','',0,4,0,0,1)")
+        uc.ShowAccount() : DataTests.WaitFor(Function() Not uc.tmrStart.Enabled)
+        Focus(uc, "u1_2")
+        Play(Sub() TradeTests.Call(uc, "btEdit_Click", uc, EventArgs.Empty),
+             OnForm("dlgAccountEdit", Sub(x)
+                                          C(x, "txtName").Text = "지갑현금" : Click(x, "btSave")
+                                      End Sub, Function(x) Not DirectCast(x, dlgAccountEdit).tmrStart.Enabled))
+        Assert.Equal({"지갑현금", "u1_w"}, {DataFile.Scalar(f, "SELECT ainame FROM account"), DataFile.Scalar(f, "SELECT oiidx FROM account")})
     End Sub
 
     <Fact>
