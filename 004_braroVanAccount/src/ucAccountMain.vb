@@ -587,7 +587,7 @@ Public Class ucAccountMain
         Dim tbl As DataTable = gcLists.DataSource
         ' Rows are found by key, since the view's handles shift after each removal.
         For ii As Integer = 0 To selRows.Count - 1
-            ldRow = tbl.Select("aiidx='" & SqlText(strAIIDX(ii)) & "'")(0)
+            ldRow = tbl.Rows(FindRowNumberByIDX(tbl, "aiidx", strAIIDX(ii)))
             tbl.Rows.Remove(ldRow)
         Next
         gvLists.UpdateCurrentRow()
