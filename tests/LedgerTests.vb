@@ -143,9 +143,7 @@ Public Class LedgerTests
         ' on), and its button opens the popup; an item picked, then the popup's OK; RefreshStatus asks the institution's status.
         Dim pick = Sub(caption As String, choose As Action, ok As Control)
                        Dim r = g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.HeaderText = caption).Index, g.CurrentRow.Index, False)
-                       For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-                           GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)})
-                       Next
+                       ClickAt(g, r.X + 5, r.Y + 5)
                        Dim ed = DirectCast(uc.gvLists.ActiveEditor, DevExpress.XtraEditors.PopupBaseEdit)
                        Press(ed.Controls.OfType(Of Button)().Single())
                        Assert.True(ed.IsPopupOpen)

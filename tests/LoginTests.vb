@@ -65,6 +65,12 @@ Friend Module UI
     Sub Click(ByVal f As Form, ByVal name As String)
         Press(C(f, name))
     End Sub
+    ' A left click at (x, y) on a grid's DataGridView, as the mouse gives it: down, up, click.
+    Sub ClickAt(ByVal g As DataGridView, ByVal x As Integer, ByVal y As Integer)
+        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+            GetType(DataGridView).GetMethod(m, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Next
+    End Sub
     Sub Press(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub

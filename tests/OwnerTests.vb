@@ -65,9 +65,7 @@ Public Class OwnerTests
         Dim g = uc.gcLists.Controls.OfType(Of DataGridView)().First(), v = uc.gvLists
         Dim click = Sub(h As Integer)
                         Dim r = If(h < 0, New Rectangle(5, g.Height - 10, 1, 1), g.GetCellDisplayRectangle(g.Columns.Cast(Of DataGridViewColumn)().First(Function(k) k.HeaderText = "선택").Index, h, False))
-                        For Each m In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
-                            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(g, {New MouseEventArgs(MouseButtons.Left, 1, r.X + 2, r.Y + 2, 0)})
-                        Next
+                        ClickAt(g, r.X + 2, r.Y + 2)
                     End Sub
         click(1) : click(-1) : click(0)
         Assert.Equal({1, 0}, {0, 1}.Select(Function(h) CInt(v.GetRowCellValue(h, "isselect"))).ToArray())
