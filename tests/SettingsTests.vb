@@ -69,5 +69,11 @@ Public Class SettingsTests
         b.chkALL.EditValue = False
         Assert.Equal({"우체국", "0"}, {DataFile.Scalar(f, "SELECT akwkeyword FROM autokeyword WHERE akwkeyword='우체국'"), DirectCast(b.gcLists.DataSource, DataTable).Rows(0)("isselect").ToString()})
         b.Close()
+        ' A rule linked to this ledger and to one deleted since shows this ledger checked.
+        DataFile.Sql(f, "INSERT INTO autokeyaccount (akwidx,aiidx) VALUES ('k9','u1_1'),('k9','u1_gone')")
+        Dim c As New dlgAutoInput With {.dlgMFile = f, .dlgInputData = New dlgAutoInput.AUTOINPUTDATA With {.InputType = 2, .akIDX = "k9", .ilIDX = "u1_12", .oppIDX = "", .AccountCount = "2개 장부"}}
+        c.Show() : DataTests.WaitFor(Function() Not c.tmrStart.Enabled)
+        Assert.Equal("1", DirectCast(c.gcLists.DataSource, DataTable).Rows(0)("isselect").ToString())
+        c.Close()
     End Sub
 End Class

@@ -247,8 +247,8 @@ Public Class dlgAutoInput
         If rs.RecordCount > 0 Then
             rs.MoveFirst()
             For i = 0 To rs.RecordCount - 1
-                For j = i To dataSrc.Rows.Count - 1
-                    If rs.Fields("aiidx").Value = dataSrc.Rows(j).Item("aiidx") Then
+                For j = 0 To dataSrc.Rows.Count - 1
+                    If "" & rs.Fields("aiidx").Value = dataSrc.Rows(j).Item("aiidx") Then
                         dataSrc.Rows(j).Item("isselect") = 1
                     End If
                 Next
