@@ -67,6 +67,11 @@ Public Class MemberTests
         Play(Sub() dlg.ShowDialog(), save("pw4"), Msg(), save("pw3"), Msg())
         Assert.Equal({"입력한 비밀번호가 일치하지 않습니다. 비밀번호 확인을 다시 입력하세요.", "고객정보를 변경하였습니다."}, Msgs.ToArray())
         Assert.Equal(-1, Login(id, "pw3"))
+        ' Both boxes cleared: the server keeps the password, and so does the program.
+        Play(Sub() Call (New dlgMember With {.dlgMFile = f}).ShowDialog(), OnForm("dlgMember", Sub(x)
+                                                                                                C(x, "txtPass").EditValue = "" : C(x, "txtPass2").EditValue = "" : Click(x, "btSave")
+                                                                                            End Sub, Function(x) C(x, "txtHName").Text <> ""), Msg())
+        Assert.Equal({"고객정보를 변경하였습니다.", "pw3"}, {Msgs(0), f.MBookLoginPWD})
         Dim dec = Function(k As String, v As String) sylaVio.mdCommon.getDecryptData(k, v)
         Assert.Equal("pw3", dec("ENCRYPTION_KEY_PLACEHOLDER", GetSetting("brarovan", "config", "userpwd")))
         Assert.Equal("pw3", dec(id, f.MBookCon.Execute("SELECT userpwd FROM userinfo WHERE userid='" & id & "'").Fields("userpwd").Value))

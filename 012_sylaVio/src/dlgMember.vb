@@ -75,9 +75,9 @@ Public Class dlgMember
         If SetMemberInfo() Then
             MsgBox("고객정보를 변경하였습니다.", MsgBoxStyle.Information, "정보 변경")
 
-            ' The local credentials and the user name are rewritten only when the entered password
-            ' differs from the stored one.
-            If dlgMFile.MBookLoginPWD <> txtPass.EditValue Then
+            ' The local credentials and the user name are rewritten only when a password was entered
+            ' and it differs from the stored one; empty boxes keep the stored password, as sent.
+            If txtPass.EditValue <> "" AndAlso dlgMFile.MBookLoginPWD <> txtPass.EditValue Then
                 dlgMFile.MBookLoginPWD = txtPass.EditValue
                 dlgMFile.MBookUserName = txtName.EditValue
                 dlgServiceName = dlgMFile.ServiceName : dlgMemID = dlgMFile.MBookLoginID : dlgMemPass = dlgMFile.MBookLoginPWD : dlgCon = dlgMFile.MBookCon
