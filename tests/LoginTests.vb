@@ -141,6 +141,8 @@ Public Class LoginTests
         Assert.Equal({"PSERR", "아이디/비밀번호를 확인하세요."}, {ans, msg})
         Assert.Equal(1, Login(NewID(), "pw1", ans, msg))
         Assert.Equal({"IDERR", "아이디/비밀번호를 확인하세요."}, {ans, msg})
+        ' The password goes to the server in a form that its decryption gives back, at any time of day.
+        Assert.Equal(" pw1~", sylaVio.mdWebCom.DecryptPassword(sylaVio.mdWebCom.EncryptPassword(" pw1~")))
     End Sub
 
     <Fact>

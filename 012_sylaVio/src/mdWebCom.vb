@@ -201,7 +201,7 @@ ERROR_HANDLER:
         Dim encPass As String = ""
         Dim i As Integer, j As Integer, k As Integer
 
-        k = Int(Int(DateAndTime.Timer - k) * 100)
+        k = Int((DateAndTime.Timer - Int(DateAndTime.Timer)) * 100)
         For i = 1 To Len(strPass)
             j = ENCRYPTFIXKEY - (Asc(Mid(strPass, i, 1)) + k)
             encPass = encPass & IIf(j < 0, "FF" & Right("00" & Hex(Math.Abs(j)), 2), "00" & Right("00" & Hex(j), 2))
