@@ -27,6 +27,7 @@ Public Class OwnerTests
              Lists(Sub(x) Click(x, "btAdd")), Input("홍길동", 0, "8001011234567", "btSave"), Input("홍길동", 0, "900101", "btSave"), Msg(),
              Input("행복상사", 1, "1234567890", "btSave", "btClose"),
              Lists(Sub(x)
+                       DataFile.Sql(f, "UPDATE ownerinfo SET owmemo=NULL") ' an owner stored without a memo
                        seen.AddRange(Grid(x)) : Focus(x, "행복상사") : Click(x, "btEdit")
                    End Sub), Input("행복상사2", 1, "123-45-67891", "btSave"),
              Lists(Sub(x)

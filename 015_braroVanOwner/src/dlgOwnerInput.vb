@@ -108,7 +108,7 @@ Public Class dlgOwnerInput
                 strsid = getDecryptData(dlgMBookid, Trim("" & rs.Fields("owsid").Value))
                 rgType.SelectedIndex = rs.Fields("owtype").Value - 1
                 txtOwnerSID.Text = MakeSIDString(strsid, False)
-                txtMemo.Text = rs.Fields("owmemo").Value
+                txtMemo.Text = "" & rs.Fields("owmemo").Value
             Else
                 Call InitData()
                 ' With no matching row, type defaults to the first item, individual.
@@ -173,6 +173,7 @@ Public Class dlgOwnerInput
                 rs.Close()
                 SaveData = True
             Catch ex As Exception
+                MsgBox(ex.Message, 16, "소유주 저장")
                 ' Only a pending AddNew is cancelled; an edited row is left as is.
                 If dlgIDX = "" Then rs.Cancel()
             End Try
