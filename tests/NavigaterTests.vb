@@ -129,12 +129,14 @@ Public Class NavigaterTests
         Assert.Equal("B|A", String.Join("|", s.ApproveLists.Values.Select(Function(x) x.TradeNumber)))
     End Sub
 
-    ' An unquoted input value ends at the tag's end, and a line is cut at a two-character line key.
+    ' An unquoted input value ends at the tag's end, a line is cut at a two-character line key, and binaryencode
+    ' writes every byte of mixed text as a hex pair.
     <Fact>
     Public Sub ParserReadsUnquotedValuesAndCrlfLines()
         Dim s = Run("<setstring><![CDATA[<input type=hidden name=session value=k1>]]></setstring>" & Row("{p:getinputvalue(session)}") &
-                    "<setstring>l1&#13;&#10;key line&#13;&#10;l3</setstring>" & Row("[{p:getlinevalue(key,vbcrlf)}]"))
-        Assert.Equal("k1|[key line]", Remarks(s))
+                    "<setstring>l1&#13;&#10;key line&#13;&#10;l3</setstring>" & Row("[{p:getlinevalue(key,vbcrlf)}]") &
+                    Row("[{p:binaryencode(ab가,true)}]"))
+        Assert.Equal("k1|[key line]|[ 61 62 EA B0 80]", Remarks(s))
     End Sub
 
     ' One real request through smConnector to the web server stand-in (http_proxy), checked by its page checks.

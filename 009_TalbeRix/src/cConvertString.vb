@@ -162,19 +162,19 @@ Public Class cConvertString
         Return byData
     End Function
     ''' <summary>
-    ''' Turns each % escape into a space-separated hex pair, the shape String2Binary splits on. With
-    ''' IsUTF, "가" gives " EA B0 80". The leading space becomes an empty token, which String2Binary
-    ''' skips.
+    ''' Turns each byte of the text into a space-separated hex pair, the shape String2Binary splits
+    ''' on. With IsUTF, "a가" gives " 61 EA B0 80". The leading space becomes an empty token, which
+    ''' String2Binary skips.
     ''' </summary>
     Public Function BinaryEncode(ByVal strValue As String, ByVal IsUTF As Boolean) As String
         Dim strReturn As String
         Dim strTmp As String
         If IsUTF Then
-            strTmp = encodeURIComponent(strValue)
+            strTmp = BitConverter.ToString(System.Text.Encoding.UTF8.GetBytes(strValue))
         Else
-            strTmp = System.Web.HttpUtility.UrlEncode(strValue, System.Text.Encoding.Default)
+            strTmp = BitConverter.ToString(System.Text.Encoding.Default.GetBytes(strValue))
         End If
-        strReturn = Replace(strTmp, "%", " ")
+        strReturn = " " & Replace(strTmp, "-", " ")
         Return strReturn
     End Function
     ''' <summary>
