@@ -86,6 +86,7 @@ Partial Public Class Navigater : Implements IDisposable
             Case Is = "switch" : objRetValue = tagSwitch(pNode)
             Case Is = "trustgeneratehs"
                 RetErrorCode = SignInit(m_fSign, m_EncModuleName, pNode.Name, "", m_ErrorMessage)
+                If RetErrorCode <> 0 Then OnErrorHandle(RetErrorCode, m_ErrorMessage, "initEncryptModule")
             Case Is = "var"
                 tagVar(pNode)
                 objRetValue = True
