@@ -228,6 +228,8 @@ Public Class dlgAccountEdit
             m_Rst.Update()
         Catch ex As Exception
             MsgBox(ex.Message)
+            m_Rst.CancelUpdate()
+            Return False
         End Try
         m_Rst.Close()
 
