@@ -285,13 +285,14 @@ Partial Public Class dlgAccountLists
 
         sb = New System.Text.StringBuilder("")
 
-        lines = Split(m_ScrapData, vbCrLf)
+        ' Only the lines that DisplayData_Bank listed are kept, so grid row i is paired with line i.
+        lines = Array.FindAll(Split(m_ScrapData, vbCrLf), Function(l) Split(l, ",").Length >= 19)
 
         For i As Integer = 0 To dt.Rows.Count - 1
             dr = dt.Rows(i)
 
             If dr.Item("isselect") = 1 Then
-                ' Grid row i is paired with scraped line i. This holds only while the table's rows
+                ' Grid row i is paired with listed line i. This holds only while the table's rows
                 ' are in the same order as the lines they were built from; grid sorting is
                 ' switched off in the designer.
                 sInfo = Split(lines(i), ",")
@@ -336,13 +337,13 @@ Partial Public Class dlgAccountLists
 
         sb = New System.Text.StringBuilder("")
         sO = ""
-        lines = Split(m_ScrapData, vbCrLf)
+        lines = Array.FindAll(Split(m_ScrapData, vbCrLf), Function(l) Split(l, ",").Length >= 18)
 
         For i As Integer = 0 To dt.Rows.Count - 1
             dr = dt.Rows(i)
 
             If dr.Item("isselect") = 1 Then
-                ' As in GetData_Bank, row i is taken to come from line i of m_ScrapData.
+                ' As in GetData_Bank, row i comes from the i-th line that DisplayData_Card listed.
                 sInfo = Split(lines(i), ",")
 
                 If sInfo.Length <> 19 Then Continue For
@@ -595,7 +596,7 @@ Partial Public Class dlgAccountLists
             ' Numbers already in use get -1. The first non-duplicate card is preselected as the
             ' main card, and the rest start at 0.
             dr.Item("isselect") = IIf(bDup = True, -1, IIf(m_CurRow < 0, 1, 0))
-            If m_CurRow < 0 And bDup = False Then m_CurRow = j
+            If m_CurRow < 0 And bDup = False Then m_CurRow = dt.Rows.Count
 
             dr.Item("acctype") = getAccountTypeName(dlgAccountType, lineinfo(0))
             dr.Item("accname") = Replace(lineinfo(2) & "-" & Format(dlgAccountRowNumber + j + 1, ""), "'", " ")
