@@ -135,7 +135,7 @@ Friend Module mdReg
             ' Shell returns without waiting for regsvr32. The 0.2 second loop with DoEvents gives
             ' it time while keeping the window responsive, but it does not prove registration has
             ' finished.
-            nReturn = Shell("Regsvr32 /s " & strFileName, vbHide)
+            nReturn = Shell("Regsvr32 /s """ & strFileName & """", vbHide)
             '0.2초 대기
             lngTimer = VB.Timer
             Do While VB.Timer <= lngTimer + 0.2 '0.2초 대기
@@ -149,7 +149,7 @@ Friend Module mdReg
                 ' and the lookup repeated.
                 Case ""
                     '디엘엘 파일 부재 및 등록 실패
-                    nReturn = Shell("Regsvr32 /s " & strFileName, vbHide)
+                    nReturn = Shell("Regsvr32 /s """ & strFileName & """", vbHide)
                     '0.2초 대기
                     lngTimer = VB.Timer
                     Do While VB.Timer <= lngTimer + 0.2 '0.2초 대기
@@ -178,7 +178,7 @@ Friend Module mdReg
 
         Dim nReturn As Integer
         Dim lngTimer As Single
-        nReturn = Shell("Regsvr32 /s " & strFileName, vbHide)
+        nReturn = Shell("Regsvr32 /s """ & strFileName & """", vbHide)
         '0.2초 대기
         lngTimer = VB.Timer
         Do While VB.Timer <= lngTimer + 0.2 '0.2초 대기
