@@ -150,12 +150,13 @@ Public Class ucTListsCommon
     ''' <summary>
     ''' Deferred load, started by ShowData. m_IsFormLoad stays False through the combo resets below,
     ''' so the combo handler ignores them and only the DisplayData call here loads the grid. On the
-    ''' first load the first category link is clicked before and after the data loads.
+    ''' first load the first category link, if the first category has one, is clicked before and
+    ''' after the data loads.
     ''' </summary>
     Private Sub tmrStart_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrStart.Tick
         tmrStart.Enabled = False
 
-        If Not m_IsFormLoad Then
+        If Not m_IsFormLoad AndAlso nbItem.Groups(0).ItemLinks.Count > 0 Then
             nbItem.Groups(0).SelectedLinkIndex = 0
             nbItem.Groups(0).ItemLinks(0).PerformClick()
         End If
